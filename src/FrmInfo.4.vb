@@ -1,0 +1,4 @@
+Partial Public Class FrmInfo
+    Inherits System.Windows.Forms.Form
+
+End Class

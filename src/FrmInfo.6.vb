@@ -1,0 +1,101 @@
+Partial Public Class FrmInfo
+    Inherits System.Windows.Forms.Form
+
+
+    ''' <summary>
+    ''' Validates the required fields, rejects a code already on the server, then sends one header
+    ''' line and one data line to the server. Validation failures exit early with the new-partner
+    ''' panel still open.
+    ''' </summary>
+    Private Sub Save_Comp()
+
+        Dim ssact As String = ""
+        If TxtCusCode.Text = "" Then
+            MsgBox("거래처 코드는 필수 입력 자료입니다.")
+            TxtCusCode.Focus()
+            Exit Sub
+        End If
+
+        If TxtCompName.Text = "" Then
+            MsgBox("상호명은 필수 입력 자료입니다.")
+            TxtCompName.Focus()
+            Exit Sub
+        End If
+
+        ' Single quotes are doubled so a code containing an apostrophe stays inside the SQL string
+        ' literal.
+        If GetSQLCountSVR("customer", "code = '" & Replace(Trim(TxtCusCode.Text), "'", "''") & "' ") <> 0 Then
+            MsgBox(CStr(Trim(TxtCusCode.Text)) & " 는 이미 등록된 코드 입니다.")
+            TxtCusCode.Focus()
+            Exit Sub
+        End If
+
+        ssact = "020"
+        Dim srtcnt As String
+        Dim strsend As String = ""
+
+        ' Header line: login ID, user code, action "020" and "17", tab-separated and ended by
+        ' vbCr.
+        strsend = strsend & g_sLogginID & vbTab & g_sUsercode & vbTab & ssact & vbTab & "17" & vbCr
+
+        ' Combo indexes are sent, not item text, so the item order in these combos is part of the
+        ' message. No selection sends -1.
+        strsend = strsend & Val(Me.CmbGubun.SelectedIndex) & vbTab
+        strsend = strsend & Val(Me.CmbTax.SelectedIndex) & vbTab
+        ' The server reads fields by position, so their order must not change.
+        strsend = strsend & Me.TxtCusCode.Text & vbTab
+        strsend = strsend & Me.TxtCompName.Text & vbTab
+        strsend = strsend & Me.TxtCeoName.Text & vbTab
+        strsend = strsend & Me.TxtOffNum.Text & vbTab
+        strsend = strsend & Me.TxtTele.Text & vbTab
+        strsend = strsend & Me.TxtFaxNum.Text & vbTab
+        strsend = strsend & Me.TxtHP.Text & vbTab
+        strsend = strsend & Me.TxtZipCode.Text & vbTab
+        strsend = strsend & Me.TxtAddr1.Text & vbTab
+        strsend = strsend & Me.TxtAddr2.Text & vbTab
+        strsend = strsend & Me.TxtUpte.Text & vbTab
+        strsend = strsend & Me.TxtUpjong.Text & vbTab
+        strsend = strsend & Me.TxtEmail.Text & vbTab
+        strsend = strsend & Me.TxtMemo.Text & vbTab
+        strsend = strsend & g_nOcode & vbCr
+
+        srtcnt = GetSQLResult(strsend)
+
+        ' Only a reply of exactly "e" after trimming counts as failure. Any other reply, including
+        ' an empty one, is treated as saved.
+        If Trim(srtcnt) <> "e" Then
+            MesaageSave()
+        Else
+            MessageBox.Show("신규 거래처 등록 오류")
+        End If
+
+        ' Runs after both success and failure, but not after a validation exit.
+        PnlNewComp.Visible = False
+
+    End Sub
+
+
+    Private Sub MesaageSave()
+
+        Try
+
+            PnlSave.Location = New Drawing.Point(50, 114)
+            PnlSave.Visible = True
+            Timer1.Interval = g_nTimerTime
+            Timer1.Enabled = True
+
+        Catch myException As Exception
+            MsgBox(myException.Message)
+        End Try
+
+    End Sub
+
+    Private Sub BtnNewClose2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNewClose2.Click
+        BtnNewClose_Click(sender, e)
+    End Sub
+
+    Private Sub BtnSave2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave2.Click
+        BtnSave_Click(sender, e)
+    End Sub
+
+End Class

@@ -1,0 +1,300 @@
+Option Strict Off
+Option Explicit On
+Imports Bluebird.BIP.Printer
+Partial Public Class FrmInput
+	Inherits System.Windows.Forms.Form
+	
+	'전표에서 사용되는 변수
+	
+	''' <summary>
+	''' Prints the payment receipt for the customer in txtCcode. Data comes from two server queries,
+	''' and the payment rows come from the first m_RowCount rows of DGReceive.
+	''' </summary>
+	Private Sub Blue_Print1300_Big_Rec()
+        Dim Blue_Printer As New Bluebird.BIP.Printer.Printer
+        Dim ReturnLine As String = ""
+        Dim Count As Long = 0
+        Dim NidSn_Sign() As Byte
+
+        Dim u_sumsale As Double = 0
+        Dim rdr_sort() As String
+        Dim 전미수뽑았냐, 입금액, 할인액, 입금미수 As Double
+        Dim i As Integer
+
+        Dim rcompname, rceoname, Msg, rsn, rcusAddr1, rcusAddr2, rcustel As String
+        Dim rAddr1, rAddr2, rTel As String
+        Dim rcuscompname, rcusceoname, rcusname As String
+        Dim sql As String
+        Dim strTmp As String
+
+        NidSn_Sign = New Byte(2) {}
+        입금액 = 0
+        입금미수 = 0
+        전미수뽑았냐 = 0
+        할인액 = 0
+
+
+        Try
+
+            sql = ""
+            ' Each request is the login ID, user code, "002" and "7" joined by tabs and ended with
+            ' vbCr, followed by the SQL text.
+            sql = g_sLogginID & vbTab & g_sUsercode & vbTab & "002" & vbTab & "7" & vbCr
+            sql = sql & " SELECT u.name, o.compname,  o.ceoname,  o.addr1,  o.addr2,  o.telno1, o.compsn "
+            sql = sql & " FROM local_user AS u "
+            sql = sql & " LEFT JOIN office AS o ON u.ocode = o.code "
+            ' Doubling quotes keeps a quote in the value from ending the SQL literal.
+            sql = sql & " WHERE u.code = '" & Replace(g_sUsercode, "'", "''") & "' "
+
+            Msg = GetSQLResult(sql)
+            ' The first character of a reply is a status flag, and "e" means the request failed.
+            ' The rest of the reply is tab-separated fields in SELECT order.
+            If Msg.Substring(0, 1) = "e" Then
+                MessageBox.Show("통신 상태가 좋지 못합니다.")
+                Exit Sub
+            End If
+            Msg = Msg.Substring(1)
+            rdr_sort = Msg.Split(vbTab)
+
+            ' The staff name comes from g_sUsernm, so u.name at index 0 is not used.
+            rcusname = g_sUsernm
+            rcuscompname = rdr_sort(1)
+            rcusceoname = rdr_sort(2)
+            rcusAddr1 = rdr_sort(3)
+            rcusAddr2 = rdr_sort(4)
+            rcustel = rdr_sort(5)
+            rsn = rdr_sort(6)
+
+            sql = ""
+            sql = g_sLogginID & vbTab & g_sUsercode & vbTab & "002" & vbTab & "7" & vbCr
+            sql = sql & " SELECT compname, ceoname, addr1, addr2, telno1, curn_baln_buy, curn_baln_sale "
+            sql = sql & " FROM customer "
+            sql = sql & " WHERE code= '" & Replace(Me.txtCcode.Text, "'", "''") & "'"
+
+            Msg = GetSQLResult(sql)
+            If Msg.Substring(0, 1) = "e" Then
+                MessageBox.Show("통신 상태가 좋지 못합니다.")
+                Exit Sub
+            End If
+
+
+            Msg = Msg.Substring(1)
+            rdr_sort = Msg.Split(vbTab)
+
+            ' Index 5 is curn_baln_buy and index 6 is curn_baln_sale. The balance used below is
+            ' sale minus buy.
+            rcompname = rdr_sort(0)
+            rceoname = rdr_sort(1)
+            rAddr1 = rdr_sort(2)
+            rAddr2 = rdr_sort(3)
+            rTel = rdr_sort(4)
+            전미수뽑았냐 = Val(rdr_sort(6)) - Val(rdr_sort(5))
+
+            ' The option is compared as the string "True". Count is added to every font argument,
+            ' so it shifts all lines by one font type.
+            If modMain.PrintFont_Opt = "True" Then   '인쇄 폰트 유무에 따라 폰트크기 조절
+                Count = 1
+            Else
+                Count = 0
+            End If
+
+
+            'Print Start
+            If Not Blue_Printer.Open(Printer.PrinterType.Thermal) Then
+                MessageBox.Show("Open Error")
+                Exit Sub
+            End If
+            Blue_Printer.SetDensity(4)
+            Blue_Printer.SetLineSpacing(24)
+
+            Blue_Printer.RegisterFontType(2)
+
+            Blue_Printer.PrintText(modMain.PrintTitle_Opt & vbCrLf, 58)
+            Blue_Printer.PrintText(" " & vbCrLf, Count)
+
+            Blue_Printer.PrintText("발행  일시: " & Format(Now, "yyyy-MM-dd hh:mm:ss") & vbCrLf, Count)
+            Blue_Printer.PrintText("================================" & vbCrLf, Count)
+            Blue_Printer.PrintText("   공  급  자   " & vbCrLf, 8 + Count)
+            Blue_Printer.PrintText("================================" & vbCrLf, Count)
+            Blue_Printer.PrintText("공  급  자: " & rcuscompname & vbCrLf, Count)
+            Blue_Printer.PrintText("사업자  NO: " & rsn & vbCrLf, Count)
+            Blue_Printer.PrintText("대  표  자: " & rcusceoname & vbCrLf, Count)
+            Blue_Printer.PrintText("담  당  자: " & rcusname & vbCrLf, Count)
+            Blue_Printer.PrintText("담당자  HP: " & (g_sUserhp) & vbCrLf, Count)
+            Blue_Printer.PrintText("주      소: " & rcusAddr1 & rcusAddr2 & vbCrLf, Count)
+            Blue_Printer.PrintText("전화  번호: " & rcustel & vbCrLf, Count)
+            Blue_Printer.PrintText("================================" & vbCrLf, Count)
+            Blue_Printer.PrintText("   공급받는자   " & vbCrLf, 8 + Count)
+            Blue_Printer.PrintText("================================" & vbCrLf, Count)
+            Blue_Printer.PrintText("공급받는자: " & rcompname & vbCrLf, Count)
+            Blue_Printer.PrintText("대  표  자: " & rceoname & vbCrLf, Count)
+            Blue_Printer.PrintText("주      소: " & rAddr1 & rAddr2 & vbCrLf, Count)
+            Blue_Printer.PrintText("전화  번호: " & rTel & vbCrLf, Count)
+            Blue_Printer.PrintText(" " & vbCrLf, Count)
+            Blue_Printer.PrintText("================================" & vbCrLf, Count)
+            Blue_Printer.PrintText("    입금내역    " & vbCrLf, 8 + Count)
+            Blue_Printer.PrintText("================================" & vbCrLf, Count)
+            Blue_Printer.PrintText("  입금일자     입금액   할인액  " & vbCrLf, Count)
+            Blue_Printer.PrintText("--------------------------------" & vbCrLf, Count)
+
+
+            ' Column 0 is the date, column 2 the amount and column 3 the discount. u_sumsale sums
+            ' the discounts, and 입금미수 sums amount plus discount.
+            For i = 0 To m_RowCount - 1
+                strTmp = Trim(Me.DGReceive.Item(i, 0).ToString()) ' 입금일자 
+                입금액 = Val(CurrenceNum(Trim(Me.DGReceive.Item(i, 2).ToString()))) ' 입금액
+                할인액 = Val(CurrenceNum(Trim(Me.DGReceive.Item(i, 3).ToString()))) '할인액
+                u_sumsale = u_sumsale + 할인액
+                입금미수 = 입금미수 + 입금액 + 할인액
+
+                Blue_Printer.PrintText(" " & strTmp & MFormat(입금액).PadLeft(11) & MFormat(CDbl(할인액)).PadLeft(8) & vbCrLf, Count)
+
+            Next
+
+            Blue_Printer.PrintText("--------------------------------" & vbCrLf, Count)
+            ' This total leaves out discounts. For payments of 10,000 and 5,000 with discounts of
+            ' 500 and 0, 입금미수 is 15,500, u_sumsale is 500, and 15,000 is printed.
+            Blue_Printer.PrintText("합계: " & Format((입금미수 - u_sumsale), "#,##0").PadLeft(10) & vbCrLf, 8)
+            Blue_Printer.PrintText(" " & vbCrLf, Count)
+
+            Blue_Printer.PrintText("--------------------------------" & vbCrLf, Count)
+
+            If modMain.PrtPointVeiw_Opt = "True" Then
+                Dim dPoint As Double
+
+                ' Points are looked up by g_sCusTomCode, not by txtCcode.
+                dPoint = Val(GetRecordSVR("customer", "curnpoint", "code = '" & Replace(g_sCusTomCode, "'", "''") & "'"))
+                Blue_Printer.PrintText("누적포인트: " & Format(dPoint, "#,##0").PadLeft(20) & vbCrLf, Count)
+            End If
+
+            ' The balance is treated as already reduced by these payments, so amounts plus
+            ' discounts are added back. A balance of 50,000 after 15,500 prints 65,500 here.
+            Blue_Printer.PrintText("전  미수액: " & Format(전미수뽑았냐 + (입금미수), "#,##0").PadLeft(20) & vbCrLf, Count)
+
+
+            Dim j As Double
+
+
+            j = 전미수뽑았냐 - 입금미수
+
+            Blue_Printer.PrintText("현  미수액: " & Format(전미수뽑았냐, "#,##0").PadLeft(20) & vbCrLf, Count)
+
+            If modMain.PrintMemo_Opt <> "" Then
+                Blue_Printer.PrintText("================================" & vbCrLf, Count)
+                Blue_Printer.PrintText(modMain.PrintMemo_Opt & vbCrLf, Count)
+            End If
+
+            Blue_Printer.PrintText("================================" & vbCrLf, Count)
+            Blue_Printer.PrintText(vbCrLf, Count)
+            Blue_Printer.PrintText("서명 : " & vbCrLf, 8)
+            Blue_Printer.PrintText(vbCrLf, Count)
+
+            Blue_Printer.PrintText("================================" & vbCrLf, Count)
+
+            ' The bounds are inclusive, so one more line than the option value is fed. An empty
+            ' option gives one line.
+            For i = 0 To Val(modMain.PrintBlank_Opt)
+                Blue_Printer.PrintText(vbCrLf)
+            Next i
+
+            Exit Sub
+
+        Catch ex As Exception
+
+        Finally
+            ' This runs on every exit from the Try, including the early returns and exceptions
+            ' swallowed by the Catch.
+            Blue_Printer.WaitUntilPrintEnd()
+            Blue_Printer.Close()
+
+        End Try
+
+    End Sub
+	
+	Private Sub DGTrade_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGTrade.CurrentCellChanged
+        Dim sorder, xCol, xRow As Integer
+        Dim pcode As String
+        Dim d_upno, packqnt As Double
+
+        sorder = i_cbWhere.SelectedIndex
+        ' Index 0 turns recalculation off.
+        If sorder = 0 Then 'if off -> exit sub
+            Exit Sub
+        End If
+
+        xRow = (Me.DGTrade.CurrentCell.RowNumber)
+        xCol = Me.DGTrade.CurrentCell.ColumnNumber
+
+        If xRow > -1 Then
+            pcode = (Me.DGTrade.Item(xRow, COL_E상품코드))
+            d_upno = Val(Me.DGTrade.Item(xRow, 4))
+
+            Select Case xCol
+
+                Case 3
+                    If g_bNumView = True Then
+                        g_sNum = Me.DGTrade.Item(xRow, xCol).ToString()
+
+                        FrmNum.ShowDialog()
+                    End If
+
+                    ' The piece count is only recalculated when the entered value differs from the
+                    ' cell.
+                    If DGTrade.Item(xRow, xCol) = g_sNum Then
+                    Else
+                        packqnt = Val(GetRecordSVR("product_m", "packqnt", "code = '" & Replace(pcode, "'", "''") & "' "))
+                        ' Pieces equal boxes times pack quantity plus loose pieces. For 2 boxes
+                        ' with packqnt 12 and 3 pieces, the result is 27. The new box count is
+                        ' used with the existing loose pieces.
+                        DGTrade.Item(xRow, 5) = (Val(g_sNum) * packqnt) + Val(DGTrade.Item(xRow, 4)) '낱개
+                    End If
+                    ' The cell is written after the comparison above, so that comparison sees the
+                    ' old value.
+                    DGTrade.Item(xRow, xCol) = Val(g_sNum)
+                    Me.DGCustomer.Focus()
+                    g_bNumView = True
+
+                Case 4
+                    If g_bNumView = True Then
+                        g_sNum = Me.DGTrade.Item(xRow, xCol).ToString()
+
+                        FrmNum.ShowDialog()
+                    End If
+
+                    If Me.DGTrade.Item(xRow, xCol) = g_sNum Then
+                    Else
+                        packqnt = Val(GetRecordSVR("product_m", "packqnt", "code = '" & Replace(pcode, "'", "''") & "' "))
+                        ' The existing box count is used with the new loose pieces.
+                        Me.DGTrade.Item(xRow, 5) = (Val(Me.DGTrade.Item(xRow, 3)) * packqnt) + Val(g_sNum) '낱개 얻어오기
+                    End If
+                    Me.DGTrade.Item(xRow, xCol) = Val(g_sNum)
+                    Me.DGCustomer.Focus()
+                    g_bNumView = True
+
+            End Select
+            ' This runs for any cell change on a valid row, not only the quantity columns.
+            IntTotal(Traderdt.Rows.Count)
+        End If
+	End Sub
+	
+    Private Sub BtnPoint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPoint.Click
+        g_dRecepMoney = Val(Me.txtInprice.Text)
+        g_dCurnpoint = Val(GetRecordSVR("customer", "curnpoint", "code = '" & Replace(g_sCusTomCode, "'", "''") & "'"))
+
+        FrmPoint.TxtPointPecent.Text = g_dPointPecent
+        FrmPoint.TxtOldPnt.Text = g_dCurnpoint
+        FrmPoint.TxtSavePnt.Text = g_dSavePoint
+        FrmPoint.TxtUsePnt.Text = "0"
+        ' The total is the current points plus the points to be saved.
+        FrmPoint.TxtTotalPnt.Text = g_dCurnpoint + g_dSavePoint
+        FrmPoint.ShowDialog()
+    End Sub
+	
+    Private Sub btnCclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCclose.Click
+        pnlCustomer.Visible = False
+
+    End Sub
+
+#Region "Control Variables"
+#End Region
+End Class

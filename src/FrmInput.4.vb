@@ -1,0 +1,449 @@
+Partial Public Class FrmInput
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Builds the large-format slip preview in txtPreview from the office query, the customer query
+    ''' and the DGTrade rows. Sale rows (quantity 0 or more) and return rows (quantity below 0) are
+    ''' listed in separate blocks. Any exception is swallowed, so the preview can stop partway
+    ''' through.
+    ''' </summary>
+    Private Sub Print_Preview1300_Big()
+
+        Dim pr As New Bluebird.BIP.Printer.Printer()
+        Dim sLog As String = ""
+
+        Dim i As Integer
+
+        Dim sPText As String
+        Dim sPTitle As String
+        Dim sComNo1 As String
+        Dim sComNo2 As String
+        Dim sAddr3 As String
+
+        Dim sCusName As String
+        Dim sCEO As String
+        Dim sCAddr1 As String
+        Dim sCAddr2 As String
+        Dim sCTelno As String
+        Dim sallDcnt As Double
+
+        Dim tprice As Double
+        Dim tdownprice As Double
+        Dim ttotalprice As Double
+        Dim ttotalrecv As Double
+        Dim chulcnt As Integer
+
+        Dim gSalenum As Double
+        Dim gUprice As Double
+        Dim gDisc As Double
+
+        Dim tcname As String
+
+        Dim tbarcode As String
+
+        Dim tspec As String
+        Dim sWork As String = ""
+
+        Dim sAddr As String
+
+        Dim prnBCD(2) As Byte
+
+
+        Try
+
+            Dim tempResult As String
+
+            '-------------------------------------------------------------
+            sWork = ""
+            ' The request header holds tab-separated fields ended by vbCr, and the SQL text
+            ' follows it.
+            sWork = sWork + g_sLogginID + vbTab + g_sUsercode + vbTab + "002" + vbTab + "7" & vbCr
+            sWork = sWork + " SELECT u.name, o.compname,  o.ceoname,  o.addr1,  o.addr2,  o.telno1, o.compsn "
+            sWork = sWork + " FROM local_user AS u "
+            sWork = sWork + " LEFT JOIN office AS o ON u.ocode = o.code "
+            ' Doubling single quotes keeps the user code inside the SQL string literal.
+            sWork = sWork + " WHERE u.code = '" + Replace(g_sUsercode, "'", "''") + "' "
+
+            tempResult = GetSQLResult(sWork)
+
+            ' A reply starting with "e" counts as failure. Otherwise its first character is
+            ' dropped before splitting on tabs. An empty reply makes Substring throw, and the
+            ' Catch ends the preview without a message.
+            If Not tempResult.Substring(0, 1) = "e" Then
+                tempResult = tempResult.Substring(1)
+                Dim spData() As String = tempResult.Split(vbTab)
+
+                ' The contact name comes from g_sUsernm, so u.name (spData(0)) is not printed
+                ' here.
+                sPTitle = g_sUsernm
+                ' The indexes follow the SELECT column order: sComNo1 holds ceoname, sAddr3 holds
+                ' addr1, and sComNo2 holds compsn.
+                sPText = spData(1)
+                sComNo1 = spData(2)
+                sAddr3 = spData(3)
+                sAddr = spData(4)
+                sCTelno = spData(5)
+                sComNo2 = spData(6)
+            Else
+                MessageBox.Show("통신 상태가 좋지 못합니다.")
+                Exit Sub
+            End If
+            '-------------------------------------------------------------
+
+            txtPreview.Text = ""
+
+            AddLog("              " + PrintTitle_Opt)
+
+            AddLog(" ")
+
+            ' hh is the 12-hour clock, and this pattern has no AM/PM marker.
+            AddLog("발행  일시: " + Format(Now, "yyyy-MM-dd hh:mm:ss"))
+
+            AddLog("=======================")
+            AddLog("                   공  급  자")
+            AddLog("=======================")
+            AddLog("공  급  자: " + sPText)
+            AddLog("사업자  NO: " + sComNo2)
+            AddLog("대  표  자: " + sComNo1)
+            AddLog("담  당  자: " + sPTitle)
+            AddLog("담당자  HP: " + g_sUserhp)
+            AddLog("주      소: " + sAddr3 + sAddr)
+            ' The office phone must be printed before the customer query, because that query
+            ' reuses sCTelno.
+            AddLog("전화  번호: " + sCTelno)
+
+            AddLog("=======================")
+            AddLog("                  공급받는자")
+            AddLog("=======================")
+
+            '-------------------------------------------------------------
+            sWork = ""
+            sWork = sWork + g_sLogginID + vbTab + g_sUsercode + vbTab + "002" + vbTab + "7" & vbCr
+            sWork = sWork + " SELECT compname, ceoname, addr1, addr2, telno1, curn_baln_buy, curn_baln_sale "
+            sWork = sWork + " FROM customer "
+            sWork = sWork + " WHERE code= '" + Replace(txtCcode.Text, "'", "''") + "'"
+
+            tempResult = GetSQLResult(sWork)
+
+            If Not tempResult.Substring(0, 1) = "e" Then
+                tempResult = tempResult.Substring(1)
+                Dim spData() As String = tempResult.Split(vbTab)
+                sCusName = spData(0)
+                sCEO = spData(1)
+                sCAddr1 = spData(2)
+                sCAddr2 = spData(3)
+                sCTelno = spData(4)
+                ' The previous balance is curn_baln_sale minus curn_baln_buy, e.g. 150,000 −
+                ' 20,000 = 130,000. Val turns a blank or non-numeric field into 0.
+                sallDcnt = Val(spData(6)) - Val(spData(5))
+            Else
+                MessageBox.Show("통신 상태가 좋지 못합니다.")
+                Exit Sub
+            End If
+            '-------------------------------------------------------------
+
+            AddLog("공급받는자: " + sCusName)
+            AddLog("대  표  자: " + sCEO)
+            AddLog("주      소: " + sCAddr1 + sCAddr2)
+            AddLog("전화  번호: " + sCTelno)
+
+            AddLog(" ")
+            AddLog("=======================")
+            AddLog("                    판      매")
+            AddLog("=======================")
+            AddLog("   상품명                수량     단가")
+            AddLog("   바코드                           할인")
+            AddLog("   규격                               금액")
+            AddLog("-----------------------------------------")
+
+            tprice = 0
+            tdownprice = 0
+            ttotalprice = 0
+            ttotalrecv = 0
+
+
+            chulcnt = 0
+            ' The row count of Traderdt drives reads from DGTrade, so both must hold the same
+            ' rows.
+            For i = 0 To Traderdt.Rows.Count - 1
+                If Val(DGTrade.Item(i, 5)) >= 0 Then
+                    ' A quantity of "0" is printed and charged as 1, e.g. 0 × 1,000 is billed as
+                    ' 1,000.
+                    gSalenum = IIf(Trim(Me.DGTrade.Item(i, 5).ToString) = "0", "1", Me.DGTrade.Item(i, 5).ToString)
+                    gUprice = Trim(Me.DGTrade.Item(i, 6).ToString)
+
+                    ' The constant is turned into the string "11" and converted back to column 11.
+                    gDisc = Trim(Me.DGTrade.Item(i, Me.COL_E할일액_수발주구분.ToString))
+
+
+                    ' The line amount goes through Format "#,##0" and back to Double, so totals
+                    ' add whole numbers. For example, 3 × 1,250.4 − 100 = 3,651.2 becomes 3651.
+                    tprice = Format(CDbl(gSalenum) * CDbl(gUprice) - CDbl(gDisc), "#,##0")
+                    ttotalprice = ttotalprice + tprice
+                    tcname = RPad(Me.DGTrade.Item(i, 1).ToString, COL_E상품코드)
+                    tspec = Me.DGTrade.Item(i, 2).ToString.PadRight(19)
+                    tbarcode = Me.DGTrade.Item(i, Me.COL_E바코드).ToString.PadRight(19)
+
+
+                    AddLog(tcname + " " + Format(CDbl(gSalenum), "").PadLeft(2) + "  " + Format(CDbl(gUprice), "#,##0").PadLeft(7))
+                    ' The discount is right-aligned in 13 characters. Substring keeps only the
+                    ' leftmost 13 when the text is longer.
+                    AddLog(tbarcode + " " + Format(CDbl(gDisc), "#,##0").PadLeft(Me.COL_E특별단가적용).Substring(0, Me.COL_E특별단가적용))
+                    ' The line amount uses a 12-character field cut the same way.
+                    AddLog(tspec + " " + Format(CDbl(tprice), "#,##0").PadLeft(Me.COL_E바코드).Substring(0, Me.COL_E바코드))
+                    chulcnt = chulcnt + 1
+                End If
+            Next
+
+            If chulcnt > 0 Then
+                AddLog("-----------------------------------------")
+                AddLog("판매합계(" + chulcnt.ToString.PadLeft(2) + _
+                "건):" + Format(CDbl(ttotalprice), "#,##0").PadLeft(17))
+
+                AddLog("=======================")
+            End If
+
+            '--------------------------------------------------------------------------------------------------
+
+            chulcnt = 0
+            For i = 0 To Traderdt.Rows.Count - 1
+                ' Return quantities are negative, so ttotalrecv is normally negative and lowers
+                ' the balance.
+                If Val(DGTrade.Item(i, 5)) < 0 Then
+                    gSalenum = IIf(Trim(Me.DGTrade.Item(i, 5).ToString) = "0", "1", Me.DGTrade.Item(i, 5).ToString)
+                    gUprice = Trim(Me.DGTrade.Item(i, 6).ToString)
+                    gDisc = Trim(Me.DGTrade.Item(i, Me.COL_E할일액_수발주구분.ToString))
+
+
+                    tprice = Format(CDbl(gSalenum) * CDbl(gUprice) - CDbl(gDisc), "#,##0")
+                    ttotalrecv = ttotalrecv + tprice
+                    tcname = RPad(Me.DGTrade.Item(i, 1).ToString, COL_E상품코드)
+                    tspec = Me.DGTrade.Item(i, 2).ToString.PadRight(19)
+                    tbarcode = Me.DGTrade.Item(i, Me.COL_E바코드).ToString.PadRight(19)
+
+
+                    AddLog(tcname + " " + Format(CDbl(gSalenum), "").PadLeft(2) + "  " + Format(CDbl(gUprice), "#,##0").PadLeft(7))
+                    AddLog(tbarcode + " " + Format(CDbl(gDisc), "#,##0").PadLeft(Me.COL_E특별단가적용).Substring(0, Me.COL_E특별단가적용))
+                    AddLog(tspec + " " + Format(CDbl(tprice), "#,##0").PadLeft(Me.COL_E바코드).Substring(0, Me.COL_E바코드))
+
+                    chulcnt = chulcnt + 1
+                End If
+            Next
+
+            If chulcnt > 0 Then
+                AddLog("-----------------------------------------")
+                AddLog("반품합계(" + chulcnt.ToString.PadLeft(2) + _
+                "건):" + Format(CDbl(ttotalrecv), "#,##0").PadLeft(17))
+                AddLog("=======================")
+
+            End If
+            AddLog("전  미수액: " + Format(CDbl(sallDcnt), "#,##0"))
+
+            Dim gggllin As Double
+            ' For example, 130,000 previous + 50,000 sales + (−8,000) returns = 172,000.
+            gggllin = sallDcnt + ttotalprice + ttotalrecv
+
+            AddLog("현  미수액: " + Format(CDbl(gggllin), "#,##0"))
+
+            If PrintMemo_Opt <> "" Then
+                AddLog("=======================")
+                AddLog(PrintMemo_Opt)
+            End If
+
+            AddLog("=======================")
+
+            AddLog(" ")
+            AddLog("서명 : ")
+            AddLog(" ")
+
+
+            AddLog("=======================")
+
+
+        Catch ex As Exception
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Compact slip: one line per grid row whatever its sign, with no discount column. The preview
+    ''' is cleared only after both queries succeed, so a failed query leaves the earlier text.
+    ''' </summary>
+    Private Sub Print_Preview1300()
+
+        Dim pr As New Bluebird.BIP.Printer.Printer()
+        Dim sLog As String = ""
+
+        Dim i As Integer
+
+        Dim sPText As String
+        Dim sPTitle As String
+        Dim sComNo1 As String
+        Dim sAddr3 As String
+        Dim sTelno As String
+
+        Dim sCusName As String
+        Dim sCEO As String
+        Dim sCAddr1 As String
+        Dim sCAddr2 As String
+        Dim sCTelno As String
+        Dim sallDcnt As Double
+
+        Dim tprice As Double
+        Dim ttotalprice As Double
+
+        Dim gSalenum As String
+        Dim gUprice As String
+
+        Dim tProd As String
+        Dim sWork As String = ""
+
+        Dim sAddr As String
+
+        Dim prnBCD(2) As Byte
+
+
+        Try
+
+            Dim tempResult As String
+
+            '-------------------------------------------------------------
+            sWork = ""
+            ' The last header field here is "6", while the customer query below uses "7".
+            sWork = sWork + g_sLogginID + vbTab + g_sUsercode + vbTab + "002" + vbTab + "6" & vbCr
+            sWork = sWork + " SELECT u.name, o.compname,  o.ceoname,  o.addr1,  o.addr2,  o.telno1 FROM local_user AS u "
+            sWork = sWork + " LEFT JOIN office AS o ON u.ocode = o.code WHERE u.code = '" + Replace(g_sUsercode, "'", "''") + "' "
+
+            tempResult = GetSQLResult(sWork)
+
+            If Not tempResult.Substring(0, 1) = "e" Then
+                tempResult = tempResult.Substring(1)
+                Dim spData() As String = tempResult.Split(vbTab)
+
+                sPTitle = spData(0)
+                sPText = spData(1)
+                sComNo1 = spData(2)
+                sAddr3 = spData(3)
+                sAddr = spData(4)
+                sTelno = spData(5)
+            Else
+                MessageBox.Show("통신 상태가 좋지 못합니다.")
+                Exit Sub
+            End If
+            '-------------------------------------------------------------
+
+
+            '-------------------------------------------------------------
+            sWork = ""
+            sWork = sWork + g_sLogginID + vbTab + g_sUsercode + vbTab + "002" + vbTab + "7" & vbCr
+            sWork = sWork + " SELECT compname, ceoname, addr1, addr2,  telno1, curn_baln_buy, curn_baln_sale FROM customer "
+            sWork = sWork + " WHERE code= '" + Replace(txtCcode.Text, "'", "''") + "'"
+
+            tempResult = GetSQLResult(sWork)
+
+            If Not tempResult.Substring(0, 1) = "e" Then
+                tempResult = tempResult.Substring(1)
+                Dim spData() As String = tempResult.Split(vbTab)
+                sCusName = spData(0)
+                sCEO = spData(1)
+                sCAddr1 = spData(2)
+                sCAddr2 = spData(3)
+                sCTelno = spData(4)
+                ' CDbl throws on a blank or non-numeric balance, and the Catch then ends the
+                ' preview silently.
+                sallDcnt = CDbl(spData(6)) - CDbl(spData(5))
+
+            Else
+                MessageBox.Show("통신 상태가 좋지 못합니다.")
+                Exit Sub
+            End If
+            '-------------------------------------------------------------
+
+            txtPreview.Text = ""
+
+            AddLog("                   " + PrintTitle_Opt)
+
+            AddLog(" ")
+
+            AddLog("발행  일시: " + Format(Now, "yyyy-MM-dd hh:mm:ss"))
+
+            AddLog("=======================")
+            AddLog("                   공  급  자")
+            AddLog("=======================")
+            AddLog("공  급  자: " + sPText)
+            AddLog("대  표  자: " + sComNo1)
+            AddLog("담  당  자: " + sPTitle)
+            AddLog("담당자  HP: " + g_sUserhp)
+            AddLog("주      소: " + sAddr3 + sAddr)
+            AddLog("전화  번호: " + sTelno)
+
+            AddLog("=======================")
+            AddLog("                  공급받는자")
+            AddLog("=======================")
+
+
+            AddLog("공급받는자: " + sCusName)
+            AddLog("대  표  자: " + sCEO)
+            AddLog("주      소: " + sCAddr1 + sCAddr2)
+            AddLog("전화  번호: " + sCTelno)
+
+            AddLog("=======================")
+            AddLog("                    판      매")
+            AddLog("=======================")
+
+            AddLog("   상품명/규격           수량     단가")
+            AddLog("-----------------------------------------")
+
+            tprice = 0
+            ttotalprice = 0
+
+            For i = 0 To Traderdt.Rows.Count - 1
+                ' Here only a blank quantity defaults to 1, and a "0" quantity yields a zero
+                ' amount.
+                gSalenum = IIf(Trim(Me.DGTrade.Item(i, 5).ToString) = "", "1", Me.DGTrade.Item(i, 5).ToString)
+                gUprice = Trim(Me.DGTrade.Item(i, 6).ToString)
+
+                tprice = Format(CDbl(gSalenum) * CDbl(gUprice), "#,##0")
+                ttotalprice = ttotalprice + tprice
+                tProd = RPad(Me.DGTrade.Item(i, 1).ToString + "/" + Me.DGTrade.Item(i, 2), COL_E상품코드)
+                ' This line sets the name/spec cell to 8 characters.
+                tProd = RPad(Me.DGTrade.Item(i, 1).ToString + "/" + Me.DGTrade.Item(i, 2).ToString, 8)
+
+                AddLog(tProd + " " + Format(gSalenum, "").PadLeft(1) + "   " + Format(CDbl(tprice), "#,##0").PadLeft(7))
+            Next
+
+            AddLog("=======================")
+            AddLog("합계: " + Format(CDbl(ttotalprice), "#,##0").PadLeft(COL_E상품코드))
+
+
+            If PrintMemo_Opt <> "" Then
+                AddLog("=======================")
+                AddLog(PrintMemo_Opt)
+            End If
+
+            AddLog("=======================")
+
+            AddLog(" ")
+            AddLog("서명 : ")
+            AddLog(" ")
+
+
+            AddLog("=======================")
+
+        Catch ex As Exception
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Moving the caret to the end and replacing the empty selection appends one line. Earlier text
+    ''' stays, so callers clear txtPreview first.
+    ''' </summary>
+    Private Sub AddLog(ByVal sLog As String)
+
+        Me.txtPreview.SelectionStart = Len(Me.txtPreview.Text)
+        Me.txtPreview.SelectedText = sLog & vbNewLine
+
+    End Sub
+
+End Class
