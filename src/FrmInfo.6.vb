@@ -90,6 +90,14 @@ Partial Public Class FrmInfo
 
     End Sub
 
+    Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
+        Save_Comp()
+    End Sub
+
+    Private Sub BtnNewClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNewClose.Click
+        PnlNewComp.Visible = False
+    End Sub
+
     Private Sub BtnNewClose2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNewClose2.Click
         BtnNewClose_Click(sender, e)
     End Sub

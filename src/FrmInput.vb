@@ -13,6 +13,8 @@ Partial Public Class FrmInput
     Private m_RowCount As Integer
     Private m_picker1 As DateTimePicker
     Private m_picker2 As DateTimePicker
+    Private m_eBSG As enmBuySellGubun
+    Private m_eOrder As enmSuBalGubun
     ''' <summary>
     ''' Column ordinals for one layout, 0 to 4. Each group of constants below starts again at 0, so
     ''' an ordinal is valid only against the layout it was written for.
