@@ -161,7 +161,7 @@ Partial Public Class FrmTradeInfo
         If answer = DialogResult.Yes Then           ' 삭제
             ' The code is joined into the condition without quotes, so only numeric codes reach
             ' Data_Del. Any other code falls through to the failure message.
-            If IsNumeric(code) AndAlso Data_Del(m_tTbl, " code = " & code) = True Then
+            If IsNumeric(code) AndAlso Data_Del(m_tTbl, " " & m_code & " = " & code) = True Then
                 Traderdt.Reset()
                 Traderdt = New DataTable("TradeSearch")
                 ' After a delete, the grid reloads with the same type, date and name as the last
@@ -192,11 +192,11 @@ Partial Public Class FrmTradeInfo
         'Grid 제목 설정
         If Not Traderdt.DataSet Is Nothing Then Traderdt.DataSet.Clear()
         Select Case cboWhere.SelectedIndex
-            ' Order-date and delivery-date searches both read order_m. Only the search criterion
-            ' passed to Load_TradeSearch differs.
+            ' Order-date and delivery-date searches both read ordbook_m, keyed by ordno. Only the
+            ' search criterion passed to Load_TradeSearch differs.
             Case 0, 1
                 Me.Text = "주문조회"
-                m_tTbl = "order_m"
+                m_tTbl = "ordbook_m"
                 m_code = "ordno"
             Case 2
                 Me.Text = "매입조회"
