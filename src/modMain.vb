@@ -12,7 +12,7 @@ Public Module modMain
 
 #Region " 화면 공용 변수 "
     ''' <summary>How long a notice (저장, 삭제, 조회) stays, in milliseconds.</summary>
-    Public g_nTimerTime As Integer = 1000
+    Public g_nTimerTime As Integer
     ''' <summary>The number the pad (FrmNum) edits, and whether a GotFocus may open the pad.</summary>
     Public g_sNum As String = ""
     Public g_bNumView As Boolean = True
@@ -29,39 +29,39 @@ Public Module modMain
 #End Region
 
 #Region " 옵션 "
-    Public PrintTitle_Opt As String = ""
-    Public PrintMemo_Opt As String = ""
-    Public PrintBlank_Opt As String = "0"
-    Public PrintPageNum_Opt As String = "1"
-    Public PrintFont_Opt As String = "False"
-    Public PrintPreviewUse_Opt As String = "False"
-    Public PrtTitleVeiw_Opt As String = "False"
-    Public PrtDateVeiw_Opt As String = "False"
-    Public PrtGongVeiw_Opt As String = "False"
-    Public PrtBatVeiw_Opt As String = "False"
-    Public PrtTotalCnt_Opt As String = "False"
-    Public PrtTotalVeiw_Opt As String = "False"
-    Public PrtToipVeiw_Opt As String = "False"
-    Public PrtOldMisuVeiw_Opt As String = "False"
-    Public PrtNowMisuVeiw_Opt As String = "False"
-    Public PrtPointVeiw_Opt As String = "False"
-    Public PrtSainVeiw_Opt As String = "False"
-    Public KeyBoardView_Opt As String = "False"
-    Public KeyNumView_Opt As String = "False"
-    Public SelectMyStore_Opt As Integer = 0
-    Public SelectDCKind_Opt As Integer = 0
-    Public SelectJuBuy_Opt As String = "False"
-    Public SelectBoxUse_Opt As String = "False"
-    Public SelectStartSave_Opt As String = "False"
-    Public SelectStockMsg_Opt As String = "False"
-    Public SelectSPPrice_Opt As String = "False"
-    Public SelectInJego_Opt As String = "False"
-    Public SpecialPriceUse_Opt As String = "0"
-    Public UseMultyPrice_Opt As String = "False"
-    Public PointUse_opt As String = "False"
-    Public BUYPRICEHIDE_Opt As String = "False"
+    Public PrintTitle_Opt As String
+    Public PrintMemo_Opt As String
+    Public PrintBlank_Opt As String
+    Public PrintPageNum_Opt As String
+    Public PrintFont_Opt As String
+    Public PrintPreviewUse_Opt As String
+    Public PrtTitleVeiw_Opt As String
+    Public PrtDateVeiw_Opt As String
+    Public PrtGongVeiw_Opt As String
+    Public PrtBatVeiw_Opt As String
+    Public PrtTotalCnt_Opt As String
+    Public PrtTotalVeiw_Opt As String
+    Public PrtToipVeiw_Opt As String
+    Public PrtOldMisuVeiw_Opt As String
+    Public PrtNowMisuVeiw_Opt As String
+    Public PrtPointVeiw_Opt As String
+    Public PrtSainVeiw_Opt As String
+    Public KeyBoardView_Opt As String
+    Public KeyNumView_Opt As String
+    Public SelectMyStore_Opt As Integer
+    Public SelectDCKind_Opt As Integer
+    Public SelectJuBuy_Opt As String
+    Public SelectBoxUse_Opt As String
+    Public SelectStartSave_Opt As String
+    Public SelectStockMsg_Opt As String
+    Public SelectSPPrice_Opt As String
+    Public SelectInJego_Opt As String
+    Public SpecialPriceUse_Opt As String
+    Public UseMultyPrice_Opt As String
+    Public PointUse_opt As String
+    Public BUYPRICEHIDE_Opt As String
     ''' <summary>The base of a multi-price: "0" buy price, "1" sale price, "2" base price.</summary>
-    Public DanBase As String = "1"
+    Public DanBase As String
 #End Region
 
     ''' <summary>The program's settings, read from its config file.</summary>
@@ -82,48 +82,49 @@ Public Module modMain
         Application.Run(New FrmMain)
     End Sub
 
+    ''' <summary>Reads the server, the user and every option from the settings, each with its default.</summary>
     Public Sub LoadSettings()
-        g_sServerIP = GetOptionValue("ServerIP", g_sServerIP)
-        g_nServerPort = Val(GetOptionValue("ServerPort", g_nServerPort))
-        g_sLogginID = GetOptionValue("LogginID", g_sLogginID)
-        g_sUsercode = GetOptionValue("Usercode", g_sUsercode)
-        g_nTimerTime = Val(GetOptionValue("TimerTime", g_nTimerTime))
-        g_dPointPecent = Val(GetOptionValue("PointPecent", g_dPointPecent))
-        g_iTypeWon = Val(GetOptionValue("TypeWon", g_iTypeWon))
-        g_iTypeWonRnd = Val(GetOptionValue("TypeWonRnd", g_iTypeWonRnd))
-        DanBase = GetOptionValue("DanBase", DanBase)
+        g_sServerIP = GetOptionValue("ServerIP", "127.0.0.1")
+        g_nServerPort = Val(GetOptionValue("ServerPort", 9100))
+        g_sLogginID = GetOptionValue("LogginID", "")
+        g_sUsercode = GetOptionValue("Usercode", "")
+        g_nTimerTime = Val(GetOptionValue("TimerTime", 1000))
+        g_dPointPecent = Val(GetOptionValue("PointPecent", 0))
+        g_iTypeWon = Val(GetOptionValue("TypeWon", 0))
+        g_iTypeWonRnd = Val(GetOptionValue("TypeWonRnd", 0))
+        DanBase = GetOptionValue("DanBase", "1")
 
-        PrintTitle_Opt = GetOptionValue("PrintTitle", PrintTitle_Opt)
-        PrintMemo_Opt = GetOptionValue("PrintMemo", PrintMemo_Opt)
-        PrintBlank_Opt = GetOptionValue("PrintBlank", PrintBlank_Opt)
-        PrintPageNum_Opt = GetOptionValue("PrintPageNum", PrintPageNum_Opt)
-        PrintFont_Opt = GetOptionValue("PrintFont", PrintFont_Opt)
-        PrintPreviewUse_Opt = GetOptionValue("PrintPreviewUse", PrintPreviewUse_Opt)
-        PrtTitleVeiw_Opt = GetOptionValue("PrtTitleVeiw", PrtTitleVeiw_Opt)
-        PrtDateVeiw_Opt = GetOptionValue("PrtDateVeiw", PrtDateVeiw_Opt)
-        PrtGongVeiw_Opt = GetOptionValue("PrtGongVeiw", PrtGongVeiw_Opt)
-        PrtBatVeiw_Opt = GetOptionValue("PrtBatVeiw", PrtBatVeiw_Opt)
-        PrtTotalCnt_Opt = GetOptionValue("PrtTotalCnt", PrtTotalCnt_Opt)
-        PrtTotalVeiw_Opt = GetOptionValue("PrtTotalVeiw", PrtTotalVeiw_Opt)
-        PrtToipVeiw_Opt = GetOptionValue("PrtToipVeiw", PrtToipVeiw_Opt)
-        PrtOldMisuVeiw_Opt = GetOptionValue("PrtOldMisuVeiw", PrtOldMisuVeiw_Opt)
-        PrtNowMisuVeiw_Opt = GetOptionValue("PrtNowMisuVeiw", PrtNowMisuVeiw_Opt)
-        PrtPointVeiw_Opt = GetOptionValue("PrtPointVeiw", PrtPointVeiw_Opt)
-        PrtSainVeiw_Opt = GetOptionValue("PrtSainVeiw", PrtSainVeiw_Opt)
-        KeyBoardView_Opt = GetOptionValue("KeyBoardView", KeyBoardView_Opt)
-        KeyNumView_Opt = GetOptionValue("KeyNumView", KeyNumView_Opt)
-        SelectMyStore_Opt = Val(GetOptionValue("SelectMyStore", SelectMyStore_Opt))
-        SelectDCKind_Opt = Val(GetOptionValue("SelectDCKind", SelectDCKind_Opt))
-        SelectJuBuy_Opt = GetOptionValue("SelectJuBuy", SelectJuBuy_Opt)
-        SelectBoxUse_Opt = GetOptionValue("SelectBoxUse", SelectBoxUse_Opt)
-        SelectStartSave_Opt = GetOptionValue("SelectStartSave", SelectStartSave_Opt)
-        SelectStockMsg_Opt = GetOptionValue("SelectStockMsg", SelectStockMsg_Opt)
-        SelectSPPrice_Opt = GetOptionValue("SelectSPPrice", SelectSPPrice_Opt)
-        SelectInJego_Opt = GetOptionValue("SelectInJego", SelectInJego_Opt)
-        SpecialPriceUse_Opt = GetOptionValue("SpecialPriceUse", SpecialPriceUse_Opt)
-        UseMultyPrice_Opt = GetOptionValue("UseMultyPrice", UseMultyPrice_Opt)
-        PointUse_opt = GetOptionValue("PointUse", PointUse_opt)
-        BUYPRICEHIDE_Opt = GetOptionValue("BUYPRICEHIDE", BUYPRICEHIDE_Opt)
+        PrintTitle_Opt = GetOptionValue("PrintTitle", "")
+        PrintMemo_Opt = GetOptionValue("PrintMemo", "")
+        PrintBlank_Opt = GetOptionValue("PrintBlank", "0")
+        PrintPageNum_Opt = GetOptionValue("PrintPageNum", "1")
+        PrintFont_Opt = GetOptionValue("PrintFont", "False")
+        PrintPreviewUse_Opt = GetOptionValue("PrintPreviewUse", "False")
+        PrtTitleVeiw_Opt = GetOptionValue("PrtTitleVeiw", "False")
+        PrtDateVeiw_Opt = GetOptionValue("PrtDateVeiw", "False")
+        PrtGongVeiw_Opt = GetOptionValue("PrtGongVeiw", "False")
+        PrtBatVeiw_Opt = GetOptionValue("PrtBatVeiw", "False")
+        PrtTotalCnt_Opt = GetOptionValue("PrtTotalCnt", "False")
+        PrtTotalVeiw_Opt = GetOptionValue("PrtTotalVeiw", "False")
+        PrtToipVeiw_Opt = GetOptionValue("PrtToipVeiw", "False")
+        PrtOldMisuVeiw_Opt = GetOptionValue("PrtOldMisuVeiw", "False")
+        PrtNowMisuVeiw_Opt = GetOptionValue("PrtNowMisuVeiw", "False")
+        PrtPointVeiw_Opt = GetOptionValue("PrtPointVeiw", "False")
+        PrtSainVeiw_Opt = GetOptionValue("PrtSainVeiw", "False")
+        KeyBoardView_Opt = GetOptionValue("KeyBoardView", "False")
+        KeyNumView_Opt = GetOptionValue("KeyNumView", "False")
+        SelectMyStore_Opt = Val(GetOptionValue("SelectMyStore", 0))
+        SelectDCKind_Opt = Val(GetOptionValue("SelectDCKind", 0))
+        SelectJuBuy_Opt = GetOptionValue("SelectJuBuy", "False")
+        SelectBoxUse_Opt = GetOptionValue("SelectBoxUse", "False")
+        SelectStartSave_Opt = GetOptionValue("SelectStartSave", "False")
+        SelectStockMsg_Opt = GetOptionValue("SelectStockMsg", "False")
+        SelectSPPrice_Opt = GetOptionValue("SelectSPPrice", "False")
+        SelectInJego_Opt = GetOptionValue("SelectInJego", "False")
+        SpecialPriceUse_Opt = GetOptionValue("SpecialPriceUse", "0")
+        UseMultyPrice_Opt = GetOptionValue("UseMultyPrice", "False")
+        PointUse_opt = GetOptionValue("PointUse", "False")
+        BUYPRICEHIDE_Opt = GetOptionValue("BUYPRICEHIDE", "False")
     End Sub
 
     ''' <summary>

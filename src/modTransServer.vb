@@ -6,8 +6,8 @@
 Public Module modTransServer
 
     ''' <summary>The server's address and port, from the settings.</summary>
-    Public g_sServerIP As String = "127.0.0.1"
-    Public g_nServerPort As Integer = 9100
+    Public g_sServerIP As String
+    Public g_nServerPort As Integer
 
     ''' <summary>The user's office, read from the user's local_user row at the start.</summary>
     Public g_nOcode As Integer
