@@ -112,4 +112,114 @@ Public Module modDBGrid
             "SELECT pname, pnorm, boxqnt, qnt, totqnt, price FROM ordbook_s WHERE ordno = '" & Replace(sOrdno, "'", "''") & "' ORDER BY seq ")
     End Sub
 
+    ''' <summary>
+    ''' The products whose name holds the text or whose barcode is the text, with their prices at
+    ''' the user's office, in the columns 코드, 상품명, 규격, 매입단가, 매출단가 (FrmMove and FrmInfo).
+    ''' </summary>
+    Public Function Load_Product(ByRef DG1 As System.Windows.Forms.DataGrid, ByRef sproduct As String) As Integer
+        Dim dt As New DataTable("Product")
+        Dim sYYMMDD As String
+        Dim SqlQuery As String
+        ' Returns the number of product rows bound, or 0 on error or no match.
+        Load_Product = 0
+        Try
+
+            SqlQuery = ""
+            SqlQuery &= g_sLogginID & vbTab & g_sUsercode & vbTab & "002" & vbTab & "5" & vbCr
+
+            SqlQuery = SqlQuery & " SELECT m.code, m.name, m.norm, d.buyprice, d.saleprice "
+            SqlQuery = SqlQuery + " FROM product_m as m LEFT JOIN product_d as d ON m.code = d.pcode "
+            SqlQuery += " WHERE d.ocode = " & g_nOcode
+
+            ' Single quotes are doubled before the text goes into the SQL. The input matches a
+            ' name substring or either barcode exactly.
+            If Trim(sproduct) <> "" Then
+                Dim sFind As String = Replace(sproduct, "'", "''")
+                SqlQuery += " AND (m.name like '%" & sFind & "%' "
+                SqlQuery += " OR m.bcode = '" & sFind & "' "
+                SqlQuery += " OR m.bcode2 = '" & sFind & "' "
+                SqlQuery += ")"
+            End If
+
+            SqlQuery += " LIMIT 100 "
+
+            sYYMMDD = GetSQLResult(SqlQuery)
+
+            If sYYMMDD.Substring(0, 1) = "e" Then
+                MessageBox.Show("전송데이타에 문제가 발생했습니다.")
+                Load_Product = 0
+                Exit Function
+            End If
+
+            ' A bare "s" is a successful reply with no rows. The grid is left as it was and 0 is
+            ' returned.
+            If sYYMMDD <> "s" Then
+
+                dt.Columns.Add(New DataColumn("코드", GetType(String)))
+                dt.Columns.Add(New DataColumn("상품명", GetType(String)))
+                dt.Columns.Add(New DataColumn("규격", GetType(String)))
+                dt.Columns.Add(New DataColumn("매입단가", GetType(String)))
+                dt.Columns.Add(New DataColumn("매출단가", GetType(String)))
+
+                sYYMMDD = sYYMMDD.Substring(1)
+                MakeDbGrid(DG1, dt, sYYMMDD)
+
+                CreateStyleProduct(DG1)
+                Load_Product = dt.Rows.Count
+            End If
+        Catch Exception As Exception
+            MessageBox.Show("상품검색 그리드 표시 오류")
+            Load_Product = 0
+        End Try
+    End Function
+    Public Sub CreateStyleProduct(ByRef DG1 As System.Windows.Forms.DataGrid)
+        'DG1 Grid Style정의
+        'DataGridTableStyle 정의
+        Dim tspData As New DataGridTableStyle
+        ' Must equal the DataTable name "Product" for these styles to apply.
+        tspData.MappingName = "Product"
+
+        '  Coloumn Style정의
+        Dim tbcoCode As New DataGridTextBoxColumn
+        tbcoCode.HeaderText = "코드"
+        tbcoCode.MappingName = "코드"
+        ' Width 0 hides the code, but it stays column 0, which the selection handlers read.
+        tbcoCode.Width = 0
+        tbcoCode.NullText = ""
+
+        '  Coloumn Style정의
+        Dim tbcoProductName As New DataGridTextBoxColumn
+        tbcoProductName.HeaderText = "상품명"
+        tbcoProductName.MappingName = "상품명"
+        tbcoProductName.Width = 150
+        tbcoProductName.NullText = ""
+
+        Dim tbcoNorm As New DataGridTextBoxColumn
+        tbcoNorm.HeaderText = "규격"
+        tbcoNorm.MappingName = "규격"
+        tbcoNorm.Width = 60
+        tbcoNorm.NullText = ""
+
+        Dim tbcoPrice1 As New DataGridTextBoxColumn
+        tbcoPrice1.HeaderText = "매입단가"
+        tbcoPrice1.MappingName = "매입단가"
+        tbcoPrice1.Width = 60
+        tbcoPrice1.NullText = ""
+
+        Dim tbcoPrice2 As New DataGridTextBoxColumn
+        tbcoPrice2.HeaderText = "매출단가"
+        tbcoPrice2.MappingName = "매출단가"
+        tbcoPrice2.Width = 60
+        tbcoPrice2.NullText = ""
+
+        tspData.GridColumnStyles.Add(tbcoCode)
+        tspData.GridColumnStyles.Add(tbcoProductName)
+        tspData.GridColumnStyles.Add(tbcoNorm)
+        tspData.GridColumnStyles.Add(tbcoPrice1)
+        tspData.GridColumnStyles.Add(tbcoPrice2)
+        DG1.TableStyles.Clear()
+        DG1.TableStyles.Add(tspData)
+    End Sub
+
+
 End Module
