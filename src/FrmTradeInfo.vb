@@ -120,7 +120,9 @@ Partial Public Class FrmTradeInfo
         strSQL = strSQL & "Where o.ordno ='" & Replace(ocode, "'", "''") & "' "
 
         strSQL = GetSQLResult(strSQL)
-        orders = strSQL.Split(Chr(9))
+        ' The reply's leading status character and the row's closing CR are dropped, so the
+        ' order number is the bare ordno that btnOdel deletes by.
+        orders = Mid(strSQL, 2).TrimEnd(vbCr).Split(Chr(9))
         Try
             txtOcode.Text = orders(0)
             txtOcname.Text = orders(1)
