@@ -568,7 +568,8 @@ Partial Public Class FrmInput
     End Sub
 
     Private Sub BtnDel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnDel.Click
-        If DGTrade.VisibleRowCount = 0 Then
+        ' The table's rows are counted: the desktop grid's VisibleRowCount also counts its new-entry row.
+        If Traderdt.Rows.Count = 0 Then
             MessageBox.Show("삭제 할 데이터가 없습니다.")
             Exit Sub
         End If
@@ -606,7 +607,8 @@ Partial Public Class FrmInput
         Dim strjulbun As String = ""
         Dim i As Integer, j As Integer
 
-        If DGTrade.VisibleRowCount = 0 Then
+        ' The table's rows are counted: the desktop grid's VisibleRowCount also counts its new-entry row.
+        If Traderdt.Rows.Count = 0 Then
             MessageBox.Show("전송 데이타가 없습니다.")
             Exit Sub
         End If

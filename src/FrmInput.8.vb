@@ -14,7 +14,8 @@ Partial Public Class FrmInput
             Dim i_iPreview As Int32
 
             ' An empty trade grid stops both preview and printing.
-            If DGTrade.VisibleRowCount = 0 Then
+            ' The table's rows are counted: the desktop grid's VisibleRowCount also counts its new-entry row.
+            If Traderdt.Rows.Count = 0 Then
                 MessageBox.Show("출력할 데이터가 없습니다.")
                 Exit Sub
             End If

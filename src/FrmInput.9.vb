@@ -446,7 +446,8 @@ Partial Public Class FrmInput
     Private Sub Print_Rec_Start()
         Dim nPrinter As Integer = 0
 
-        If DGReceive.VisibleRowCount = 0 Then
+        ' The table's rows are counted: the desktop grid's VisibleRowCount also counts its new-entry row.
+        If m_RowCount = 0 Then
             MsgBox("출력할 내역이 없습니다.")
             Exit Sub
         End If
