@@ -175,7 +175,6 @@ Partial Public Class FrmInfo
     Private Sub Load_Product_Detail(ByVal pcode As String)
         Dim sReturn() As String
         Dim strSQL As String
-        Dim dt As New DataTable("Storage")
         Dim sFind As String = Replace(pcode, "'", "''")
 
         ' Prices are those of the user's office.
@@ -207,23 +206,9 @@ Partial Public Class FrmInfo
         End Try
 
         ' Stock of this product in each store of the user's office.
-        strSQL = ""
-        strSQL = strSQL & g_sLogginID & vbTab & g_sUsercode & vbTab & "002" & vbTab & "2" & vbCr
-        strSQL = strSQL & " SELECT h.name, i.qnt "
-        strSQL = strSQL & " FROM invn_real AS i LEFT JOIN storehouse AS h ON i.scode = h.code "
-        strSQL = strSQL & " WHERE i.pcode = '" & sFind & "' AND i.ocode = " & g_nOcode
-        strSQL = strSQL & " ORDER BY i.scode "
-
-        strSQL = GetSQLResult(strSQL)
-        If strSQL.Substring(0, 1) = "e" Then
-            MessageBox.Show("전송데이타에 문제가 발생했습니다.")
-            Exit Sub
-        End If
-
-        dt.Columns.Add(New DataColumn("창고", GetType(String)))
-        dt.Columns.Add(New DataColumn("수량", GetType(String)))
-        MakeDbGrid(DGStorage, dt, strSQL.Substring(1))
-        modDBGrid.DG_Degign(DGStorage)
+        Load_Grid(DGStorage, New DataTable("Storage"), New String() {"창고", "수량"}, _
+            " SELECT h.name, i.qnt FROM invn_real AS i LEFT JOIN storehouse AS h ON i.scode = h.code " & _
+            " WHERE i.pcode = '" & sFind & "' AND i.ocode = " & g_nOcode & " ORDER BY i.scode ")
 
     End Sub
 

@@ -57,11 +57,11 @@ Public Module modDBGrid
     ''' Runs a "002" query, puts its rows into a new table with these columns and binds it to the
     ''' grid; returns the number of rows, 0 when the server fails.
     ''' </summary>
-    Private Function Load_Grid(ByRef DG1 As DataGrid, ByVal dt As DataTable, ByVal sColumn() As String, ByVal sSQL As String) As Integer
+    Public Function Load_Grid(ByRef DG1 As DataGrid, ByVal dt As DataTable, ByVal sColumn() As String, ByVal sSQL As String) As Integer
         For Each sName As String In sColumn
             dt.Columns.Add(New DataColumn(sName, GetType(String)))
         Next
-        Dim sResult As String = GetSQLResult(g_sLogginID & vbTab & g_sUsercode & vbTab & "002" & vbTab & sColumn.Length & vbCr & sSQL)
+        Dim sResult As String = SendSQL(sSQL, sColumn.Length)
         If sResult.Substring(0, 1) = "e" Then
             MessageBox.Show("전송데이타에 문제가 발생했습니다.")
             Return 0

@@ -132,9 +132,7 @@ Public Module modMain
     ''' server does not answer or has no such user.
     ''' </summary>
     Public Function LoadUser() As Boolean
-        Dim sSQL As String = g_sLogginID & vbTab & g_sUsercode & vbTab & "002" & vbTab & "3" & vbCr
-        sSQL = sSQL & "SELECT name, hp, ocode FROM local_user WHERE code = '" & Replace(g_sUsercode, "'", "''") & "'"
-        Dim sResult As String = GetSQLResult(sSQL)
+        Dim sResult As String = SendSQL("SELECT name, hp, ocode FROM local_user WHERE code = '" & Replace(g_sUsercode, "'", "''") & "'", 3)
         If sResult.Substring(0, 1) = "e" OrElse sResult = "s" Then Return False
         Dim sReturn() As String = sResult.Substring(1).Split(vbCr)(0).Split(vbTab)
         g_sUsernm = sReturn(0)

@@ -33,7 +33,8 @@ Public Module modTransServer
         End Try
     End Function
 
-    Private Function SendSQL(ByVal sSQL As String, ByVal nField As Integer) As String
+    ''' <summary>Sends one "002" request: SQL text, with the number of fields the caller reads.</summary>
+    Public Function SendSQL(ByVal sSQL As String, ByVal nField As Integer) As String
         Return GetSQLResult(g_sLogginID & vbTab & g_sUsercode & vbTab & "002" & vbTab & nField & vbCr & sSQL)
     End Function
 
