@@ -1,12 +1,15 @@
 ''' <summary>
 ''' The number pad. It shows and edits g_sNum; 확인 keeps the number, 취소 leaves g_sNum as it was.
 ''' As it closes it sets g_bNumView to False, so that the GotFocus raised when focus comes back
-''' takes g_sNum without opening the pad again.
+''' takes g_sNum without opening the pad again. Under Mono a tap that opens the pad gives the box
+''' its focus once more, and the mouse, only after ShowDialog has returned: until that tap has been
+''' handled ShowDialog does not open the pad again, and then no control keeps the mouse.
 ''' </summary>
 Public Class FrmNum
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents TxtNum As New TextBox
+    Private m_bClosing As Boolean
 
     Public Sub New()
         Me.Text = "숫자"
@@ -25,6 +28,27 @@ Public Class FrmNum
             If i >= 12 Then btn.Location = New Point(4 + (i - 12) * 45, 192) : btn.Size = New Size(42, 28)
             AddHandler btn.Click, AddressOf Key_Click
             Me.Controls.Add(btn)
+        Next
+    End Sub
+
+    Public Shadows Function ShowDialog() As DialogResult
+        If m_bClosing Then Return DialogResult.Cancel
+        ShowDialog = MyBase.ShowDialog()
+        m_bClosing = True
+        Application.OpenForms(0).BeginInvoke(New MethodInvoker(AddressOf TapDone))
+    End Function
+
+    Private Sub TapDone()
+        m_bClosing = False
+        For Each frm As Form In Application.OpenForms
+            ReleaseMouse(frm)
+        Next
+    End Sub
+
+    Private Shared Sub ReleaseMouse(ByVal ctl As Control)
+        ctl.Capture = False
+        For Each child As Control In ctl.Controls
+            ReleaseMouse(child)
         Next
     End Sub
 

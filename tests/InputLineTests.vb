@@ -322,6 +322,7 @@ Public Class InputLineTests
         Assert.Equal("65", frm.DGTrade(0, 5).ToString)
         Assert.Equal("80,200", frm.TxtTotal.Text)
 
+        Application.DoEvents()                               ' the next tap comes as a message of its own
         sEntry = "7"
         frm.DGTrade.CurrentCell = New DataGridCell(0, 4)
         Assert.Equal("7", frm.DGTrade(0, 4).ToString)

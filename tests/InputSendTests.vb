@@ -156,19 +156,20 @@ Public Class InputSendTests
                          End Sub
         Dim frm As FrmInput = Shown(New FrmInput)
         Dim fields() As TextBox = {frm.txtQty, frm.TxtPrice, frm.TxtDC, frm.TxtBoxQnt}
-        For i As Integer = 0 To fields.Length - 1
+        For i As Integer = 0 To fields.Length - 1            ' each tap opens the pad once, for that box
             sAnswer = CStr(i + 2)
-            Fire(fields(i), "GotFocus")
+            Tap(fields(i))
             Assert.Equal(sAnswer, fields(i).Text)
+            Assert.Equal(i + 1, nOpened)
             Assert.True(modMain.g_bNumView)
+            Assert.False(fields(i).Capture)                  ' the next tap goes where it is made
         Next
-        Assert.Equal(4, nOpened)
 
         sAnswer = ""                                         ' 취소 keeps the field's number
-        Fire(frm.txtQty, "GotFocus")
+        Tap(frm.txtQty)
         Assert.Equal("2", frm.txtQty.Text)
         modMain.KeyNumView_Opt = "False"                     ' no pad without the option
-        Fire(frm.TxtPrice, "GotFocus")
+        Tap(frm.TxtPrice)
         Assert.Equal(5, nOpened)
         Assert.Equal("3", frm.TxtPrice.Text)
     End Sub

@@ -69,6 +69,17 @@ Public MustInherit Class ServerTest
         Fire(ctl, "Click")
     End Sub
 
+    ''' <summary>
+    ''' A tap as Mono hands it to the control: the button's press through its window procedure, then
+    ''' the messages that follow. The release is not sent: while a dialog that the press opened is
+    ''' up, the dialog takes it.
+    ''' </summary>
+    Protected Shared Sub Tap(ByVal ctl As Control)
+        Dim m As Message = Message.Create(ctl.Handle, &H201, New IntPtr(1), New IntPtr(5 Or (5 << 16)))
+        ctl.GetType().GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, New Object() {m})
+        Application.DoEvents()
+    End Sub
+
     Protected Shared Sub PressEnter(ByVal ctl As Control)
         Fire(ctl, "KeyDown", New KeyEventArgs(Keys.Enter))
     End Sub
