@@ -45,7 +45,10 @@ Partial Public Class FrmInfo
                 PnlDGBCustomer.Visible = True
                 DGCustomer_CurrentCellChanged(sender, e)
             Case 1      ' 상품
-                Load_Product(DGProduct, txtSearch.Text)
+                ' Load_Product leaves the grid as it was when nothing is found: it then gets an
+                ' empty list, so no earlier product stays current, and under Mono the grid has a
+                ' list when the focus leaves it.
+                If Load_Product(DGProduct, txtSearch.Text) = 0 Then DGProduct.DataSource = New DataTable("Product")
                 PnlDGBCustomer.Visible = False
                 PnlDGBProduct.Location = PnlDGBCustomer.Location
                 PnlDGBProduct.Visible = True

@@ -699,7 +699,8 @@ Public Class FrmMove
         Dim iPrint As Integer = 0   '프린터 0 ,WPA 1 , VB300, 1300 2 , Pdu3 3
 
         '인쇄 전 자료 확인
-        If Me.DGStore.VisibleRowCount = 0 Then
+        ' The rows the last 조회 loaded are counted: the desktop grid's VisibleRowCount also counts its new-entry row.
+        If m_RowCount = 0 Then
             MessageBox.Show("출력할 데이터가 없습니다.")
             Exit Sub
         End If

@@ -44,6 +44,9 @@ Partial Public Class FrmTradeInfo
         ' Setting index 3 raises SelectedIndexChanged, so m_tTbl is "sale" before any search.
         ' Without it m_tTbl would be empty and the queries and deletes would have no table.
         cboWhere.SelectedIndex = 3
+        ' The results grid holds the focus when the form opens: it gets the empty table, since
+        ' under Mono a grid with no list throws as the focus leaves it.
+        DGTradeSearch.DataSource = Traderdt
         ' The designer client area is 1125 wide so the trade, order and customer panels can sit
         ' beside the main panel at x 247, 493 and 739. Shrinking the form hides them until code
         ' moves one to (0, 0).
@@ -295,9 +298,10 @@ Partial Public Class FrmTradeInfo
 
     End Sub
     Private Sub btnSearch_Detail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch_Detail.Click
-        If DGTradeSearch.VisibleRowCount < 1 Then
+        ' The table's rows are counted: the desktop grid's VisibleRowCount also counts its new-entry row.
+        If Traderdt.Rows.Count < 1 Then
             MsgBox("내역이 없습니다.")
-        ElseIf DGTradeSearch.VisibleRowCount > 0 Then
+        ElseIf Traderdt.Rows.Count > 0 Then
             Dim rowPos As Long
             ' Column 0 of the selected row holds the code or order number used by the detail
             ' queries.

@@ -45,6 +45,25 @@ Public Class InfoTests
     End Sub
 
     <Fact>
+    Public Sub ProductSearch_FindingNothing_ListsNothing()
+        Dim f As FrmInfo = Shown(New FrmInfo)
+        f.cboGu.SelectedIndex = 1
+        f.txtSearch.Text = "없는상품"
+        Click(f.btnSearch)
+        Tap(f.DGProduct)                                     ' into the empty list and out of it again
+        Tap(f.txtSearch)
+
+        f.txtSearch.Text = "콜라"
+        Click(f.btnSearch)
+        f.txtSearch.Text = "없는상품"
+        Click(f.btnSearch)
+        Assert.Empty(CType(f.DGProduct.DataSource, DataTable).Rows)
+        Click(f.BtnDetail)
+        Assert.Equal("내역이 없습니다.", Boxes.Last)
+        Assert.False(f.pnlProduct.Visible)
+    End Sub
+
+    <Fact>
     Public Sub NewCustomer_IsSaved_AndFoundByALaterSearch()
         Dim f As FrmInfo = Shown(New FrmInfo)
         Click(f.BtnNew)

@@ -108,6 +108,9 @@ Public Class MoveTests
              "('" & m_Today & "', 1, 1, 1, 2, 'P001', 5, 1200, 'U001'), ('" & m_Today & "', 1, 1, 1, 2, 'P003', 12, 1500, 'U001'), " & _
              "('" & m_Today & "', 1, 2, 1, 1, 'P001', 7, 1200, 'U001'), ('" & sYesterday & "', 1, 1, 1, 2, 'P001', 9, 1200, 'U001')")
         Dim frm As FrmMove = Shown(New FrmMove)
+        Click(frm.BtnPrint)                                  ' nothing listed yet: nothing is printed
+        Assert.Equal("출력할 데이터가 없습니다.", Boxes.Last)
+        Assert.Equal("", Printed())
         frm.CmbIpStore.SelectedIndex = 1
         Click(frm.BtnSelect)
         Assert.Equal("상품을 먼저 검색하세요.", Boxes.Last)
@@ -127,7 +130,7 @@ Public Class MoveTests
                                                   "처리일자: " & m_Today, "처 리 자: 김영업", " 콜라 500ml      5", " 감자칩         12", "품목수량 : 2 개"}
             Assert.Contains(sLine, sPrinted)
         Next
-        Assert.Equal(1, Boxes.Messages.Count)
+        Assert.Equal(2, Boxes.Messages.Count)
     End Sub
 
 End Class

@@ -40,6 +40,7 @@ Public Class TradeInfoTests
         SendTrade(2, m_Yesterday, "C002", "P002", 3, 2200)
         Dim frm As FrmTradeInfo = Shown(New FrmTradeInfo)
         Assert.Equal("매출조회", frm.Text)
+        Tap(frm.txtCName)                                    ' the focus leaves the results grid, which has it as the form opens
 
         Click(frm.btnSearch)
         Assert.Equal(New String() {"1" & vbTab & "한빛마트 본점" & vbTab & "상품" & vbTab & "10" & vbTab & "13200", _
@@ -117,9 +118,14 @@ Public Class TradeInfoTests
         SendTrade(2, m_Today, "C001", "P001", 10, 1200)
         SendOrder(m_Today, m_Tomorrow)
         Dim frm As FrmTradeInfo = Shown(New FrmTradeInfo)
+        Dim picker As DateTimePicker = frm.Panel1.Controls.OfType(Of DateTimePicker)().Single()
+        picker.Value = Today.AddDays(-1)                     ' a search that finds nothing
+        Click(frm.btnSearch)
         Click(frm.btnSearch_Detail)
         Assert.Equal("내역이 없습니다.", Boxes.Last)
+        Assert.False(frm.pnlTrade.Visible)
 
+        picker.Value = Today
         Click(frm.btnSearch)
         frm.DGTradeSearch.CurrentCell = New DataGridCell(1, 0)
         Click(frm.btnSearch_Detail)
