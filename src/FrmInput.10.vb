@@ -225,7 +225,8 @@ Partial Public Class FrmInput
         xRow = (Me.DGTrade.CurrentCell.RowNumber)
         xCol = Me.DGTrade.CurrentCell.ColumnNumber
 
-        If xRow > -1 Then
+        ' Rows past the table's are the desktop grid's blank new-entry row, which holds no line.
+        If xRow > -1 And xRow < Traderdt.Rows.Count Then
             pcode = (Me.DGTrade.Item(xRow, COL_E상품코드))
             d_upno = Val(Me.DGTrade.Item(xRow, 4))
 

@@ -576,7 +576,8 @@ Partial Public Class FrmInput
 
         If MessageBox.Show("선택된 전표 자료를 정말로 삭제 하시겠습니까?", "삭제", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.No Then Exit Sub
 
-        If DGTrade.VisibleRowCount > 0 Then
+        ' Only a line of the table is deleted, not the desktop grid's blank new-entry row.
+        If DGTrade.CurrentCell.RowNumber < Traderdt.Rows.Count Then
 
             dataset.Tables("Trader").Rows(DGTrade.CurrentCell.RowNumber).Delete()
             IntTotal(Traderdt.Rows.Count)

@@ -301,7 +301,7 @@ Partial Public Class FrmTradeInfo
         ' The table's rows are counted: the desktop grid's VisibleRowCount also counts its new-entry row.
         If Traderdt.Rows.Count < 1 Then
             MsgBox("내역이 없습니다.")
-        ElseIf Traderdt.Rows.Count > 0 Then
+        ElseIf DGTradeSearch.CurrentCell.RowNumber < Traderdt.Rows.Count Then     ' not the blank new-entry row
             Dim rowPos As Long
             ' Column 0 of the selected row holds the code or order number used by the detail
             ' queries.

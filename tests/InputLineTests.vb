@@ -329,6 +329,11 @@ Public Class InputLineTests
         Assert.Equal("67", frm.DGTrade(0, 5).ToString)
         Assert.Equal("82,600", frm.TxtTotal.Text)
         Assert.Equal("1", frm.DGTrade(1, 5).ToString)
+
+        Application.DoEvents()
+        frm.DGTrade.CurrentCell = New DataGridCell(2, 3)     ' the grid's blank new-entry row holds no line
+        Assert.Equal(2, Lines(frm).Rows.Count)
+        Assert.Equal("82,600", frm.TxtTotal.Text)
     End Sub
 
     <Fact>
@@ -349,13 +354,17 @@ Public Class InputLineTests
         Assert.Equal("P002", Lines(frm).Rows(0)(10))
         Assert.Equal("2,200", frm.TxtTotal.Text)
         Assert.True(frm.PnlDel.Visible)
+        frm.DGTrade.CurrentCell = New DataGridCell(1, 1)     ' the blank new-entry row: nothing is deleted
+        Click(frm.BtnDel)
+        Assert.Equal(1, Lines(frm).Rows.Count)
+        frm.DGTrade.CurrentCell = New DataGridCell(0, 1)
 
         Click(frm.BtnDel)
         Assert.Equal(0, Lines(frm).Rows.Count)
         Assert.Equal("0", frm.TxtTotal.Text)
         Click(frm.BtnDel)
         Assert.Equal("삭제 할 데이터가 없습니다.", Boxes.Last)
-        Assert.Equal(4, Boxes.Messages.Count)
+        Assert.Equal(5, Boxes.Messages.Count)
     End Sub
 
 End Class

@@ -127,6 +127,9 @@ Public Class TradeInfoTests
 
         picker.Value = Today
         Click(frm.btnSearch)
+        frm.DGTradeSearch.CurrentCell = New DataGridCell(2, 0)   ' the blank new-entry row has no details
+        Click(frm.btnSearch_Detail)
+        Assert.False(frm.pnlTrade.Visible)
         frm.DGTradeSearch.CurrentCell = New DataGridCell(1, 0)
         Click(frm.btnSearch_Detail)
         Assert.True(frm.pnlTrade.Visible)
