@@ -330,7 +330,6 @@ Public Class InputLineTests
         Assert.Equal("82,600", frm.TxtTotal.Text)
         Assert.Equal("1", frm.DGTrade(1, 5).ToString)
 
-        Application.DoEvents()
         frm.DGTrade.CurrentCell = New DataGridCell(2, 3)     ' the grid's blank new-entry row holds no line
         Assert.Equal(2, Lines(frm).Rows.Count)
         Assert.Equal("82,600", frm.TxtTotal.Text)
