@@ -42,28 +42,28 @@ Partial Public Class FrmInfo
         ' message. No selection sends -1.
         strsend = strsend & Val(Me.CmbGubun.SelectedIndex) & vbTab
         strsend = strsend & Val(Me.CmbTax.SelectedIndex) & vbTab
-        ' The server reads fields by position, so their order must not change.
-        strsend = strsend & Me.TxtCusCode.Text & vbTab
-        strsend = strsend & Me.TxtCompName.Text & vbTab
-        strsend = strsend & Me.TxtCeoName.Text & vbTab
-        strsend = strsend & Me.TxtOffNum.Text & vbTab
-        strsend = strsend & Me.TxtTele.Text & vbTab
-        strsend = strsend & Me.TxtFaxNum.Text & vbTab
-        strsend = strsend & Me.TxtHP.Text & vbTab
-        strsend = strsend & Me.TxtZipCode.Text & vbTab
-        strsend = strsend & Me.TxtAddr1.Text & vbTab
-        strsend = strsend & Me.TxtAddr2.Text & vbTab
-        strsend = strsend & Me.TxtUpte.Text & vbTab
-        strsend = strsend & Me.TxtUpjong.Text & vbTab
-        strsend = strsend & Me.TxtEmail.Text & vbTab
-        strsend = strsend & Me.TxtMemo.Text & vbTab
+        ' The server reads fields by position, so their order must not change, and typed text
+        ' goes through FieldText so that a TAB or line break in it cannot shift them.
+        strsend = strsend & FieldText(Me.TxtCusCode.Text) & vbTab
+        strsend = strsend & FieldText(Me.TxtCompName.Text) & vbTab
+        strsend = strsend & FieldText(Me.TxtCeoName.Text) & vbTab
+        strsend = strsend & FieldText(Me.TxtOffNum.Text) & vbTab
+        strsend = strsend & FieldText(Me.TxtTele.Text) & vbTab
+        strsend = strsend & FieldText(Me.TxtFaxNum.Text) & vbTab
+        strsend = strsend & FieldText(Me.TxtHP.Text) & vbTab
+        strsend = strsend & FieldText(Me.TxtZipCode.Text) & vbTab
+        strsend = strsend & FieldText(Me.TxtAddr1.Text) & vbTab
+        strsend = strsend & FieldText(Me.TxtAddr2.Text) & vbTab
+        strsend = strsend & FieldText(Me.TxtUpte.Text) & vbTab
+        strsend = strsend & FieldText(Me.TxtUpjong.Text) & vbTab
+        strsend = strsend & FieldText(Me.TxtEmail.Text) & vbTab
+        strsend = strsend & FieldText(Me.TxtMemo.Text) & vbTab
         strsend = strsend & g_nOcode & vbCr
 
         srtcnt = GetSQLResult(strsend)
 
-        ' Only a reply of exactly "e" after trimming counts as failure. Any other reply, including
-        ' an empty one, is treated as saved.
-        If Trim(srtcnt) <> "e" Then
+        ' A reply starting with "e" is a failure. Any other reply is treated as saved.
+        If srtcnt.Substring(0, 1) <> "e" Then
             MesaageSave()
         Else
             MessageBox.Show("신규 거래처 등록 오류")

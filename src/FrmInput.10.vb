@@ -112,7 +112,7 @@ Partial Public Class FrmInput
             Blue_Printer.PrintText(modMain.PrintTitle_Opt & vbCrLf, 58)
             Blue_Printer.PrintText(" " & vbCrLf, Count)
 
-            Blue_Printer.PrintText("발행  일시: " & Format(Now, "yyyy-MM-dd hh:mm:ss") & vbCrLf, Count)
+            Blue_Printer.PrintText("발행  일시: " & Format(Now, "yyyy-MM-dd HH:mm:ss") & vbCrLf, Count)
             Blue_Printer.PrintText("================================" & vbCrLf, Count)
             Blue_Printer.PrintText("   공  급  자   " & vbCrLf, 8 + Count)
             Blue_Printer.PrintText("================================" & vbCrLf, Count)
@@ -200,10 +200,10 @@ Partial Public Class FrmInput
             Exit Sub
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         Finally
             ' This runs on every exit from the Try, including the early returns and exceptions
-            ' swallowed by the Catch.
+            ' shown by the Catch.
             Blue_Printer.WaitUntilPrintEnd()
             Blue_Printer.Close()
 

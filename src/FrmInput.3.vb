@@ -340,8 +340,7 @@ NoMatch:
         Userhp = ""
         Dim arr(2) As Byte
 
-        ' The catch is empty, so any exception silently ends the slip at whatever was written so
-        ' far.
+        ' Any exception ends the slip at whatever was written so far, and the catch shows it.
         Try
             sSQL = ""
 
@@ -374,7 +373,7 @@ NoMatch:
             AddLog("              " & PrintTitle_Opt)
             AddLog(" ")
 
-            AddLog("발행  일시: " & Format(Now(), "yyyy-MM-dd hh:mm:ss"))
+            AddLog("발행  일시: " & Format(Now(), "yyyy-MM-dd HH:mm:ss"))
             AddLog("=======================")
             AddLog("                   공  급  자")
             AddLog("=======================")
@@ -436,9 +435,9 @@ NoMatch:
             For i = 0 To Traderdt.Rows.Count - 1
                 '---------------------------------------------------------------------------
                 '-- 입수량 
-                iOneUnitQnt = IIf(Trim(DGTrade.Item(i, 5).ToString) = "0", "1", DGTrade.Item(i, 5).ToString) '입수(박스선정에 따른수량)
+                iOneUnitQnt = DGTrade.Item(i, 5).ToString '입수(박스선정에 따른수량)
                 ' Rows are counted on Traderdt but cells are read from DGTrade, so the grid must
-                ' show every table row in the same order. A column 5 of "0" is taken as 1 above.
+                ' show every table row in the same order.
                 MenuPrice = Trim(DGTrade.Item(i, 6).ToString)  '단가
 
                 MenuDuim = Trim(DGTrade.Item(i, COL_E할일액_수발주구분).ToString)  '할인액
@@ -487,6 +486,7 @@ NoMatch:
 
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class

@@ -68,7 +68,7 @@ Partial Public Class FrmInput
 
             ' A reply starting with "e" counts as failure. Otherwise its first character is
             ' dropped before splitting on tabs. An empty reply makes Substring throw, and the
-            ' Catch ends the preview without a message.
+            ' Catch ends the preview with its message.
             If Not tempResult.Substring(0, 1) = "e" Then
                 tempResult = tempResult.Substring(1)
                 Dim spData() As String = tempResult.Split(vbTab)
@@ -96,8 +96,7 @@ Partial Public Class FrmInput
 
             AddLog(" ")
 
-            ' hh is the 12-hour clock, and this pattern has no AM/PM marker.
-            AddLog("발행  일시: " + Format(Now, "yyyy-MM-dd hh:mm:ss"))
+            AddLog("발행  일시: " + Format(Now, "yyyy-MM-dd HH:mm:ss"))
 
             AddLog("=======================")
             AddLog("                   공  급  자")
@@ -167,9 +166,7 @@ Partial Public Class FrmInput
             ' rows.
             For i = 0 To Traderdt.Rows.Count - 1
                 If Val(DGTrade.Item(i, 5)) >= 0 Then
-                    ' A quantity of "0" is printed and charged as 1, e.g. 0 × 1,000 is billed as
-                    ' 1,000.
-                    gSalenum = IIf(Trim(Me.DGTrade.Item(i, 5).ToString) = "0", "1", Me.DGTrade.Item(i, 5).ToString)
+                    gSalenum = Me.DGTrade.Item(i, 5).ToString
                     gUprice = Trim(Me.DGTrade.Item(i, 6).ToString)
 
                     ' The constant is turned into the string "11" and converted back to column 11.
@@ -261,6 +258,7 @@ Partial Public Class FrmInput
 
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -350,7 +348,7 @@ Partial Public Class FrmInput
                 sCAddr2 = spData(3)
                 sCTelno = spData(4)
                 ' CDbl throws on a blank or non-numeric balance, and the Catch then ends the
-                ' preview silently.
+                ' preview with its message.
                 sallDcnt = CDbl(spData(6)) - CDbl(spData(5))
 
             Else
@@ -365,7 +363,7 @@ Partial Public Class FrmInput
 
             AddLog(" ")
 
-            AddLog("발행  일시: " + Format(Now, "yyyy-MM-dd hh:mm:ss"))
+            AddLog("발행  일시: " + Format(Now, "yyyy-MM-dd HH:mm:ss"))
 
             AddLog("=======================")
             AddLog("                   공  급  자")
@@ -431,6 +429,7 @@ Partial Public Class FrmInput
             AddLog("=======================")
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub

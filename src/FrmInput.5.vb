@@ -140,7 +140,7 @@ Partial Public Class FrmInput
             m_Printer.PrintText(" " & vbCrLf, Fon_Size)
 
             If PrtDateVeiw_Opt = "True" Then
-                m_Printer.PrintText("발행  일시: " & Format(Now, "yyyy-MM-dd hh:mm:ss") & vbCrLf, Fon_Size)
+                m_Printer.PrintText("발행  일시: " & Format(Now, "yyyy-MM-dd HH:mm:ss") & vbCrLf, Fon_Size)
             End If
 
             If PrtGongVeiw_Opt = "True" Then
@@ -182,9 +182,7 @@ Partial Public Class FrmInput
             ' The loop runs over the rows of Traderdt but reads cells from DGTrade, so both must
             ' hold the same rows in the same order.
             For I = 0 To Traderdt.Rows.Count - 1
-                ' A zero quantity is priced and counted in Total05 as 1. The printed quantity
-                ' still shows column 5 as it is.
-                p1t1 = IIf(Trim(DGTrade.Item(I, 5).ToString) = "0", "1", DGTrade.Item(I, 5).ToString)  ' 수량
+                p1t1 = DGTrade.Item(I, 5).ToString  ' 수량
                 p1t3 = Trim(DGTrade.Item(I, 6).ToString)     ' 단가
                 Bil_Money = Trim(DGTrade.Item(I, COL_E할일액_수발주구분.ToString))     ' 할인액
                 ' Format rounds the amount to whole units before it is stored back. For example, 3
@@ -268,9 +266,10 @@ Partial Public Class FrmInput
                 m_Printer.PrintText(vbCrLf, 0)
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
             ' This runs on every exit from the Try, including the early Exit Sub paths and the
-            ' exceptions swallowed by the Catch.
+            ' exceptions shown by the Catch.
             m_Printer.WaitUntilPrintEnd()
             m_Printer.Close()
         End Try

@@ -161,8 +161,7 @@ Partial Public Class FrmInput
 
             blueBird.PrintText(" " & ControlChars.NewLine, Font)
             If PrtDateVeiw_Opt = "True" Then
-                ' "hh" is a 12-hour clock and no AM/PM is printed.
-                blueBird.PrintText("발행  일시: " & Format(Now, "yyyy-MM-dd hh:mm:ss") & ControlChars.NewLine, Font)
+                blueBird.PrintText("발행  일시: " & Format(Now, "yyyy-MM-dd HH:mm:ss") & ControlChars.NewLine, Font)
             End If
             If PrtGongVeiw_Opt = "True" Then
                 blueBird.PrintText("================================" & ControlChars.NewLine, Font)
@@ -210,8 +209,7 @@ Partial Public Class FrmInput
             For RowCnt = 0 To Traderdt.Rows.Count - 1 '폼에 있는 행의 카운트수만큼
                 If Val(DGTrade.Item(RowCnt, 5)) >= 0 Then
 
-                    ' A quantity of exactly "0" is priced as 1.
-                    dQty = IIf(Trim(DGTrade.Item(RowCnt, 5).ToString) = "0", "1", DGTrade.Item(RowCnt, 5).ToString)
+                    dQty = DGTrade.Item(RowCnt, 5).ToString
                     dPriE = Trim(DGTrade.Item(RowCnt, 6).ToString)
                     dPriD = Trim(DGTrade.Item(RowCnt, COL_E할일액_수발주구분.ToString))
 
@@ -322,6 +320,7 @@ Partial Public Class FrmInput
 
             Exit Sub
         Catch ex As Exception
+            MsgBox(ex.Message)
             Exit Sub
         Finally
             ' This runs on every exit from the Try. That includes the early returns before Open

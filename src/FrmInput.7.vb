@@ -143,7 +143,7 @@ Partial Public Class FrmInput
             myPrinter.PrintText(" " & vbCrLf, fonts)
 
             If PrtDateVeiw_Opt = "True" Then
-                myPrinter.PrintText("발행  일시: " & Format(Now(), "yyyy-MM-dd hh:mm:ss") & vbCrLf, fonts)
+                myPrinter.PrintText("발행  일시: " & Format(Now(), "yyyy-MM-dd HH:mm:ss") & vbCrLf, fonts)
             End If
 
             If PrtGongVeiw_Opt = "True" Then
@@ -254,7 +254,7 @@ Partial Public Class FrmInput
                 myPrinter.PrintText(vbCrLf, 0)
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         Finally
             ' This runs on every exit from the Try, including the Exit Sub after a failed query,
             ' so the printer is always waited on and closed.
@@ -277,9 +277,8 @@ Partial Public Class FrmInput
             Dim sBcode As String
             Dim scode As Integer
 
-            ' The check runs before the new line is added, so it blocks only once more than 50
-            ' lines are already listed.
-            If Traderdt.Rows.Count > 50 Then
+            ' The check runs before the new line is added, so it blocks a 51st line.
+            If Traderdt.Rows.Count >= 50 Then
                 MsgBox("한번에 처리 할 수 있는 내역은 50건 입니다. 현재 50건을 초과 하였습니다.")
                 Exit Sub
             End If
@@ -668,9 +667,8 @@ Partial Public Class FrmInput
 
         '서버 전송
         strmsg = GetSQLResult(strsql)
-        ' Only a reply that is exactly "e" after trimming counts as failure. cleartext(True) runs
-        ' only on success.
-        If Trim(strmsg) <> "e" Then
+        ' A reply starting with "e" is a failure. cleartext(True) runs only on success.
+        If strmsg.Substring(0, 1) <> "e" Then
             MessageBox.Show("전송 완료 되었습니다")
             cleartext(True)
         Else

@@ -293,6 +293,11 @@ Partial Public Class FrmInput
         g_dSavePoint = RoundArith(Val(txtInprice.Text) * (g_dPointPecent / 100), 0)
     End Sub
 
+    ' An amount typed after the box took the focus changes the points to save too.
+    Private Sub txtInprice_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtInprice.TextChanged
+        g_dSavePoint = RoundArith(Val(txtInprice.Text) * (g_dPointPecent / 100), 0)
+    End Sub
+
     Private Sub TxtIpDC_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtIpDC.GotFocus
         If KeyBoardView_Opt = "True" Then
             Me.InputPanel1.Enabled = True
@@ -346,7 +351,9 @@ Partial Public Class FrmInput
 
         sSpace = InStr(CmbCard2.SelectedItem, " ")
         sCardPart = Val(Strings.Left(CmbCard2.SelectedItem, sSpace))
-        sCardCode = Mid(CmbCard2.SelectedItem, sSpace).ToString()
+        ' The card name is read from the space on. With no card listed there is no item and no
+        ' space, and Mid takes no start below 1.
+        sCardCode = Mid(CmbCard2.SelectedItem & "", Math.Max(sSpace, 1)).ToString()
 
         If CmbCashType2.SelectedIndex = 0 Then
             sGubun = "1"
@@ -356,7 +363,7 @@ Partial Public Class FrmInput
 
         w_Inprice = Val(txtInprice.Text)
         w_DC = Val(TxtIpDC.Text)
-        w_Memo = TxtIpMemo.Text
+        w_Memo = FieldText(TxtIpMemo.Text)
 
         w_ccode = txtCcode.Text
         w_PayCode = "006"
@@ -376,7 +383,7 @@ Partial Public Class FrmInput
 
         sResult = GetSQLResult(sSql)
 
-        If Trim(sResult) <> "e" Then
+        If sResult.Substring(0, 1) <> "e" Then
             MessageBox.Show("정상 입금 되었습니다")
             IP_Clear_Txt()
             g_dSavePoint = 0

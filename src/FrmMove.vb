@@ -496,8 +496,8 @@ Public Class FrmMove
 
             pSktype = "009"
 
-            ' Must run before the record is built, because it also sets g_pQut. On an exception it
-            ' returns 0, so MvGubun becomes "2" and g_pQut keeps its previous value.
+            ' Must run before the record is built, because it also sets g_pQut. An exception in it
+            ' ends the save in the Catch below, so nothing is sent.
             If Move_Gubun(iCulOffice, iCulStore, iIpOffice, iIpStore, sPcode, sPdate, g_sUsercode) = 1 Then
                 MvGubun = "1"
             Else
@@ -522,9 +522,8 @@ Public Class FrmMove
 
             sResult = GetSQLResult(sQuery)
 
-            ' Only a reply that is exactly "e" after trimming counts as failure. The loaders test
-            ' only the first character.
-            If Trim(sResult) <> "e" Then
+            ' A reply starting with "e" is a failure.
+            If sResult.Substring(0, 1) <> "e" Then
                 MesaageSave()
                 ' Runs before ClearTxt while the product code is still set. Otherwise Refresh_Move
                 ' would stop at its "search first" check unless all products is ticked.
@@ -591,7 +590,7 @@ Public Class FrmMove
                 End If
             End If
         Catch Exception As Exception
-            MsgBox(Exception.Message)
+            Throw
         End Try
     End Function
 
@@ -788,6 +787,7 @@ Public Class FrmMove
             Return
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
             Printer.WaitUntilPrintEnd()
             Printer.Close()

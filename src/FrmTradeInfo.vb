@@ -326,8 +326,8 @@ Partial Public Class FrmTradeInfo
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         Dim rowPos As Long
         Dim sCode As String
-        ' Zero visible columns means no table is bound yet, so there is no current row to read.
-        If DGTradeSearch.VisibleColumnCount = 0 Then
+        ' A current row past the table's rows (none listed, or the blank new-entry row) holds no slip.
+        If DGTradeSearch.CurrentCell.RowNumber >= Traderdt.Rows.Count Then
             MsgBox("삭제 할 데이터가 없습니다")
         Else
 

@@ -29,6 +29,14 @@ Public Module ModString
         Return sResult.Append(" "c, nWidth - nUsed).ToString()
     End Function
 
+    ''' <summary>
+    ''' Typed text as one field of a request: a TAB, CR or LF in it would end the field or the
+    ''' record, so each becomes a space.
+    ''' </summary>
+    Public Function FieldText(ByVal sText As String) As String
+        Return Replace(Replace(Replace(sText, vbTab, " "), vbCr, " "), vbLf, " ")
+    End Function
+
     ''' <summary>A date's text, in the program's short date form, as the server's "yyyy-MM-dd".</summary>
     Public Function DataFormatChange(ByVal sDate As String) As String
         Return Format(CDate(sDate), "yyyy-MM-dd")

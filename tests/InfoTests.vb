@@ -73,10 +73,11 @@ Public Class InfoTests
         f.TxtCusCode.Text = "C100"
         f.TxtCompName.Text = "새벽상회"
         f.TxtCeoName.Text = "오새벽"
+        f.TxtMemo.Text = "뒷문" & vbTab & "2층" & vbCrLf & "창고"    ' pasted text: its TAB and line break become spaces
         Click(f.BtnSave)
         Assert.False(f.PnlNewComp.Visible)
-        Assert.Equal(New String() {"새벽상회" & vbTab & "1" & vbTab & "2" & vbTab & "오새벽"}, _
-            Rows("SELECT compname, part, taxtype, ceoname FROM customer WHERE code = 'C100'"))
+        Assert.Equal(New String() {"새벽상회" & vbTab & "1" & vbTab & "2" & vbTab & "오새벽" & vbTab & "뒷문 2층  창고" & vbTab & "1"}, _
+            Rows("SELECT compname, part, taxtype, ceoname, memo, ocode FROM customer WHERE code = 'C100'"))
 
         f.txtSearch.Text = "새벽"
         Click(f.btnSearch)
@@ -100,6 +101,10 @@ Public Class InfoTests
         Click(f.BtnSave)
         Assert.Equal("C001 는 이미 등록된 코드 입니다.", Boxes.Last)
         Assert.True(f.PnlNewComp.Visible)
+        f.TxtCusCode.Text = "C200"
+        f.TxtCompName.Text = " "                             ' the server refuses a blank name
+        Click(f.BtnSave)
+        Assert.Equal("신규 거래처 등록 오류", Boxes.Last)
         Assert.Equal(5, Rows("SELECT code FROM customer").Length)
     End Sub
 

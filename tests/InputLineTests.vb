@@ -259,19 +259,19 @@ Public Class InputLineTests
         Assert.Equal(0, Lines(frm).Rows.Count)
         Assert.Equal(4, Boxes.Messages.Count)
 
-        ' More than 50 lines already listed: the next is refused.
+        ' 50 lines already listed: the next is refused.
         frm.txtCName.Text = "우리"
         PressEnter(frm.txtCName)
-        For i As Integer = 1 To 52
+        For i As Integer = 1 To 51
             frm.txtPCode.Text = "P001"
             frm.TxtPrice.Text = "1200"
             frm.txtQty.Text = "1"
             Click(frm.BtnSave)
         Next
-        Assert.Equal(51, Lines(frm).Rows.Count)
+        Assert.Equal(50, Lines(frm).Rows.Count)
         Assert.Equal(5, Boxes.Messages.Count)
         Assert.StartsWith("한번에 처리 할 수 있는 내역은 50건", Boxes.Last)
-        Assert.Equal("61,200", frm.TxtTotal.Text)
+        Assert.Equal("60,000", frm.TxtTotal.Text)
     End Sub
 
     <Fact>

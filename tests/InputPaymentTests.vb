@@ -51,6 +51,20 @@ Public Class InputPaymentTests
         Assert.Equal("10,000 500 카드", frm.DGReceive.Item(0, 2) & " " & frm.DGReceive.Item(0, 3) & " " & frm.DGReceive.Item(0, 4))
         Assert.Equal("10,500", frm.txtTotalm.Text)
         Assert.Equal("", frm.txtInprice.Text & frm.TxtIpDC.Text & frm.TxtIpMemo.Text)
+
+        Rows("DELETE FROM crcard")                            ' no card listed: cash is still taken
+        Click(frm.btnPrice)
+        frm.txtInprice.Text = "2000"
+        frm.TxtIpMemo.Text = "4월" & vbTab & "분"
+        Click(frm.BtnipSave)
+        Assert.Equal("정상 입금 되었습니다", Boxes.Last)
+        Assert.Equal("2000 4월 분 1 0 ", Query("SELECT amount, memo, type, cardpart, cardcode FROM receive WHERE code = 2"))
+
+        Rows("DELETE FROM customer WHERE code = 'C001'")      ' the server refuses: the entry stays
+        frm.txtInprice.Text = "3000"
+        Click(frm.BtnipSave)
+        Assert.Equal("입금에 실패하였습니다.", Boxes.Last)
+        Assert.Equal("3000", frm.txtInprice.Text)
     End Sub
 
     <Fact>
@@ -84,6 +98,12 @@ Public Class InputPaymentTests
         Click(frm.BtnipSave)
         Assert.Equal("1000 300", Query("SELECT savepoint, usepoint FROM receive"))
         Assert.Equal("1700 140000", Query("SELECT curnpoint, curn_baln_sale FROM customer WHERE code = 'C001'"))
+
+        modMain.KeyNumView_Opt = "False"                      ' typed after the box took the focus
+        Fire(frm.txtInprice, "GotFocus")
+        frm.txtInprice.Text = "5000"
+        Click(frm.BtnipSave)
+        Assert.Equal("500 0", Query("SELECT savepoint, usepoint FROM receive WHERE code = 2"))
     End Sub
 
     <Fact>
@@ -104,6 +124,11 @@ Public Class InputPaymentTests
         Assert.Contains("합계:     10,000", sPaper)
         Assert.Contains("전  미수액:              150,000", sPaper)
         Assert.Contains("현  미수액:              139,500", sPaper)
+
+        Rows("DELETE FROM customer WHERE code = 'C001'")      ' gone from the server: the user is told why
+        Click(frm.BtnReceipt)
+        Assert.Equal("Index was outside the bounds of the array.", Boxes.Last)
+        Assert.Equal(sPaper, Printed())
     End Sub
 
 End Class

@@ -144,6 +144,59 @@ Public Class InputSendTests
     End Sub
 
     <Fact>
+    Public Sub PreviewAndPrint_ALineEditedToNoPieces_AddsNothing()
+        modMain.PrintPreviewUse_Opt = "True"
+        Dim frm As FrmInput = ZeroLineSlip()
+        Dim sPreview() As String = {"판매합계( 2건):           30,000", "총합  계액: 30,000"}
+        For i As Integer = 1 To 2
+            modMain.g_Settings("Printer") = CStr(i)
+            Click(frm.BtnPnt)
+            Assert.Equal(1, Count(frm.txtPreview.Text, sPreview(i - 1)))
+        Next
+        modMain.PrintPreviewUse_Opt = "False"
+        Dim sPrint() As String = {"판매합계( 2건):           30,000", "소계(품목수량: 2건):      30,000"}
+        For i As Integer = 1 To 2
+            modMain.g_Settings("Printer") = CStr(i)
+            Click(ZeroLineSlip().BtnPnt)
+            Assert.Equal(1, Count(Printed(), sPrint(i - 1)))
+            IO.File.Delete(Bluebird.BIP.Printer.Printer.OutputFile)
+        Next
+    End Sub
+
+    ''' <summary>콜라 25 at 1,200, and 사이다 whose one piece was set to 0 on the grid.</summary>
+    Private Function ZeroLineSlip() As FrmInput
+        Dim frm As FrmInput = NewSlip(2, "한빛마트 본점")
+        AddLine(frm, "콜라", "1", "5")
+        AddLine(frm, "사이다", "", "1")
+        Boxes.OnDialog = Sub(f)
+                             CType(f, FrmNum).TxtNum.Text = "0"
+                             Click(f.Controls.OfType(Of Button).First(Function(b) b.Text = "확인"))
+                         End Sub
+        frm.DGTrade.CurrentCell = New DataGridCell(1, 4)
+        Assert.Equal("0", frm.DGTrade(1, 5).ToString)
+        Assert.Equal("30,000", frm.TxtTotal.Text)
+        Return frm
+    End Function
+
+    <Fact>
+    Public Sub PreviewAndPrint_CustomerGoneFromTheServer_SayWhy()
+        Dim frm As FrmInput = NewSlip(2, "한빛마트 본점")
+        AddLine(frm, "콜라", "1", "5")
+        Rows("DELETE FROM customer WHERE code = 'C001'")
+        Const sWhy As String = "Index was outside the bounds of the array."
+        modMain.PrintPreviewUse_Opt = "True"
+        For i As Integer = 0 To 2
+            modMain.g_Settings("Printer") = CStr(i)
+            Click(frm.BtnPnt)
+            Assert.Equal(New String() {sWhy}, Boxes.Messages.ToArray())
+            Boxes.Messages.Clear()
+        Next
+        modMain.PrintPreviewUse_Opt = "False"
+        Click(frm.BtnPnt)                                    ' printing with layout 2
+        Assert.Equal(New String() {sWhy, "전송에 실패하였습니다."}, Boxes.Messages.ToArray())
+    End Sub
+
+    <Fact>
     Public Sub NumberPad_FillsQuantityPriceDiscountAndBoxes()
         modMain.KeyNumView_Opt = "True"
         Dim sAnswer As String = ""

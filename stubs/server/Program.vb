@@ -7,8 +7,7 @@
 ' One request per connection, in UTF-8: the client writes it and shuts down its sending side; the
 ' server reads to the end, answers and closes. A request is a header line
 ' "loginID TAB usercode TAB action TAB n" ended by CR, then the body. The answer starts with "s"
-' (success) or is "e" (failure; the reason goes to stderr, because the screens count only a bare
-' "e" as a failure).
+' (success) or "e" (failure, followed by the reason, which also goes to stderr).
 '   002  the body is SQL, run as sent; a query answers "s" and its rows (fields joined by TAB,
 '        each row ended by CR, NULL as empty text), any other statement "s".
 '   003  sales (n = 2) or purchases (n = 1), one slip line per body line.
@@ -112,7 +111,7 @@ Module Program
 
     Private Function Fail(reason As String) As String
         Console.Error.WriteLine(reason)
-        Return "e"
+        Return "e" & reason
     End Function
 
     ' 002: the client's own SQL text, run as it came.
