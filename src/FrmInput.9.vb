@@ -288,12 +288,9 @@ Partial Public Class FrmInput
             DGTrade.Focus()
             g_bNumView = True
         End If
-
-
-        g_dSavePoint = RoundArith(Val(txtInprice.Text) * (g_dPointPecent / 100), 0)
     End Sub
 
-    ' An amount typed after the box took the focus changes the points to save too.
+    ' The points to save follow the amount, whether the pad or the keyboard changed it.
     Private Sub txtInprice_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtInprice.TextChanged
         g_dSavePoint = RoundArith(Val(txtInprice.Text) * (g_dPointPecent / 100), 0)
     End Sub
