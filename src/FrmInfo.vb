@@ -1,4 +1,3 @@
-Imports System.Data.SqlServerCe
 Partial Public Class FrmInfo
     Inherits System.Windows.Forms.Form
 

@@ -1,4 +1,3 @@
-Imports System.Data.SqlServerCe
 Partial Public Class FrmInput
     Inherits System.Windows.Forms.Form
 

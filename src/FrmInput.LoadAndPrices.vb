@@ -1,4 +1,3 @@
-Imports System.Data.SqlServerCe 'ce에서만
 Imports synovo.modMain
 Imports synovo.modTransServer
 

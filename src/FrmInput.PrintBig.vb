@@ -1,6 +1,5 @@
 Option Explicit On
 
-Imports System.Data.SqlServerCe
 Partial Public Class FrmInput
     Inherits System.Windows.Forms.Form
 

@@ -1,7 +1,4 @@
-Imports System.Data.SqlServerCe
-Imports Bluebird.PictureLib0.beepiLib
 Imports Bluebird.BIP.Printer
-Imports PicturePad
 Imports Microsoft.WindowsCE.Forms
 
 Partial Public Class FrmInput

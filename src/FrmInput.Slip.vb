@@ -1,5 +1,4 @@
 Imports System.io
-Imports System.Data.SqlServerCe
 Imports Microsoft.VisualBasic
 Imports Microsoft.WindowsCE.Forms
 

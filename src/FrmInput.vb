@@ -1,9 +1,6 @@
 Imports System.Data
-Imports System.Data.SqlServerCe
 Imports System.Data.Common
 Imports System.Runtime.InteropServices
-Imports synovo.bbpdaapi.controls
-Imports synovo.bbpdaapi
 
 Partial Public Class FrmInput
     Inherits System.Windows.Forms.Form

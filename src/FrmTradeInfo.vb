@@ -1,7 +1,6 @@
 Imports System
 Imports System.Data
 
-Imports System.Data.SqlServerCe
 
 Imports System.Drawing
 Imports System.Drawing.Drawing2D
@@ -11,7 +10,6 @@ Imports Microsoft.WindowsCE
 Imports Microsoft.WindowsCE.Forms
 Imports System.Windows.Forms
 
-Imports bbpdaapi
 
 Partial Public Class FrmTradeInfo
 
