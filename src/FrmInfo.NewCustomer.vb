@@ -64,7 +64,7 @@ Partial Public Class FrmInfo
 
         ' A reply starting with "e" is a failure. Any other reply is treated as saved.
         If srtcnt.Substring(0, 1) <> "e" Then
-            MesaageSave()
+            MessageSave()
         Else
             MessageBox.Show("신규 거래처 등록 오류")
         End If
@@ -75,7 +75,7 @@ Partial Public Class FrmInfo
     End Sub
 
 
-    Private Sub MesaageSave()
+    Private Sub MessageSave()
 
         Try
 

@@ -12,7 +12,7 @@ Partial Public Class FrmInput
         txtCcode.Text = code
         txtCName.Text = name
     End Sub
-    Private Sub FrmSale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmInput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.Width = 244
             Me.Height = 325

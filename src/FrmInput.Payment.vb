@@ -44,7 +44,7 @@ Partial Public Class FrmInput
 
                     Load_CrCard()
 
-                    ResetGrade(DGReceive, ds, dt)
+                    ResetGrid(DGReceive, ds, dt)
 
                     If CmbCashType2.SelectedIndex = 0 Then
                         CmbCashType2.Width = 160
@@ -74,7 +74,7 @@ Partial Public Class FrmInput
         End Try
     End Sub
 
-    Private Sub ResetGrade(ByRef DG1 As DataGrid, ByRef dataset As System.Data.DataSet, ByRef dt As DataTable)
+    Private Sub ResetGrid(ByRef DG1 As DataGrid, ByRef dataset As System.Data.DataSet, ByRef dt As DataTable)
         Try
             dt.Columns.Add(New Data.DataColumn("입금일자", GetType(System.String)))
             dt.Columns.Add(New Data.DataColumn("거래처코드", GetType(System.String)))
@@ -83,7 +83,7 @@ Partial Public Class FrmInput
             dt.Columns.Add(New Data.DataColumn("결제방법", GetType(System.String)))
 
             DG1.DataSource = dt
-            DG_Degign(DG1)
+            DG_Design(DG1)
             CreateStyleReceive(DG1)
 
             dt.Clear()
@@ -214,7 +214,7 @@ Partial Public Class FrmInput
                 Next
 
                 DG1.DataSource = dt
-                DG_Degign(DG1)
+                DG_Design(DG1)
                 CreateStyleReceive(DG1)
 
                 Load_receive = dt.Rows.Count

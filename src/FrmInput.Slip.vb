@@ -399,7 +399,7 @@ Partial Public Class FrmInput
             cleartext(False)
             IntTotal(Traderdt.Rows.Count)
 
-            MesaageSave()
+            MessageSave()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -439,7 +439,7 @@ Partial Public Class FrmInput
 
     End Sub
 
-    Private Sub MesaageSave()
+    Private Sub MessageSave()
         Try
             PnlSave.Location = New System.Drawing.Point(50, 114)
             PnlSave.Visible = True

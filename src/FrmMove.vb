@@ -15,7 +15,7 @@ Public Class FrmMove
     Const COL_매출단가 = 4
 
     ''' <summary>
-    ''' Column positions in the transfer grid, in the order GradeReset and Load_Move add their
+    ''' Column positions in the transfer grid, in the order GridReset and Load_Move add their
     ''' columns.
     ''' </summary>
     Const COL_M처리일자 = 0
@@ -81,7 +81,7 @@ Public Class FrmMove
 
         ' Binds an empty table with the transfer schema so the grid shows its headers before any
         ' query.
-        GradeReset(Me.DGStore, ds, dt)
+        GridReset(Me.DGStore, ds, dt)
 
         Me.txtStorePro.Focus()
         Me.Show()
@@ -92,7 +92,7 @@ Public Class FrmMove
     ''' The table name "Invn_move" must match the MappingName in CreateStyleMove, or the column
     ''' styles are not applied.
     ''' </summary>
-    Private Sub GradeReset(ByRef DG1 As System.Windows.Forms.DataGrid, ByRef ds As DataSet, ByRef dt As DataTable)
+    Private Sub GridReset(ByRef DG1 As System.Windows.Forms.DataGrid, ByRef ds As DataSet, ByRef dt As DataTable)
         Try
             dt.Columns.Add(New DataColumn("처리일자", GetType(String)))
             dt.Columns.Add(New DataColumn("상품명", GetType(String)))
@@ -105,7 +105,7 @@ Public Class FrmMove
 
             DG1.DataSource = dt
 
-            modDBGrid.DG_Degign(DG1)
+            modDBGrid.DG_Design(DG1)
             CreateStyleMove(DG1)
 
             dt.Clear()
@@ -354,7 +354,7 @@ Public Class FrmMove
 
                 DG1.DataSource = dt
 
-                modDBGrid.DG_Degign(DG1)
+                modDBGrid.DG_Design(DG1)
                 CreateStyleMove(DG1)
                 Load_Move = dt.Rows.Count
             End If
@@ -524,12 +524,12 @@ Public Class FrmMove
 
             ' A reply starting with "e" is a failure.
             If sResult.Substring(0, 1) <> "e" Then
-                MesaageSave()
+                MessageSave()
                 ' Runs before ClearTxt while the product code is still set. Otherwise Refresh_Move
                 ' would stop at its "search first" check unless all products is ticked.
                 Refresh_Move()
                 ClearTxt()
-                MesaageSave()
+                MessageSave()
             Else
                 MessageBox.Show("재고이동 자료 등록 오류")
             End If
@@ -561,7 +561,7 @@ Public Class FrmMove
         End Try
 
     End Function
-    Private Sub MesaageSave()
+    Private Sub MessageSave()
         Try
             Me.PnlSave.Location = New Point(50, 114)
             Me.PnlSave.Visible = True

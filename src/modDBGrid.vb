@@ -22,7 +22,7 @@ Public Module modDBGrid
     End Sub
 
     ''' <summary>The look all grids share.</summary>
-    Public Sub DG_Degign(ByRef DG1 As DataGrid)
+    Public Sub DG_Design(ByRef DG1 As DataGrid)
         DG1.BackgroundColor = Color.White
         DG1.HeaderBackColor = Color.SkyBlue
         DG1.RowHeadersVisible = False
@@ -48,7 +48,7 @@ Public Module modDBGrid
         Next
         ds.Tables.Add(dt)
         DG1.DataSource = dt
-        DG_Degign(DG1)
+        DG_Design(DG1)
         DG1.TableStyles.Clear()
         DG1.TableStyles.Add(ts)
     End Sub
@@ -67,7 +67,7 @@ Public Module modDBGrid
             Return 0
         End If
         MakeDbGrid(DG1, dt, sResult.Substring(1))
-        DG_Degign(DG1)
+        DG_Design(DG1)
         Return dt.Rows.Count
     End Function
 
