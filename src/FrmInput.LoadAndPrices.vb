@@ -96,10 +96,8 @@ Partial Public Class FrmInput
     Private Function Load_SpecialPrice() As Boolean
         Dim sSQL As String = ""
         Dim sReturn() As String = Nothing
-        Dim sError() As String = Nothing
-        Dim lastcol As Integer = 0
-        Dim dummy As String = "" '에러 체크후 리턴된 값 
-        Dim sw As Boolean = False
+        Dim sResult As String = "" '에러 체크후 리턴된 값 
+        Dim bFound As Boolean = False
 
         Try
             If Val(SpecialPriceUse_Opt) <> 0 Then '특가 사용 
@@ -109,27 +107,27 @@ Partial Public Class FrmInput
                 ' Doubling single quotes keeps the code inside the SQL string literal.
                 sSQL = sSQL & " WHERE pcode = '" & Replace(txtPCode.Text, "'", "''") & "' "
                 sSQL = sSQL & " AND ccode = '" & Replace(txtCcode.Text, "'", "''") & "'"
-                dummy = GetSQLResult(sSQL)
-                If dummy <> "s" Then '통신시 에러 
-                    If dummy.Substring(0, 1) = "e" Then '데이타 없음 
+                sResult = GetSQLResult(sSQL)
+                If sResult <> "s" Then '통신시 에러 
+                    If sResult.Substring(0, 1) = "e" Then '데이타 없음 
                         GoTo NoMatch
                     Else
-                        dummy = dummy.Substring(1)
-                        sReturn = dummy.Split(vbTab)
+                        sResult = sResult.Substring(1)
+                        sReturn = sResult.Split(vbTab)
 
                         ' Only the first column of the first row is used.
                         TxtPrice.Text = Val(sReturn(0))
-                        sw = True
+                        bFound = True
                     End If
                 Else
-                    sw = False
+                    bFound = False
                 End If
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
 NoMatch:
-        Return sw
+        Return bFound
     End Function
     ''' <summary>
     ''' allclear also clears the customer and the trade table's DataSet and moves focus to the
@@ -173,13 +171,13 @@ NoMatch:
     ''' </summary>
     Private Function Load_MultyPrice() As Boolean '다중단가 지원 루틴
         Dim sSQL As String
-        Dim dummy As String
+        Dim sResult As String
         Dim sReturn() As String = Nothing
         Dim dBasePrice As Double
         Dim nPseq As Long
         Dim nPpart As Long
 
-        Dim sw As Boolean = False
+        Dim bFound As Boolean = False
         Dim price As Double
 
         Try
@@ -195,12 +193,12 @@ NoMatch:
             sSQL = sSQL & " FROM product_d "
             sSQL = sSQL & " WHERE pcode = '" & Replace(txtPCode.Text, "'", "''") & "'"
             sSQL = sSQL & " AND ocode = " & g_nOcode
-            dummy = GetSQLResult(sSQL)
-            If dummy <> "s" Then
-                If dummy.Substring(0, 1) <> "e" Then '에러 없을때 
-                    dummy = dummy.Substring(1)
+            sResult = GetSQLResult(sSQL)
+            If sResult <> "s" Then
+                If sResult.Substring(0, 1) <> "e" Then '에러 없을때 
+                    sResult = sResult.Substring(1)
 
-                    sReturn = dummy.Split(vbTab)
+                    sReturn = sResult.Split(vbTab)
                     ' DanBase picks the base column: "0" is buyprice, "1" is saleprice and "2" is
                     ' baseprice. Any other value, or a failed query, leaves the base at 0.
                     If DanBase = "0" Then
@@ -219,12 +217,12 @@ NoMatch:
             sSQL = sSQL & "SELECT multypriceno "
             sSQL = sSQL & " FROM customer "
             sSQL = sSQL & " WHERE code = '" & Replace(txtCcode.Text, "'", "''") & "'"
-            dummy = GetSQLResult(sSQL)
-            If dummy <> "s" Then
-                If dummy.Substring(0, 1) <> "e" Then '에러 없을때 
-                    dummy = dummy.Substring(1)
+            sResult = GetSQLResult(sSQL)
+            If sResult <> "s" Then
+                If sResult.Substring(0, 1) <> "e" Then '에러 없을때 
+                    sResult = sResult.Substring(1)
                     ' A failed lookup leaves nPseq at 0, so the tier query then uses pseq 0.
-                    nPseq = Val(dummy)
+                    nPseq = Val(sResult)
                 End If
             End If
 
@@ -243,11 +241,11 @@ NoMatch:
             sSQL = sSQL & " WHERE pcode = '" & Replace(txtPCode.Text, "'", "''") & "'"
             sSQL = sSQL & " AND part = " & nPpart
             sSQL = sSQL & " AND pseq = " & nPseq
-            dummy = GetSQLResult(sSQL)
-            If dummy <> "s" Then
-                If dummy.Substring(0, 1) <> "e" Then '에러 없을때 
-                    dummy = dummy.Substring(1)
-                    sReturn = dummy.Split(vbTab)
+            sResult = GetSQLResult(sSQL)
+            If sResult <> "s" Then
+                If sResult.Substring(0, 1) <> "e" Then '에러 없을때 
+                    sResult = sResult.Substring(1)
+                    sReturn = sResult.Split(vbTab)
                     ' For a base of 1,200: type 0 with 950 gives 950, type 1 with -50 gives 1,150,
                     ' and type 2 with 85 gives 1,020. Any other type leaves price at 0, which is
                     ' still written and reported as found.
@@ -273,16 +271,16 @@ NoMatch:
 
                     TxtPrice.Text = price
 
-                    sw = True
+                    bFound = True
                 End If
 
             End If
 
         Catch ex As Exception
-            ' Returns whatever sw held when the error occurred.
+            ' Returns whatever bFound held when the error occurred.
             MsgBox("다중단가계산오류")
         End Try
-        Return sw
+        Return bFound
     End Function
     Private Sub btnPclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPclose.Click
         pnlProduct.Visible = False
@@ -290,7 +288,6 @@ NoMatch:
     Private Function DisConnect_printer() As Integer
 
 
-        Dim return_value As Integer
         Dim Ret_string As String
 
         Ret_string = ""
@@ -307,7 +304,6 @@ NoMatch:
     Private Function Colse_Printer() As Integer
 
 
-        Dim return_value As Integer
         Dim Ret_string As String
 
         Ret_string = ""
@@ -325,19 +321,16 @@ NoMatch:
     ''' office, the customer with balances, two lines per grid row, then the totals.
     ''' </summary>
     Private Sub Print_Preview1300_Box()
-        Dim oPrinter As New Bluebird.BIP.Printer.Printer()
-        Dim gaklist As String = ""
-        Dim ceoname, compname, addr1, addr2, Username, Userhp, telno1, bizno As String
-        Dim unpaid_money, accu_money, cur_credit_money1, cur_remain_money As Double
-        Dim baln_money, lastbaln_money As Double
+        Dim sResult As String = ""
+        Dim ceoname, compname, addr1, addr2, Username, telno1, bizno As String
+        Dim unpaid_money, accu_money, sale_money, cur_remain_money As Double
+        Dim baln_money, line_money As Double
         Dim i As Integer
         Dim sSQL, sReturn() As String
         Dim MenuDuim As Double '할인액
         Dim iOneUnitQnt, MenuPrice As Double
         Dim sMenuName, sMenuQty As String
 
-        Userhp = ""
-        Dim arr(2) As Byte
 
         ' Any exception ends the slip at whatever was written so far, and the catch shows it.
         Try
@@ -349,10 +342,10 @@ NoMatch:
             sSQL += " FROM local_user AS u "
             sSQL += " LEFT JOIN office AS o ON u.ocode = o.code "
             sSQL += " WHERE u.code = '" & Replace(g_sUsercode, "'", "''") & "' "
-            gaklist = GetSQLResult(sSQL)
-            If gaklist.Substring(0, 1) <> "e" Then
-                gaklist = gaklist.Substring(1)
-                sReturn = gaklist.Split(vbTab)
+            sResult = GetSQLResult(sSQL)
+            If sResult.Substring(0, 1) <> "e" Then
+                sResult = sResult.Substring(1)
+                sReturn = sResult.Split(vbTab)
                 ' The printed name comes from g_sUsernm, not from sReturn(0).
                 Username = g_sUsernm
                 compname = sReturn(1)
@@ -395,10 +388,10 @@ NoMatch:
             sSQL += " SELECT compname, ceoname, addr1, addr2, telno1, curn_baln_buy, curn_baln_sale "
             sSQL += " FROM customer "
             sSQL += " WHERE code= '" & Replace(txtCcode.Text, "'", "''") & "'"
-            gaklist = GetSQLResult(sSQL)
-            If gaklist.Substring(0, 1) <> "e" Then
-                gaklist = gaklist.Substring(1)
-                sReturn = gaklist.Split(vbTab)
+            sResult = GetSQLResult(sSQL)
+            If sResult.Substring(0, 1) <> "e" Then
+                sResult = sResult.Substring(1)
+                sReturn = sResult.Split(vbTab)
                 compname = sReturn(0)
                 ceoname = sReturn(1)
                 addr1 = sReturn(2)
@@ -424,9 +417,9 @@ NoMatch:
             AddLog("   상품명/규격           수량     단가   ")
             AddLog("-----------------------------------------")
 
-            lastbaln_money = 0 '전체 합계액 
+            line_money = 0 '전체 합계액 
             accu_money = 0 '판매액 음양수 합 (총합계액)
-            cur_credit_money1 = 0 '양수 금액 합 
+            sale_money = 0 '양수 금액 합 
             cur_remain_money = 0 '음수 금액 합
             '-------------------------------------------------------------------------
             '-- 거래 내역 상품별 목록 출력 
@@ -442,26 +435,26 @@ NoMatch:
                 MenuDuim = Trim(DGTrade.Item(i, COL_E할일액_수발주구분).ToString)  '할인액
                 ' Formatting rounds the line amount to a whole number before it is summed. For
                 ' example, column 5 of 12, a price of 1,500 and a discount of 1,000 give 17,000.
-                lastbaln_money = Format(iOneUnitQnt * MenuPrice - MenuDuim, "#,##0")
+                line_money = Format(iOneUnitQnt * MenuPrice - MenuDuim, "#,##0")
 
                 ' Lines above zero count as normal sales. Zero or negative lines go to the return
                 ' total.
-                If lastbaln_money > 0 Then
-                    cur_credit_money1 += lastbaln_money
+                If line_money > 0 Then
+                    sale_money += line_money
                 Else
-                    cur_remain_money += lastbaln_money
+                    cur_remain_money += line_money
                 End If
-                accu_money += lastbaln_money '총합계액
+                accu_money += line_money '총합계액
                 '************펙스 인쇄 *************
-                sMenuName = RPad(DGTrade.Item(i, 1).ToString & "/" & DGTrade.Item(i, 2).ToString, COL_E상품코드)  '제품명/코드표시(규격,원산지,비고)   
+                sMenuName = RPad(DGTrade.Item(i, 1).ToString & "/" & DGTrade.Item(i, 2).ToString, 10)  '제품명/코드표시(규격,원산지,비고)   
                 sMenuQty = (DGTrade.Item(i, 3).ToString & "/" & DGTrade.Item(i, 4).ToString & "/" & DGTrade.Item(i, 5).ToString).PadRight(19) '수량 (BoxQnt)
                 AddLog(sMenuName & "                               " & Format(MenuPrice, "#,##0"))
-                AddLog(Format(sMenuQty, "") & "                                  " & Format(lastbaln_money, "#,##0"))
+                AddLog(sMenuQty & "                                  " & Format(line_money, "#,##0"))
             Next
             AddLog("-----------------------------------------")
             AddLog("소      계: " & Format(accu_money, "#,##0"))
             AddLog("=======================")
-            AddLog("정상매출액: " & Format(cur_credit_money1, "#,##0"))
+            AddLog("정상매출액: " & Format(sale_money, "#,##0"))
             AddLog("반품매출액: " & Format(cur_remain_money, "#,##0"))
             AddLog("-----------------------")
             AddLog("총합  계액: " & Format(accu_money, "#,##0"))

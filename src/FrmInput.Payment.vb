@@ -151,7 +151,6 @@ Partial Public Class FrmInput
         Dim dReceiveHap As Double = 0
 
         Dim sFildSplit() As String
-        Dim nCnt As Data.DataSet
         Dim NewRow As Data.DataRow
         Dim i As Integer
         Dim sFildSplitDB() As String
@@ -182,8 +181,6 @@ Partial Public Class FrmInput
 
                 '// fid통과한 문자열 빼기('s' 혹은 'e')
                 sResult = sResult.Substring(1)
-
-                nCnt = New Data.DataSet
 
                 If Strings.Right(sResult, 1) = vbCr Then
                     sResult = Strings.Left(sResult, Len(sResult) - 1)
@@ -227,47 +224,47 @@ Partial Public Class FrmInput
     End Function
 
     Private Sub CreateStyleReceive(ByRef DG1 As DataGrid)
-        Dim StyleTrade As New DataGridTableStyle
+        Dim StyleReceive As New DataGridTableStyle
         Dim CmnColumn As DataGridTextBoxColumn
-        StyleTrade.MappingName = "Receive"
+        StyleReceive.MappingName = "Receive"
 
         CmnColumn = New DataGridTextBoxColumn
         CmnColumn.HeaderText = "입금일자"
         CmnColumn.MappingName = "입금일자"
         CmnColumn.Width = 70
         CmnColumn.NullText = ""
-        StyleTrade.GridColumnStyles.Add(CmnColumn)
+        StyleReceive.GridColumnStyles.Add(CmnColumn)
 
         CmnColumn = New DataGridTextBoxColumn
         CmnColumn.HeaderText = "거래처코드"
         CmnColumn.MappingName = "거래처코드"
         CmnColumn.Width = 0
         CmnColumn.NullText = ""
-        StyleTrade.GridColumnStyles.Add(CmnColumn)
+        StyleReceive.GridColumnStyles.Add(CmnColumn)
 
         CmnColumn = New DataGridTextBoxColumn
         CmnColumn.HeaderText = "입금액"
         CmnColumn.MappingName = "입금액"
         CmnColumn.Width = 60
         CmnColumn.NullText = ""
-        StyleTrade.GridColumnStyles.Add(CmnColumn)
+        StyleReceive.GridColumnStyles.Add(CmnColumn)
 
         CmnColumn = New DataGridTextBoxColumn
         CmnColumn.HeaderText = "할인액"
         CmnColumn.MappingName = "할인액"
         CmnColumn.Width = 60
         CmnColumn.NullText = ""
-        StyleTrade.GridColumnStyles.Add(CmnColumn)
+        StyleReceive.GridColumnStyles.Add(CmnColumn)
 
         CmnColumn = New DataGridTextBoxColumn
         CmnColumn.HeaderText = "결제방법"
         CmnColumn.MappingName = "결제방법"
         CmnColumn.Width = 60
         CmnColumn.NullText = ""
-        StyleTrade.GridColumnStyles.Add(CmnColumn)
+        StyleReceive.GridColumnStyles.Add(CmnColumn)
 
         DG1.TableStyles.Clear()
-        DG1.TableStyles.Add(StyleTrade)
+        DG1.TableStyles.Add(StyleReceive)
     End Sub
 
     Private Sub BtnipClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnipClose.Click
@@ -322,8 +319,8 @@ Partial Public Class FrmInput
         Dim w_DC As String
         Dim w_Memo As String
         Dim w_PayCode As String = ""
-        Dim sCardPart As String
         Dim sCardCode As String
+        Dim sCardName As String
 
         w_Inprice = ""
         w_DC = ""
@@ -332,8 +329,8 @@ Partial Public Class FrmInput
 
         Dim sGubun As String = ""
 
-        sCardPart = ""
         sCardCode = ""
+        sCardName = ""
 
         If txtCcode.Text = "" Then
             MsgBox("거래처가 정확치 않습니다. 거래처를 다시 선택하세요.")
@@ -347,10 +344,10 @@ Partial Public Class FrmInput
         End If
 
         sSpace = InStr(CmbCard2.SelectedItem, " ")
-        sCardPart = Val(Strings.Left(CmbCard2.SelectedItem, sSpace))
+        sCardCode = Val(Strings.Left(CmbCard2.SelectedItem, sSpace))
         ' The card name is read from the space on. With no card listed there is no item and no
         ' space, and Mid takes no start below 1.
-        sCardCode = Mid(CmbCard2.SelectedItem & "", Math.Max(sSpace, 1)).ToString()
+        sCardName = Mid(CmbCard2.SelectedItem & "", Math.Max(sSpace, 1))
 
         If CmbCashType2.SelectedIndex = 0 Then
             sGubun = "1"
@@ -373,8 +370,8 @@ Partial Public Class FrmInput
         sSql = sSql & w_DC & vbTab
         sSql = sSql & w_Memo & vbTab
         sSql = sSql & sGubun & vbTab
-        sSql = sSql & sCardPart & vbTab
         sSql = sSql & sCardCode & vbTab
+        sSql = sSql & sCardName & vbTab
         sSql = sSql & g_dSavePoint & vbTab
         sSql = sSql & g_dUsePoint & vbCr
 

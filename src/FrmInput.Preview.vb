@@ -9,26 +9,22 @@ Partial Public Class FrmInput
     ''' </summary>
     Private Sub Print_Preview1300_Big()
 
-        Dim pr As New Bluebird.BIP.Printer.Printer()
-        Dim sLog As String = ""
-
         Dim i As Integer
 
-        Dim sPText As String
-        Dim sPTitle As String
-        Dim sComNo1 As String
-        Dim sComNo2 As String
-        Dim sAddr3 As String
+        Dim sCompName As String
+        Dim sUserName As String
+        Dim sCompCeo As String
+        Dim sBizNo As String
+        Dim sAddr1 As String
 
         Dim sCusName As String
         Dim sCEO As String
         Dim sCAddr1 As String
         Dim sCAddr2 As String
         Dim sCTelno As String
-        Dim sallDcnt As Double
+        Dim dOldMisu As Double
 
         Dim tprice As Double
-        Dim tdownprice As Double
         Dim ttotalprice As Double
         Dim ttotalrecv As Double
         Dim chulcnt As Integer
@@ -44,9 +40,7 @@ Partial Public Class FrmInput
         Dim tspec As String
         Dim sWork As String = ""
 
-        Dim sAddr As String
-
-        Dim prnBCD(2) As Byte
+        Dim sAddr2 As String
 
 
         Try
@@ -75,15 +69,13 @@ Partial Public Class FrmInput
 
                 ' The contact name comes from g_sUsernm, so u.name (spData(0)) is not printed
                 ' here.
-                sPTitle = g_sUsernm
-                ' The indexes follow the SELECT column order: sComNo1 holds ceoname, sAddr3 holds
-                ' addr1, and sComNo2 holds compsn.
-                sPText = spData(1)
-                sComNo1 = spData(2)
-                sAddr3 = spData(3)
-                sAddr = spData(4)
+                sUserName = g_sUsernm
+                sCompName = spData(1)
+                sCompCeo = spData(2)
+                sAddr1 = spData(3)
+                sAddr2 = spData(4)
                 sCTelno = spData(5)
-                sComNo2 = spData(6)
+                sBizNo = spData(6)
             Else
                 MessageBox.Show("통신 상태가 좋지 못합니다.")
                 Exit Sub
@@ -101,12 +93,12 @@ Partial Public Class FrmInput
             AddLog("=======================")
             AddLog("                   공  급  자")
             AddLog("=======================")
-            AddLog("공  급  자: " + sPText)
-            AddLog("사업자  NO: " + sComNo2)
-            AddLog("대  표  자: " + sComNo1)
-            AddLog("담  당  자: " + sPTitle)
+            AddLog("공  급  자: " + sCompName)
+            AddLog("사업자  NO: " + sBizNo)
+            AddLog("대  표  자: " + sCompCeo)
+            AddLog("담  당  자: " + sUserName)
             AddLog("담당자  HP: " + g_sUserhp)
-            AddLog("주      소: " + sAddr3 + sAddr)
+            AddLog("주      소: " + sAddr1 + sAddr2)
             ' The office phone must be printed before the customer query, because that query
             ' reuses sCTelno.
             AddLog("전화  번호: " + sCTelno)
@@ -134,7 +126,7 @@ Partial Public Class FrmInput
                 sCTelno = spData(4)
                 ' The previous balance is curn_baln_sale minus curn_baln_buy, e.g. 150,000 −
                 ' 20,000 = 130,000. Val turns a blank or non-numeric field into 0.
-                sallDcnt = Val(spData(6)) - Val(spData(5))
+                dOldMisu = Val(spData(6)) - Val(spData(5))
             Else
                 MessageBox.Show("통신 상태가 좋지 못합니다.")
                 Exit Sub
@@ -156,7 +148,6 @@ Partial Public Class FrmInput
             AddLog("-----------------------------------------")
 
             tprice = 0
-            tdownprice = 0
             ttotalprice = 0
             ttotalrecv = 0
 
@@ -169,25 +160,24 @@ Partial Public Class FrmInput
                     gSalenum = Me.DGTrade.Item(i, 5).ToString
                     gUprice = Trim(Me.DGTrade.Item(i, 6).ToString)
 
-                    ' The constant is turned into the string "11" and converted back to column 11.
-                    gDisc = Trim(Me.DGTrade.Item(i, Me.COL_E할일액_수발주구분.ToString))
+                    gDisc = Trim(Me.DGTrade.Item(i, COL_E할일액_수발주구분))
 
 
                     ' The line amount goes through Format "#,##0" and back to Double, so totals
                     ' add whole numbers. For example, 3 × 1,250.4 − 100 = 3,651.2 becomes 3651.
                     tprice = Format(CDbl(gSalenum) * CDbl(gUprice) - CDbl(gDisc), "#,##0")
                     ttotalprice = ttotalprice + tprice
-                    tcname = RPad(Me.DGTrade.Item(i, 1).ToString, COL_E상품코드)
+                    tcname = RPad(Me.DGTrade.Item(i, 1).ToString, 10)
                     tspec = Me.DGTrade.Item(i, 2).ToString.PadRight(19)
-                    tbarcode = Me.DGTrade.Item(i, Me.COL_E바코드).ToString.PadRight(19)
+                    tbarcode = Me.DGTrade.Item(i, COL_E바코드).ToString.PadRight(19)
 
 
                     AddLog(tcname + " " + Format(CDbl(gSalenum), "").PadLeft(2) + "  " + Format(CDbl(gUprice), "#,##0").PadLeft(7))
                     ' The discount is right-aligned in 13 characters. Substring keeps only the
                     ' leftmost 13 when the text is longer.
-                    AddLog(tbarcode + " " + Format(CDbl(gDisc), "#,##0").PadLeft(Me.COL_E특별단가적용).Substring(0, Me.COL_E특별단가적용))
+                    AddLog(tbarcode + " " + Format(CDbl(gDisc), "#,##0").PadLeft(13).Substring(0, 13))
                     ' The line amount uses a 12-character field cut the same way.
-                    AddLog(tspec + " " + Format(CDbl(tprice), "#,##0").PadLeft(Me.COL_E바코드).Substring(0, Me.COL_E바코드))
+                    AddLog(tspec + " " + Format(CDbl(tprice), "#,##0").PadLeft(12).Substring(0, 12))
                     chulcnt = chulcnt + 1
                 End If
             Next
@@ -209,19 +199,19 @@ Partial Public Class FrmInput
                 If Val(DGTrade.Item(i, 5)) < 0 Then
                     gSalenum = IIf(Trim(Me.DGTrade.Item(i, 5).ToString) = "0", "1", Me.DGTrade.Item(i, 5).ToString)
                     gUprice = Trim(Me.DGTrade.Item(i, 6).ToString)
-                    gDisc = Trim(Me.DGTrade.Item(i, Me.COL_E할일액_수발주구분.ToString))
+                    gDisc = Trim(Me.DGTrade.Item(i, COL_E할일액_수발주구분))
 
 
                     tprice = Format(CDbl(gSalenum) * CDbl(gUprice) - CDbl(gDisc), "#,##0")
                     ttotalrecv = ttotalrecv + tprice
-                    tcname = RPad(Me.DGTrade.Item(i, 1).ToString, COL_E상품코드)
+                    tcname = RPad(Me.DGTrade.Item(i, 1).ToString, 10)
                     tspec = Me.DGTrade.Item(i, 2).ToString.PadRight(19)
-                    tbarcode = Me.DGTrade.Item(i, Me.COL_E바코드).ToString.PadRight(19)
+                    tbarcode = Me.DGTrade.Item(i, COL_E바코드).ToString.PadRight(19)
 
 
                     AddLog(tcname + " " + Format(CDbl(gSalenum), "").PadLeft(2) + "  " + Format(CDbl(gUprice), "#,##0").PadLeft(7))
-                    AddLog(tbarcode + " " + Format(CDbl(gDisc), "#,##0").PadLeft(Me.COL_E특별단가적용).Substring(0, Me.COL_E특별단가적용))
-                    AddLog(tspec + " " + Format(CDbl(tprice), "#,##0").PadLeft(Me.COL_E바코드).Substring(0, Me.COL_E바코드))
+                    AddLog(tbarcode + " " + Format(CDbl(gDisc), "#,##0").PadLeft(13).Substring(0, 13))
+                    AddLog(tspec + " " + Format(CDbl(tprice), "#,##0").PadLeft(12).Substring(0, 12))
 
                     chulcnt = chulcnt + 1
                 End If
@@ -234,13 +224,13 @@ Partial Public Class FrmInput
                 AddLog("=======================")
 
             End If
-            AddLog("전  미수액: " + Format(CDbl(sallDcnt), "#,##0"))
+            AddLog("전  미수액: " + Format(CDbl(dOldMisu), "#,##0"))
 
-            Dim gggllin As Double
+            Dim dNowMisu As Double
             ' For example, 130,000 previous + 50,000 sales + (−8,000) returns = 172,000.
-            gggllin = sallDcnt + ttotalprice + ttotalrecv
+            dNowMisu = dOldMisu + ttotalprice + ttotalrecv
 
-            AddLog("현  미수액: " + Format(CDbl(gggllin), "#,##0"))
+            AddLog("현  미수액: " + Format(CDbl(dNowMisu), "#,##0"))
 
             If PrintMemo_Opt <> "" Then
                 AddLog("=======================")
@@ -269,15 +259,12 @@ Partial Public Class FrmInput
     ''' </summary>
     Private Sub Print_Preview1300()
 
-        Dim pr As New Bluebird.BIP.Printer.Printer()
-        Dim sLog As String = ""
-
         Dim i As Integer
 
-        Dim sPText As String
-        Dim sPTitle As String
-        Dim sComNo1 As String
-        Dim sAddr3 As String
+        Dim sCompName As String
+        Dim sUserName As String
+        Dim sCompCeo As String
+        Dim sAddr1 As String
         Dim sTelno As String
 
         Dim sCusName As String
@@ -285,7 +272,7 @@ Partial Public Class FrmInput
         Dim sCAddr1 As String
         Dim sCAddr2 As String
         Dim sCTelno As String
-        Dim sallDcnt As Double
+        Dim dOldMisu As Double
 
         Dim tprice As Double
         Dim ttotalprice As Double
@@ -296,9 +283,7 @@ Partial Public Class FrmInput
         Dim tProd As String
         Dim sWork As String = ""
 
-        Dim sAddr As String
-
-        Dim prnBCD(2) As Byte
+        Dim sAddr2 As String
 
 
         Try
@@ -318,11 +303,11 @@ Partial Public Class FrmInput
                 tempResult = tempResult.Substring(1)
                 Dim spData() As String = tempResult.Split(vbTab)
 
-                sPTitle = spData(0)
-                sPText = spData(1)
-                sComNo1 = spData(2)
-                sAddr3 = spData(3)
-                sAddr = spData(4)
+                sUserName = spData(0)
+                sCompName = spData(1)
+                sCompCeo = spData(2)
+                sAddr1 = spData(3)
+                sAddr2 = spData(4)
                 sTelno = spData(5)
             Else
                 MessageBox.Show("통신 상태가 좋지 못합니다.")
@@ -349,7 +334,7 @@ Partial Public Class FrmInput
                 sCTelno = spData(4)
                 ' CDbl throws on a blank or non-numeric balance, and the Catch then ends the
                 ' preview with its message.
-                sallDcnt = CDbl(spData(6)) - CDbl(spData(5))
+                dOldMisu = CDbl(spData(6)) - CDbl(spData(5))
 
             Else
                 MessageBox.Show("통신 상태가 좋지 못합니다.")
@@ -368,11 +353,11 @@ Partial Public Class FrmInput
             AddLog("=======================")
             AddLog("                   공  급  자")
             AddLog("=======================")
-            AddLog("공  급  자: " + sPText)
-            AddLog("대  표  자: " + sComNo1)
-            AddLog("담  당  자: " + sPTitle)
+            AddLog("공  급  자: " + sCompName)
+            AddLog("대  표  자: " + sCompCeo)
+            AddLog("담  당  자: " + sUserName)
             AddLog("담당자  HP: " + g_sUserhp)
-            AddLog("주      소: " + sAddr3 + sAddr)
+            AddLog("주      소: " + sAddr1 + sAddr2)
             AddLog("전화  번호: " + sTelno)
 
             AddLog("=======================")
@@ -403,15 +388,13 @@ Partial Public Class FrmInput
 
                 tprice = Format(CDbl(gSalenum) * CDbl(gUprice), "#,##0")
                 ttotalprice = ttotalprice + tprice
-                tProd = RPad(Me.DGTrade.Item(i, 1).ToString + "/" + Me.DGTrade.Item(i, 2), COL_E상품코드)
-                ' This line sets the name/spec cell to 8 characters.
                 tProd = RPad(Me.DGTrade.Item(i, 1).ToString + "/" + Me.DGTrade.Item(i, 2).ToString, 8)
 
                 AddLog(tProd + " " + Format(gSalenum, "").PadLeft(1) + "   " + Format(CDbl(tprice), "#,##0").PadLeft(7))
             Next
 
             AddLog("=======================")
-            AddLog("합계: " + Format(CDbl(ttotalprice), "#,##0").PadLeft(COL_E상품코드))
+            AddLog("합계: " + Format(CDbl(ttotalprice), "#,##0").PadLeft(10))
 
 
             If PrintMemo_Opt <> "" Then

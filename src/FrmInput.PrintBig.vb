@@ -10,51 +10,45 @@ Partial Public Class FrmInput
     Private Sub Blue_Print1300_Big()
 
         Dim blueBird As New Bluebird.BIP.Printer.Printer
-        Dim Result As String = ""
 
         Dim i, j As Integer
-        Dim bData(2) As Byte
 
         Dim Font As Long
         Dim RowCnt As Integer
         Dim yName As String
         Dim ybizno As String
-        Dim ctel As String
+        Dim ytel As String
         Dim yadd1 As String
         Dim yadd2 As String
-        Dim ychumun As String
-        Dim cuname As String
+        Dim yceo As String
+        Dim yuser As String
 
         Dim ctadd1 As String
         Dim ctadd2 As String
         Dim ctel1 As String
         Dim ctcname As String
-        Dim ctuname As String
+        Dim ctceo As String
         Dim ctamt As Double
         Dim ctmisu As Double
 
         Dim TVal() As String
         Dim sTmpStr As String
 
-        Dim sSum As Double
-
         Dim sAmt As Double
-        Dim samt1 As Double
+        Dim sRetAmt As Double
         Dim PCnt As Double
-        Dim dPersonalID As Double
+        Dim dPoint As Double
 
         Dim PName_1 As String
+        Dim s_pNorm As String
         Dim s_pBarcode As String
-        Dim sToal As String
 
         Dim dQty As Double
-        Dim dPriE As Double
-        Dim dPriD As Double
+        Dim dPrice As Double
+        Dim dDisc As Double
         Dim dAmt As Double
 
         Dim v1 As String
-
-        Dim execstring As String = ""
 
         Try
             '<------------------------- 공급업체 사업자 정보검색
@@ -76,12 +70,12 @@ Partial Public Class FrmInput
                 TVal = sTmpStr.Split(ChrW(9))
                 ' TVal(0) holds u.name, but the responsible person printed is the logged-in user
                 ' name instead.
-                cuname = g_sUsernm
+                yuser = g_sUsernm
                 yName = TVal(1)
-                ychumun = TVal(2)
+                yceo = TVal(2)
                 yadd1 = TVal(3)
                 yadd2 = TVal(4)
-                ctel = TVal(5)
+                ytel = TVal(5)
                 ybizno = TVal(6)
             Else
                 System.Windows.Forms.MessageBox.Show("통신 상태가 좋지 못합니다.")
@@ -102,7 +96,7 @@ Partial Public Class FrmInput
                 sTmpStr = sTmpStr.Substring(1)
                 TVal = sTmpStr.Split(ChrW(9))
                 ctcname = TVal(0)
-                ctuname = TVal(1)
+                ctceo = TVal(1)
                 ctadd1 = TVal(2)
                 ctadd2 = TVal(3)
                 ctel1 = TVal(4)
@@ -168,18 +162,18 @@ Partial Public Class FrmInput
                 blueBird.PrintText("================================" & ControlChars.NewLine, Font)
                 blueBird.PrintText("공  급  자: " & yName & ControlChars.NewLine, Font)
                 blueBird.PrintText("사업자  NO: " & ybizno & ControlChars.NewLine, Font)
-                blueBird.PrintText("대  표  자: " & ychumun & ControlChars.NewLine, Font)
-                blueBird.PrintText("담  당  자: " & cuname & ControlChars.NewLine, Font)
+                blueBird.PrintText("대  표  자: " & yceo & ControlChars.NewLine, Font)
+                blueBird.PrintText("담  당  자: " & yuser & ControlChars.NewLine, Font)
                 blueBird.PrintText("담당자  HP: " & g_sUserhp & ControlChars.NewLine, Font)
                 blueBird.PrintText("주      소: " & yadd1 & yadd2 & ControlChars.NewLine, Font)
-                blueBird.PrintText("전화  번호: " & ctel & ControlChars.NewLine, Font)
+                blueBird.PrintText("전화  번호: " & ytel & ControlChars.NewLine, Font)
             End If
             If PrtBatVeiw_Opt = "True" Then
                 blueBird.PrintText("================================" & ControlChars.NewLine, Font)
                 blueBird.PrintText("   공급받는자   " & ControlChars.NewLine, 8 + Font)
                 blueBird.PrintText("================================" & ControlChars.NewLine, Font)
                 blueBird.PrintText("공급받는자: " & ctcname & ControlChars.NewLine, Font)
-                blueBird.PrintText("대  표  자: " & ctuname & ControlChars.NewLine, Font)
+                blueBird.PrintText("대  표  자: " & ctceo & ControlChars.NewLine, Font)
                 blueBird.PrintText("주      소: " & ctadd1 & ctadd2 & ControlChars.NewLine, Font)
                 blueBird.PrintText("전화  번호: " & ctel1 & ControlChars.NewLine, Font)
             End If
@@ -196,9 +190,8 @@ Partial Public Class FrmInput
             blueBird.PrintText("--------------------------------" & ControlChars.NewLine, Font)
 
             dAmt = 0
-            sSum = 0
             sAmt = 0
-            samt1 = 0
+            sRetAmt = 0
             i = 0
             PCnt = 0
 
@@ -209,27 +202,23 @@ Partial Public Class FrmInput
                 If Val(DGTrade.Item(RowCnt, 5)) >= 0 Then
 
                     dQty = DGTrade.Item(RowCnt, 5).ToString
-                    dPriE = Trim(DGTrade.Item(RowCnt, 6).ToString)
-                    dPriD = Trim(DGTrade.Item(RowCnt, COL_E할일액_수발주구분.ToString))
+                    dPrice = Trim(DGTrade.Item(RowCnt, 6).ToString)
+                    dDisc = Trim(DGTrade.Item(RowCnt, COL_E할일액_수발주구분))
 
                     ' The Format round trip rounds each line to whole units, so the totals match
                     ' the printed line amounts. For example, 3 x 1,500 - 200 = 4,300.
-                    dAmt = Format(dQty * dPriE - dPriD, "#,##0")
+                    dAmt = Format(dQty * dPrice - dDisc, "#,##0")
                     sAmt = sAmt + dAmt
                     ' Quantities are summed with their sign, so returns lower the total count.
                     PCnt = PCnt + Val(dQty)
 
-                    ' The column-index constants are reused as RPad widths: 10 for the name and 12
-                    ' for the other two fields.
-                    PName_1 = RPad(DGTrade.Item(RowCnt, 1).ToString, COL_E상품코드)
-                    s_pBarcode = RPad(DGTrade.Item(RowCnt, 2).ToString, COL_E바코드)
-                    sToal = RPad(DGTrade.Item(RowCnt, COL_E바코드).ToString, COL_E바코드)
+                    PName_1 = RPad(DGTrade.Item(RowCnt, 1).ToString, 10)
+                    s_pNorm = RPad(DGTrade.Item(RowCnt, 2).ToString, 12)
+                    s_pBarcode = RPad(DGTrade.Item(RowCnt, COL_E바코드).ToString, 12)
 
-                    blueBird.PrintText(PName_1 & " " & Format(dQty, "").PadLeft(2) & "  " & Format(dPriE, "#,##0").PadLeft(7) & ControlChars.NewLine, Font)
-                    ' Column 12 prints beside the discount and column 2 beside the amount. This
-                    ' differs from the header order.
-                    blueBird.PrintText(sToal & " " & Format(dPriD, "#,##0").PadLeft(7) & ControlChars.NewLine, Font)
-                    blueBird.PrintText(s_pBarcode & " " & Format(dAmt, "#,##0").PadLeft(7) & ControlChars.NewLine, Font)
+                    blueBird.PrintText(PName_1 & " " & Format(dQty, "").PadLeft(2) & "  " & Format(dPrice, "#,##0").PadLeft(7) & ControlChars.NewLine, Font)
+                    blueBird.PrintText(s_pBarcode & " " & Format(dDisc, "#,##0").PadLeft(7) & ControlChars.NewLine, Font)
+                    blueBird.PrintText(s_pNorm & " " & Format(dAmt, "#,##0").PadLeft(7) & ControlChars.NewLine, Font)
                     i = i + 1
                 End If
             Next
@@ -245,27 +234,27 @@ Partial Public Class FrmInput
                 If Val(DGTrade.Item(RowCnt, 5)) < 0 Then
 
                     dQty = IIf(Trim(DGTrade.Item(RowCnt, 5).ToString) = "0", "1", DGTrade.Item(RowCnt, 5).ToString)
-                    dPriE = Trim((DGTrade.Item(RowCnt, 6).ToString))
-                    dPriD = Trim((DGTrade.Item(RowCnt, COL_E할일액_수발주구분.ToString)))
+                    dPrice = Trim(DGTrade.Item(RowCnt, 6).ToString)
+                    dDisc = Trim(DGTrade.Item(RowCnt, COL_E할일액_수발주구분))
                     ' Return amounts come out negative. For example, -2 x 1,000 - 0 = -2,000.
-                    dAmt = Format((dQty * dPriE - (dPriD)), "#,##0")
-                    samt1 = samt1 + dAmt
+                    dAmt = Format(dQty * dPrice - dDisc, "#,##0")
+                    sRetAmt = sRetAmt + dAmt
                     PCnt = PCnt + Val(dQty)
 
-                    PName_1 = RPad(DGTrade.Item(RowCnt, 1).ToString, COL_E상품코드)
-                    s_pBarcode = RPad(DGTrade.Item(RowCnt, 2).ToString, COL_E바코드)
-                    sToal = RPad(DGTrade.Item(RowCnt, COL_E바코드).ToString, COL_E바코드)
+                    PName_1 = RPad(DGTrade.Item(RowCnt, 1).ToString, 10)
+                    s_pNorm = RPad(DGTrade.Item(RowCnt, 2).ToString, 12)
+                    s_pBarcode = RPad(DGTrade.Item(RowCnt, COL_E바코드).ToString, 12)
 
-                    blueBird.PrintText(PName_1 & " " & Format(dQty, "").PadLeft(2) & "  " & Format(dPriE, "#,##0").PadLeft(7) & ControlChars.NewLine, Font)
-                    blueBird.PrintText(sToal & " " & Format(dPriD, "#,##0").PadLeft(7) & ControlChars.NewLine, Font)
-                    blueBird.PrintText(s_pBarcode & " " & Format(dAmt, "#,##0").PadLeft(7) & ControlChars.NewLine, Font)
+                    blueBird.PrintText(PName_1 & " " & Format(dQty, "").PadLeft(2) & "  " & Format(dPrice, "#,##0").PadLeft(7) & ControlChars.NewLine, Font)
+                    blueBird.PrintText(s_pBarcode & " " & Format(dDisc, "#,##0").PadLeft(7) & ControlChars.NewLine, Font)
+                    blueBird.PrintText(s_pNorm & " " & Format(dAmt, "#,##0").PadLeft(7) & ControlChars.NewLine, Font)
 
                     i = i + 1
                 End If
             Next
             If i > 0 Then
                 blueBird.PrintText("--------------------------------" & ControlChars.NewLine, Font)
-                blueBird.PrintText("반품합계(" & i.ToString.PadLeft(2) & "건):" & Format(samt1, "#,##0").PadLeft(17) & ControlChars.NewLine, 1)
+                blueBird.PrintText("반품합계(" & i.ToString.PadLeft(2) & "건):" & Format(sRetAmt, "#,##0").PadLeft(17) & ControlChars.NewLine, 1)
                 blueBird.PrintText("================================" & ControlChars.NewLine, Font)
             End If
             If PrtTotalCnt_Opt = "True" Then
@@ -274,14 +263,14 @@ Partial Public Class FrmInput
             End If
             If PrtTotalVeiw_Opt = "True" Then
                 ' Returns are already negative, so this sum is the net total.
-                blueBird.PrintText("합계: " & Format(sAmt + samt1, "#,##0").PadLeft(10) & ControlChars.NewLine, 8)
+                blueBird.PrintText("합계: " & Format(sAmt + sRetAmt, "#,##0").PadLeft(10) & ControlChars.NewLine, 8)
                 blueBird.PrintText("--------------------------------" & ControlChars.NewLine, Font)
 
             End If
             If PrtPointVeiw_Opt = "True" Then
                 ' Points are looked up with g_sCusTomCode, not txtCcode.Text.
-                dPersonalID = Val(GetRecordSVR("customer", "curnpoint", "code = '" & Replace(g_sCusTomCode, "'", "''") & "'"))
-                blueBird.PrintText("누적포인트: " & Format(dPersonalID, "#,##0").PadLeft(20) & ControlChars.NewLine, Font)
+                dPoint = Val(GetRecordSVR("customer", "curnpoint", "code = '" & Replace(g_sCusTomCode, "'", "''") & "'"))
+                blueBird.PrintText("누적포인트: " & Format(dPoint, "#,##0").PadLeft(20) & ControlChars.NewLine, Font)
             End If
             If PrtToipVeiw_Opt = "True" Then
                 blueBird.PrintText("당일입금액: " & Format(ctamt, "#,##0").PadLeft(20) & ControlChars.NewLine, Font)
@@ -296,7 +285,7 @@ Partial Public Class FrmInput
             If PrtNowMisuVeiw_Opt = "True" Then
                 ' This adds the net total to the stored balance without subtracting today's
                 ' payments. For example, 30,000 + 4,300 - 2,000 = 32,300.
-                blueBird.PrintText("현  미수액: " & Format(ctmisu + sAmt + samt1, "#,##0").PadLeft(20) & ControlChars.NewLine, Font)
+                blueBird.PrintText("현  미수액: " & Format(ctmisu + sAmt + sRetAmt, "#,##0").PadLeft(20) & ControlChars.NewLine, Font)
             End If
 
             If PrintMemo_Opt <> "" Then

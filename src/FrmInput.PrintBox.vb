@@ -13,16 +13,14 @@ Partial Public Class FrmInput
     Private Sub Blue_Print1300_Box()
         Dim I As Integer, J As Integer
 
-        Dim Total01 As Double, Total02 As Double
-        Dim Total03 As Double, Total04 As Double
-        Dim Total05 As Double
-        Dim p1t1 As Double
-        Dim p1t2 As Double, p1t3 As Double
-        Dim Bil_Money As Double, Fon_Size As Long
+        Dim dLineAmt As Double, dTotal As Double
+        Dim dSaleAmt As Double, dReturnAmt As Double
+        Dim dTotalQnt As Double
+        Dim dQty As Double
+        Dim dTodayIpgum As Double, dPrice As Double
+        Dim dDisc As Double, Fon_Size As Long
         Dim ProductStr As String, Qty As String
-        Dim bt2(2) As Byte      ' 출력 명령어
-        Dim m_Printer As New Bluebird.BIP.Printer.Printer()
-        Dim Pstring As String = ""
+        Dim oPrinter As New Bluebird.BIP.Printer.Printer()
         Dim mnm, compnm, compsn As String
         Dim ceo As String
         Dim addr1 As String, addr2 As String, tel As String
@@ -33,7 +31,6 @@ Partial Public Class FrmInput
         Dim strSql As String = ""
         Dim sql As String
         Dim strArr() As String
-        Dim imsistr As String
 
         Try
             sql = ""
@@ -50,8 +47,7 @@ Partial Public Class FrmInput
             ' throws here and ends in the Catch, so nothing prints.
             If strSql.Substring(0, 1) <> "e" Then
                 strSql = strSql.Substring(1)
-                imsistr = strSql
-                strArr = imsistr.Split(vbTab)
+                strArr = strSql.Split(vbTab)
                 ' The manager name comes from g_sUsername and not from column 0 of the reply.
                 mnm = g_sUsernm
                 compnm = strArr(1)
@@ -74,8 +70,7 @@ Partial Public Class FrmInput
             strSql = GetSQLResult(sql)
             If strSql.Substring(0, 1) <> "e" Then
                 strSql = strSql.Substring(1)
-                imsistr = strSql
-                strArr = imsistr.Split(vbTab)
+                strArr = strSql.Split(vbTab)
                 cusnm = strArr(0)
                 cusceo = strArr(1)
                 cuaddr1 = strArr(2)
@@ -100,11 +95,10 @@ Partial Public Class FrmInput
             strSql = GetSQLResult(sql)
             If strSql.Substring(0, 1) <> "e" Then
                 strSql = strSql.Substring(1)
-                imsistr = strSql
-                strArr = imsistr.Split(vbTab)
+                strArr = strSql.Split(vbTab)
                 ' Today's payment counts the amount plus the discount, so 50,000 received with a
                 ' 2,000 discount counts as 52,000.
-                p1t2 = Val(strArr(0)) + Val(strArr(1))
+                dTodayIpgum = Val(strArr(0)) + Val(strArr(1))
             Else
                 MessageBox.Show("통신 상태가 좋지 못합니다.")
                 Exit Sub
@@ -116,159 +110,158 @@ Partial Public Class FrmInput
                 Fon_Size = 0
             End If
 
-            If Not m_Printer.Open(0) Then  ' 프린터 포트
+            If Not oPrinter.Open(0) Then  ' 프린터 포트
                 MessageBox.Show("Open Error")
                 Exit Sub
             End If
 
-            m_Printer.SetDensity(4)
-            m_Printer.SetLineSpacing(24)
+            oPrinter.SetDensity(4)
+            oPrinter.SetLineSpacing(24)
 
-            m_Printer.RegisterFontType(2)
+            oPrinter.RegisterFontType(2)
 
             If PrtTitleVeiw_Opt = "True" Then
                 If m_eBSG = enmBuySellGubun.BSG_주문 Then
-                    m_Printer.PrintText("주 문 서" & vbCrLf, 58)
+                    oPrinter.PrintText("주 문 서" & vbCrLf, 58)
                 Else
-                    m_Printer.PrintText(PrintTitle_Opt & vbCrLf, 58)
+                    oPrinter.PrintText(PrintTitle_Opt & vbCrLf, 58)
                 End If
             End If
 
-            m_Printer.PrintText(" " & vbCrLf, Fon_Size)
+            oPrinter.PrintText(" " & vbCrLf, Fon_Size)
 
             If PrtDateVeiw_Opt = "True" Then
-                m_Printer.PrintText("발행  일시: " & Format(Now, "yyyy-MM-dd HH:mm:ss") & vbCrLf, Fon_Size)
+                oPrinter.PrintText("발행  일시: " & Format(Now, "yyyy-MM-dd HH:mm:ss") & vbCrLf, Fon_Size)
             End If
 
             If PrtGongVeiw_Opt = "True" Then
-                m_Printer.PrintText("================================" & vbCrLf, Fon_Size)
+                oPrinter.PrintText("================================" & vbCrLf, Fon_Size)
                 ' Adding 8 to the font code keeps section headings on the same size option as the
                 ' body.
-                m_Printer.PrintText("   공  급  자   " & vbCrLf, 8 + Fon_Size)
-                m_Printer.PrintText("================================" & vbCrLf, Fon_Size)
-                m_Printer.PrintText("공  급  자: " & compnm & vbCrLf, Fon_Size)
-                m_Printer.PrintText("사업자  NO: " & compsn & vbCrLf, Fon_Size)
-                m_Printer.PrintText("대  표  자: " & ceo & vbCrLf, Fon_Size)
-                m_Printer.PrintText("담  당  자: " & mnm & vbCrLf, Fon_Size)
-                m_Printer.PrintText("담당자  HP: " & g_sUserhp & vbCrLf, Fon_Size)
-                m_Printer.PrintText("주      소: " & addr1 & addr2 & vbCrLf, Fon_Size)
-                m_Printer.PrintText("전화  번호: " & tel & vbCrLf, Fon_Size)
+                oPrinter.PrintText("   공  급  자   " & vbCrLf, 8 + Fon_Size)
+                oPrinter.PrintText("================================" & vbCrLf, Fon_Size)
+                oPrinter.PrintText("공  급  자: " & compnm & vbCrLf, Fon_Size)
+                oPrinter.PrintText("사업자  NO: " & compsn & vbCrLf, Fon_Size)
+                oPrinter.PrintText("대  표  자: " & ceo & vbCrLf, Fon_Size)
+                oPrinter.PrintText("담  당  자: " & mnm & vbCrLf, Fon_Size)
+                oPrinter.PrintText("담당자  HP: " & g_sUserhp & vbCrLf, Fon_Size)
+                oPrinter.PrintText("주      소: " & addr1 & addr2 & vbCrLf, Fon_Size)
+                oPrinter.PrintText("전화  번호: " & tel & vbCrLf, Fon_Size)
             End If
 
             If PrtBatVeiw_Opt = "True" Then
-                m_Printer.PrintText("================================" & vbCrLf, Fon_Size)
-                m_Printer.PrintText("   공급받는자   " & vbCrLf, 8 + Fon_Size)
-                m_Printer.PrintText("================================" & vbCrLf, Fon_Size)
-                m_Printer.PrintText("공급받는자: " & cusnm & vbCrLf, Fon_Size)
-                m_Printer.PrintText("대  표  자: " & cusceo & vbCrLf, Fon_Size)
-                m_Printer.PrintText("주      소: " & cuaddr1 & cuaddr2 & vbCrLf, Fon_Size)
-                m_Printer.PrintText("전화  번호: " & custel & vbCrLf, Fon_Size)
+                oPrinter.PrintText("================================" & vbCrLf, Fon_Size)
+                oPrinter.PrintText("   공급받는자   " & vbCrLf, 8 + Fon_Size)
+                oPrinter.PrintText("================================" & vbCrLf, Fon_Size)
+                oPrinter.PrintText("공급받는자: " & cusnm & vbCrLf, Fon_Size)
+                oPrinter.PrintText("대  표  자: " & cusceo & vbCrLf, Fon_Size)
+                oPrinter.PrintText("주      소: " & cuaddr1 & cuaddr2 & vbCrLf, Fon_Size)
+                oPrinter.PrintText("전화  번호: " & custel & vbCrLf, Fon_Size)
             End If
 
-            m_Printer.PrintText(" " & vbCrLf, Fon_Size)
-            m_Printer.PrintText("================================" & vbCrLf, Fon_Size)
-            m_Printer.PrintText("    판    매    " & vbCrLf, 8 + Fon_Size)
+            oPrinter.PrintText(" " & vbCrLf, Fon_Size)
+            oPrinter.PrintText("================================" & vbCrLf, Fon_Size)
+            oPrinter.PrintText("    판    매    " & vbCrLf, 8 + Fon_Size)
 
-            m_Printer.PrintText("================================" & vbCrLf, Fon_Size)
-            m_Printer.PrintText(" 상품명/규격               단가 " & vbCrLf, Fon_Size)
-            m_Printer.PrintText(" 박스/낱개/총수량          금액 " & vbCrLf, Fon_Size)
-            m_Printer.PrintText("--------------------------------" & vbCrLf, Fon_Size)
+            oPrinter.PrintText("================================" & vbCrLf, Fon_Size)
+            oPrinter.PrintText(" 상품명/규격               단가 " & vbCrLf, Fon_Size)
+            oPrinter.PrintText(" 박스/낱개/총수량          금액 " & vbCrLf, Fon_Size)
+            oPrinter.PrintText("--------------------------------" & vbCrLf, Fon_Size)
 
-            Total01 = 0 : Total02 = 0 : Total03 = 0 : Total04 = 0 : Total05 = 0
+            dLineAmt = 0 : dTotal = 0 : dSaleAmt = 0 : dReturnAmt = 0 : dTotalQnt = 0
 
             ' The loop runs over the rows of Traderdt but reads cells from DGTrade, so both must
             ' hold the same rows in the same order.
             For I = 0 To Traderdt.Rows.Count - 1
-                p1t1 = DGTrade.Item(I, 5).ToString  ' 수량
-                p1t3 = Trim(DGTrade.Item(I, 6).ToString)     ' 단가
-                Bil_Money = Trim(DGTrade.Item(I, COL_E할일액_수발주구분.ToString))     ' 할인액
+                dQty = DGTrade.Item(I, 5).ToString  ' 수량
+                dPrice = Trim(DGTrade.Item(I, 6).ToString)     ' 단가
+                dDisc = Trim(DGTrade.Item(I, COL_E할일액_수발주구분))     ' 할인액
                 ' Format rounds the amount to whole units before it is stored back. For example, 3
                 ' × 1,250.5 stores 3,752, so the totals add rounded amounts.
-                Total01 = Format(p1t1 * p1t3 - Bil_Money, "#,##0")  ' 금액
+                dLineAmt = Format(dQty * dPrice - dDisc, "#,##0")  ' 금액
                 ' A zero or negative amount goes into the return total.
-                If Total01 > 0 Then
-                    Total03 = Total03 + Total01
+                If dLineAmt > 0 Then
+                    dSaleAmt = dSaleAmt + dLineAmt
                 Else
-                    Total04 = Total04 + Total01
+                    dReturnAmt = dReturnAmt + dLineAmt
                 End If
-                Total02 = Total02 + Total01
-                Total05 = Total05 + Val(p1t1)
+                dTotal = dTotal + dLineAmt
+                dTotalQnt = dTotalQnt + Val(dQty)
 
-                ' COL_E상품코드 serves here as a width of 10 characters.
-                ProductStr = RPad(DGTrade.Item(I, 1).ToString & "/" & DGTrade.Item(I, 2).ToString, COL_E상품코드)
+                ProductStr = RPad(DGTrade.Item(I, 1).ToString & "/" & DGTrade.Item(I, 2).ToString, 10)
                 ' 19 characters plus a space plus the 12-wide amount fill the 32-character rule
                 ' width.
                 Qty = (DGTrade.Item(I, 3).ToString & "/" & DGTrade.Item(I, 4).ToString & "/" & DGTrade.Item(I, 5).ToString).PadRight(19)
 
-                m_Printer.PrintText(ProductStr & "  " & Format(p1t3, "#,##0").PadLeft(COL_E상품코드) & vbCrLf, Fon_Size)
+                oPrinter.PrintText(ProductStr & "  " & Format(dPrice, "#,##0").PadLeft(10) & vbCrLf, Fon_Size)
                 '상품 금액
-                m_Printer.PrintText(Qty & " " & Format(Total01, "#,##0").PadLeft(COL_E바코드).Substring(0, COL_E바코드) & vbCrLf, Fon_Size)
+                oPrinter.PrintText(Qty & " " & Format(dLineAmt, "#,##0").PadLeft(12).Substring(0, 12) & vbCrLf, Fon_Size)
             Next I
 
-            m_Printer.PrintText("--------------------------------" & vbCrLf, Fon_Size)
-            m_Printer.PrintText("소계(품목수량:" & Traderdt.Rows.Count.ToString.PadLeft(2) & "건):" & Format(Total02, "#,##0").PadLeft(COL_E바코드) & vbCrLf, Fon_Size)
-            m_Printer.PrintText("================================" & vbCrLf, Fon_Size)
-            m_Printer.PrintText("정상매출액: " & Format(Total03, "#,##0").PadLeft(20) & vbCrLf, Fon_Size)
-            m_Printer.PrintText("반품매출액: " & Format(Total04, "#,##0").PadLeft(20) & vbCrLf, Fon_Size)
-            m_Printer.PrintText("--------------------------------" & vbCrLf, Fon_Size)
+            oPrinter.PrintText("--------------------------------" & vbCrLf, Fon_Size)
+            oPrinter.PrintText("소계(품목수량:" & Traderdt.Rows.Count.ToString.PadLeft(2) & "건):" & Format(dTotal, "#,##0").PadLeft(12) & vbCrLf, Fon_Size)
+            oPrinter.PrintText("================================" & vbCrLf, Fon_Size)
+            oPrinter.PrintText("정상매출액: " & Format(dSaleAmt, "#,##0").PadLeft(20) & vbCrLf, Fon_Size)
+            oPrinter.PrintText("반품매출액: " & Format(dReturnAmt, "#,##0").PadLeft(20) & vbCrLf, Fon_Size)
+            oPrinter.PrintText("--------------------------------" & vbCrLf, Fon_Size)
 
             If PrtTotalCnt_Opt = "True" Then
-                m_Printer.PrintText("총수량합계: " & Format(Total05, "#,##0").PadLeft(20) & vbCrLf, Fon_Size)
+                oPrinter.PrintText("총수량합계: " & Format(dTotalQnt, "#,##0").PadLeft(20) & vbCrLf, Fon_Size)
             End If
 
             If PrtTotalVeiw_Opt = "True" Then
-                m_Printer.PrintText("합계: " & Format(Total02, "#,##0").PadLeft(COL_E상품코드) & vbCrLf, 8)
-                m_Printer.PrintText(" " & vbCrLf, Fon_Size)
-                m_Printer.PrintText("--------------------------------" & vbCrLf, Fon_Size)
+                oPrinter.PrintText("합계: " & Format(dTotal, "#,##0").PadLeft(10) & vbCrLf, 8)
+                oPrinter.PrintText(" " & vbCrLf, Fon_Size)
+                oPrinter.PrintText("--------------------------------" & vbCrLf, Fon_Size)
             End If
 
             If PrtPointVeiw_Opt = "True" Then
                 Dim curPOINT As Double
                 ' Points are read at print time for g_sCusTomCode.
                 curPOINT = Val(GetRecordSVR("customer", "curnpoint", "code = '" & g_sCusTomCode.Replace("'", "''") & "'"))
-                m_Printer.PrintText("누적포인트: " & Format(curPOINT, "#,##0").PadLeft(20) & vbCrLf, Fon_Size)
+                oPrinter.PrintText("누적포인트: " & Format(curPOINT, "#,##0").PadLeft(20) & vbCrLf, Fon_Size)
             End If
 
             If PrtToipVeiw_Opt = "True" Then
-                m_Printer.PrintText("당일입금액: " & Format(p1t2, "#,##0").PadLeft(20) & vbCrLf, Fon_Size)
+                oPrinter.PrintText("당일입금액: " & Format(dTodayIpgum, "#,##0").PadLeft(20) & vbCrLf, Fon_Size)
             End If
 
             If PrtOldMisuVeiw_Opt = "True" Then
                 ' The previous balance adds today's payment back. With a balance of 130,000 and
                 ' 52,000 paid today, it prints 182,000.
-                m_Printer.PrintText("전  미수액: " & Format(curr_baln + p1t2, "#,##0").PadLeft(20) & vbCrLf, Fon_Size)
+                oPrinter.PrintText("전  미수액: " & Format(curr_baln + dTodayIpgum, "#,##0").PadLeft(20) & vbCrLf, Fon_Size)
             End If
 
             If PrtNowMisuVeiw_Opt = "True" Then
-                ' Returns are already negative in Total04. With a balance of 130,000, sales of
+                ' Returns are already negative in dReturnAmt. With a balance of 130,000, sales of
                 ' 80,000 and returns of -10,000, it prints 200,000.
-                m_Printer.PrintText("현  미수액: " & Format(curr_baln + Total03 + Total04, "#,##0").PadLeft(20) & vbCrLf, Fon_Size)
+                oPrinter.PrintText("현  미수액: " & Format(curr_baln + dSaleAmt + dReturnAmt, "#,##0").PadLeft(20) & vbCrLf, Fon_Size)
             End If
 
             If PrintMemo_Opt <> "" Then
-                m_Printer.PrintText("================================" & vbCrLf, Fon_Size)
-                m_Printer.PrintText(PrintMemo_Opt & vbCrLf, Fon_Size)
+                oPrinter.PrintText("================================" & vbCrLf, Fon_Size)
+                oPrinter.PrintText(PrintMemo_Opt & vbCrLf, Fon_Size)
             End If
 
             If PrtSainVeiw_Opt = "True" Then
-                m_Printer.PrintText("================================" & vbCrLf, Fon_Size)
-                m_Printer.PrintText(vbCrLf, Fon_Size)
-                m_Printer.PrintText("서명 : " & vbCrLf, 8)
-                m_Printer.PrintText(vbCrLf, Fon_Size)
-                m_Printer.PrintText("================================" & vbCrLf, Fon_Size)
+                oPrinter.PrintText("================================" & vbCrLf, Fon_Size)
+                oPrinter.PrintText(vbCrLf, Fon_Size)
+                oPrinter.PrintText("서명 : " & vbCrLf, 8)
+                oPrinter.PrintText(vbCrLf, Fon_Size)
+                oPrinter.PrintText("================================" & vbCrLf, Fon_Size)
             End If
 
             ' The loop prints PrintBlank_Opt + 1 blank lines. An empty option prints one.
             For J = 0 To Val(PrintBlank_Opt)
-                m_Printer.PrintText(vbCrLf, 0)
+                oPrinter.PrintText(vbCrLf, 0)
             Next
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
             ' This runs on every exit from the Try, including the early Exit Sub paths and the
             ' exceptions shown by the Catch.
-            m_Printer.WaitUntilPrintEnd()
-            m_Printer.Close()
+            oPrinter.WaitUntilPrintEnd()
+            oPrinter.Close()
         End Try
     End Sub
 

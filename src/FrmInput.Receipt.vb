@@ -12,25 +12,22 @@ Partial Public Class FrmInput
 	''' </summary>
 	Private Sub Blue_Print1300_Big_Rec()
         Dim Blue_Printer As New Bluebird.BIP.Printer.Printer
-        Dim ReturnLine As String = ""
-        Dim Count As Long = 0
-        Dim NidSn_Sign() As Byte
+        Dim nFont As Long = 0
 
-        Dim u_sumsale As Double = 0
+        Dim 할인합계 As Double = 0
         Dim rdr_sort() As String
-        Dim 전미수뽑았냐, 입금액, 할인액, 입금미수 As Double
+        Dim 전미수액, 입금액, 할인액, 입금합계 As Double
         Dim i As Integer
 
-        Dim rcompname, rceoname, Msg, rsn, rcusAddr1, rcusAddr2, rcustel As String
-        Dim rAddr1, rAddr2, rTel As String
-        Dim rcuscompname, rcusceoname, rcusname As String
+        Dim rcuscompname, rcusceoname, Msg, rsn, rsupAddr1, rsupAddr2, rsuptel As String
+        Dim rcusAddr1, rcusAddr2, rcustel As String
+        Dim rsupcompname, rsupceoname, rsupname As String
         Dim sql As String
-        Dim strTmp As String
+        Dim sDate As String
 
-        NidSn_Sign = New Byte(2) {}
         입금액 = 0
-        입금미수 = 0
-        전미수뽑았냐 = 0
+        입금합계 = 0
+        전미수액 = 0
         할인액 = 0
 
 
@@ -57,12 +54,12 @@ Partial Public Class FrmInput
             rdr_sort = Msg.Split(vbTab)
 
             ' The staff name comes from g_sUsernm, so u.name at index 0 is not used.
-            rcusname = g_sUsernm
-            rcuscompname = rdr_sort(1)
-            rcusceoname = rdr_sort(2)
-            rcusAddr1 = rdr_sort(3)
-            rcusAddr2 = rdr_sort(4)
-            rcustel = rdr_sort(5)
+            rsupname = g_sUsernm
+            rsupcompname = rdr_sort(1)
+            rsupceoname = rdr_sort(2)
+            rsupAddr1 = rdr_sort(3)
+            rsupAddr2 = rdr_sort(4)
+            rsuptel = rdr_sort(5)
             rsn = rdr_sort(6)
 
             sql = ""
@@ -83,19 +80,19 @@ Partial Public Class FrmInput
 
             ' Index 5 is curn_baln_buy and index 6 is curn_baln_sale. The balance used below is
             ' sale minus buy.
-            rcompname = rdr_sort(0)
-            rceoname = rdr_sort(1)
-            rAddr1 = rdr_sort(2)
-            rAddr2 = rdr_sort(3)
-            rTel = rdr_sort(4)
-            전미수뽑았냐 = Val(rdr_sort(6)) - Val(rdr_sort(5))
+            rcuscompname = rdr_sort(0)
+            rcusceoname = rdr_sort(1)
+            rcusAddr1 = rdr_sort(2)
+            rcusAddr2 = rdr_sort(3)
+            rcustel = rdr_sort(4)
+            전미수액 = Val(rdr_sort(6)) - Val(rdr_sort(5))
 
-            ' The option is compared as the string "True". Count is added to every font argument,
+            ' The option is compared as the string "True". nFont is added to every font argument,
             ' so it shifts all lines by one font type.
             If modMain.PrintFont_Opt = "True" Then   '인쇄 폰트 유무에 따라 폰트크기 조절
-                Count = 1
+                nFont = 1
             Else
-                Count = 0
+                nFont = 0
             End If
 
 
@@ -110,86 +107,81 @@ Partial Public Class FrmInput
             Blue_Printer.RegisterFontType(2)
 
             Blue_Printer.PrintText(modMain.PrintTitle_Opt & vbCrLf, 58)
-            Blue_Printer.PrintText(" " & vbCrLf, Count)
+            Blue_Printer.PrintText(" " & vbCrLf, nFont)
 
-            Blue_Printer.PrintText("발행  일시: " & Format(Now, "yyyy-MM-dd HH:mm:ss") & vbCrLf, Count)
-            Blue_Printer.PrintText("================================" & vbCrLf, Count)
-            Blue_Printer.PrintText("   공  급  자   " & vbCrLf, 8 + Count)
-            Blue_Printer.PrintText("================================" & vbCrLf, Count)
-            Blue_Printer.PrintText("공  급  자: " & rcuscompname & vbCrLf, Count)
-            Blue_Printer.PrintText("사업자  NO: " & rsn & vbCrLf, Count)
-            Blue_Printer.PrintText("대  표  자: " & rcusceoname & vbCrLf, Count)
-            Blue_Printer.PrintText("담  당  자: " & rcusname & vbCrLf, Count)
-            Blue_Printer.PrintText("담당자  HP: " & (g_sUserhp) & vbCrLf, Count)
-            Blue_Printer.PrintText("주      소: " & rcusAddr1 & rcusAddr2 & vbCrLf, Count)
-            Blue_Printer.PrintText("전화  번호: " & rcustel & vbCrLf, Count)
-            Blue_Printer.PrintText("================================" & vbCrLf, Count)
-            Blue_Printer.PrintText("   공급받는자   " & vbCrLf, 8 + Count)
-            Blue_Printer.PrintText("================================" & vbCrLf, Count)
-            Blue_Printer.PrintText("공급받는자: " & rcompname & vbCrLf, Count)
-            Blue_Printer.PrintText("대  표  자: " & rceoname & vbCrLf, Count)
-            Blue_Printer.PrintText("주      소: " & rAddr1 & rAddr2 & vbCrLf, Count)
-            Blue_Printer.PrintText("전화  번호: " & rTel & vbCrLf, Count)
-            Blue_Printer.PrintText(" " & vbCrLf, Count)
-            Blue_Printer.PrintText("================================" & vbCrLf, Count)
-            Blue_Printer.PrintText("    입금내역    " & vbCrLf, 8 + Count)
-            Blue_Printer.PrintText("================================" & vbCrLf, Count)
-            Blue_Printer.PrintText("  입금일자     입금액   할인액  " & vbCrLf, Count)
-            Blue_Printer.PrintText("--------------------------------" & vbCrLf, Count)
+            Blue_Printer.PrintText("발행  일시: " & Format(Now, "yyyy-MM-dd HH:mm:ss") & vbCrLf, nFont)
+            Blue_Printer.PrintText("================================" & vbCrLf, nFont)
+            Blue_Printer.PrintText("   공  급  자   " & vbCrLf, 8 + nFont)
+            Blue_Printer.PrintText("================================" & vbCrLf, nFont)
+            Blue_Printer.PrintText("공  급  자: " & rsupcompname & vbCrLf, nFont)
+            Blue_Printer.PrintText("사업자  NO: " & rsn & vbCrLf, nFont)
+            Blue_Printer.PrintText("대  표  자: " & rsupceoname & vbCrLf, nFont)
+            Blue_Printer.PrintText("담  당  자: " & rsupname & vbCrLf, nFont)
+            Blue_Printer.PrintText("담당자  HP: " & g_sUserhp & vbCrLf, nFont)
+            Blue_Printer.PrintText("주      소: " & rsupAddr1 & rsupAddr2 & vbCrLf, nFont)
+            Blue_Printer.PrintText("전화  번호: " & rsuptel & vbCrLf, nFont)
+            Blue_Printer.PrintText("================================" & vbCrLf, nFont)
+            Blue_Printer.PrintText("   공급받는자   " & vbCrLf, 8 + nFont)
+            Blue_Printer.PrintText("================================" & vbCrLf, nFont)
+            Blue_Printer.PrintText("공급받는자: " & rcuscompname & vbCrLf, nFont)
+            Blue_Printer.PrintText("대  표  자: " & rcusceoname & vbCrLf, nFont)
+            Blue_Printer.PrintText("주      소: " & rcusAddr1 & rcusAddr2 & vbCrLf, nFont)
+            Blue_Printer.PrintText("전화  번호: " & rcustel & vbCrLf, nFont)
+            Blue_Printer.PrintText(" " & vbCrLf, nFont)
+            Blue_Printer.PrintText("================================" & vbCrLf, nFont)
+            Blue_Printer.PrintText("    입금내역    " & vbCrLf, 8 + nFont)
+            Blue_Printer.PrintText("================================" & vbCrLf, nFont)
+            Blue_Printer.PrintText("  입금일자     입금액   할인액  " & vbCrLf, nFont)
+            Blue_Printer.PrintText("--------------------------------" & vbCrLf, nFont)
 
 
-            ' Column 0 is the date, column 2 the amount and column 3 the discount. u_sumsale sums
-            ' the discounts, and 입금미수 sums amount plus discount.
+            ' Column 0 is the date, column 2 the amount and column 3 the discount. 할인합계 sums
+            ' the discounts, and 입금합계 sums amount plus discount.
             For i = 0 To m_RowCount - 1
-                strTmp = Trim(Me.DGReceive.Item(i, 0).ToString()) ' 입금일자 
+                sDate = Trim(Me.DGReceive.Item(i, 0).ToString()) ' 입금일자 
                 입금액 = Val(CurrenceNum(Trim(Me.DGReceive.Item(i, 2).ToString()))) ' 입금액
                 할인액 = Val(CurrenceNum(Trim(Me.DGReceive.Item(i, 3).ToString()))) '할인액
-                u_sumsale = u_sumsale + 할인액
-                입금미수 = 입금미수 + 입금액 + 할인액
+                할인합계 = 할인합계 + 할인액
+                입금합계 = 입금합계 + 입금액 + 할인액
 
-                Blue_Printer.PrintText(" " & strTmp & MFormat(입금액).PadLeft(11) & MFormat(CDbl(할인액)).PadLeft(8) & vbCrLf, Count)
+                Blue_Printer.PrintText(" " & sDate & MFormat(입금액).PadLeft(11) & MFormat(할인액).PadLeft(8) & vbCrLf, nFont)
 
             Next
 
-            Blue_Printer.PrintText("--------------------------------" & vbCrLf, Count)
+            Blue_Printer.PrintText("--------------------------------" & vbCrLf, nFont)
             ' This total leaves out discounts. For payments of 10,000 and 5,000 with discounts of
-            ' 500 and 0, 입금미수 is 15,500, u_sumsale is 500, and 15,000 is printed.
-            Blue_Printer.PrintText("합계: " & Format((입금미수 - u_sumsale), "#,##0").PadLeft(10) & vbCrLf, 8)
-            Blue_Printer.PrintText(" " & vbCrLf, Count)
+            ' 500 and 0, 입금합계 is 15,500, 할인합계 is 500, and 15,000 is printed.
+            Blue_Printer.PrintText("합계: " & Format((입금합계 - 할인합계), "#,##0").PadLeft(10) & vbCrLf, 8)
+            Blue_Printer.PrintText(" " & vbCrLf, nFont)
 
-            Blue_Printer.PrintText("--------------------------------" & vbCrLf, Count)
+            Blue_Printer.PrintText("--------------------------------" & vbCrLf, nFont)
 
             If modMain.PrtPointVeiw_Opt = "True" Then
                 Dim dPoint As Double
 
                 ' Points are looked up by g_sCusTomCode, not by txtCcode.
                 dPoint = Val(GetRecordSVR("customer", "curnpoint", "code = '" & Replace(g_sCusTomCode, "'", "''") & "'"))
-                Blue_Printer.PrintText("누적포인트: " & Format(dPoint, "#,##0").PadLeft(20) & vbCrLf, Count)
+                Blue_Printer.PrintText("누적포인트: " & Format(dPoint, "#,##0").PadLeft(20) & vbCrLf, nFont)
             End If
 
             ' The balance is treated as already reduced by these payments, so amounts plus
             ' discounts are added back. A balance of 50,000 after 15,500 prints 65,500 here.
-            Blue_Printer.PrintText("전  미수액: " & Format(전미수뽑았냐 + (입금미수), "#,##0").PadLeft(20) & vbCrLf, Count)
+            Blue_Printer.PrintText("전  미수액: " & Format(전미수액 + (입금합계), "#,##0").PadLeft(20) & vbCrLf, nFont)
 
 
-            Dim j As Double
-
-
-            j = 전미수뽑았냐 - 입금미수
-
-            Blue_Printer.PrintText("현  미수액: " & Format(전미수뽑았냐, "#,##0").PadLeft(20) & vbCrLf, Count)
+            Blue_Printer.PrintText("현  미수액: " & Format(전미수액, "#,##0").PadLeft(20) & vbCrLf, nFont)
 
             If modMain.PrintMemo_Opt <> "" Then
-                Blue_Printer.PrintText("================================" & vbCrLf, Count)
-                Blue_Printer.PrintText(modMain.PrintMemo_Opt & vbCrLf, Count)
+                Blue_Printer.PrintText("================================" & vbCrLf, nFont)
+                Blue_Printer.PrintText(modMain.PrintMemo_Opt & vbCrLf, nFont)
             End If
 
-            Blue_Printer.PrintText("================================" & vbCrLf, Count)
-            Blue_Printer.PrintText(vbCrLf, Count)
+            Blue_Printer.PrintText("================================" & vbCrLf, nFont)
+            Blue_Printer.PrintText(vbCrLf, nFont)
             Blue_Printer.PrintText("서명 : " & vbCrLf, 8)
-            Blue_Printer.PrintText(vbCrLf, Count)
+            Blue_Printer.PrintText(vbCrLf, nFont)
 
-            Blue_Printer.PrintText("================================" & vbCrLf, Count)
+            Blue_Printer.PrintText("================================" & vbCrLf, nFont)
 
             ' The bounds are inclusive, so one more line than the option value is fed. An empty
             ' option gives one line.
@@ -214,7 +206,7 @@ Partial Public Class FrmInput
 	Private Sub DGTrade_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGTrade.CurrentCellChanged
         Dim sorder, xCol, xRow As Integer
         Dim pcode As String
-        Dim d_upno, packqnt As Double
+        Dim packqnt As Double
 
         sorder = i_cbWhere.SelectedIndex
         ' Index 0 turns recalculation off.
@@ -222,13 +214,12 @@ Partial Public Class FrmInput
             Exit Sub
         End If
 
-        xRow = (Me.DGTrade.CurrentCell.RowNumber)
+        xRow = Me.DGTrade.CurrentCell.RowNumber
         xCol = Me.DGTrade.CurrentCell.ColumnNumber
 
         ' Rows past the table's are the desktop grid's blank new-entry row, which holds no line.
         If xRow > -1 And xRow < Traderdt.Rows.Count Then
-            pcode = (Me.DGTrade.Item(xRow, COL_E상품코드))
-            d_upno = Val(Me.DGTrade.Item(xRow, 4))
+            pcode = Me.DGTrade.Item(xRow, COL_E상품코드)
 
             Select Case xCol
 

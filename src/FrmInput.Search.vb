@@ -27,7 +27,6 @@ Partial Public Class FrmInput
 
             ' Options are stored as the strings "True"/"False", not as Booleans.
             If PrintPreviewUse_Opt = "True" Then
-                i_iPreview = 0
                 i_iPreview = GetOptionValue("Printer", 0)
                 ' Printer option 0, 1 or 2 picks the slip layout. Any other value shows no preview
                 ' and does nothing. Previewing does not send the data.
@@ -59,7 +58,6 @@ Partial Public Class FrmInput
     Private Sub Print_Start()
         Dim I_iPrint As Int32
         Dim I_iPageCount As Int32 = 1
-        I_iPrint = 0
         ' Any printer value other than 0 to 2 prints nothing, but the data is still sent below.
         I_iPrint = Val(GetOptionValue("Printer", 0))
         I_iPageCount = Val(PrintPageNum_Opt)
@@ -263,8 +261,8 @@ Partial Public Class FrmInput
             Dim sCcode As String = GetRecordSVR("product_m", "ccode", "code = '" & Replace(sPcode, "'", "''") & "' ")
             If sCcode <> "" Then
                 Dim sCompName As String = GetRecordSVR("customer", "compname", "code = '" & Replace(sCcode, "'", "''") & "' ")
-                txtCName.Text = sCompName.ToString
-                txtCcode.Text = sCcode.ToString
+                txtCName.Text = sCompName
+                txtCcode.Text = sCcode
             End If
 
         Catch ex As Exception

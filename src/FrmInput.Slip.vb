@@ -8,11 +8,6 @@ Partial Public Class FrmInput
     Private Sub Blue_print()
         Dim myPrinter As New Bluebird.BIP.Printer.Printer
         Dim nCnt As Integer
-        Dim Bufo() As Byte
-        Dim print_data As String
-
-        print_data = ""
-        Dim sms_msg As String = ""
 
         Dim str_sales As String
         Dim str_sales_comp As String
@@ -31,12 +26,11 @@ Partial Public Class FrmInput
 
         Dim sTemp As String
         Dim TempArray() As String
-        Dim Val1 As Double
-        Dim Val2 As Double
-        Dim Val3 As Double
+        Dim dLineAmt As Double
+        Dim dTotalAmt As Double
+        Dim dTotalQnt As Double
         Dim dOldMisu As Double
         Dim dTodayIpgum As Double
-        ReDim Bufo(2)
 
         Dim fonts As Long
 
@@ -173,50 +167,49 @@ Partial Public Class FrmInput
             myPrinter.PrintText(" 상품명/규격       수량    소계 " & vbCrLf, fonts)
             myPrinter.PrintText("--------------------------------" & vbCrLf, fonts)
 
-            Val1 = 0    '부가비용 포함금액
-            Val2 = 0    '총금액 
-            Val3 = 0    '총수량
+            dLineAmt = 0    '부가비용 포함금액
+            dTotalAmt = 0    '총금액 
+            dTotalQnt = 0    '총수량
             Dim i As Integer
-            Dim Str_Buf1 As String
+            Dim str_product As String
 
             For i = 0 To Traderdt.Rows.Count - 1
                 '수량
-                Dim str_buf4 As String
+                Dim str_qty As String
                 ' An empty quantity is printed and counted as 1. Column 5 holds the piece count
                 ' set by SellBuy_Save.
-                str_buf4 = IIf(Trim(DGTrade(i, 5).ToString) = "", "1", DGTrade(i, 5).ToString)
+                str_qty = IIf(Trim(DGTrade(i, 5).ToString) = "", "1", DGTrade(i, 5).ToString)
                 '공급단가
-                Dim str_buf5 As String
-                str_buf5 = Trim(DGTrade(i, 6).ToString)
+                Dim str_price As String
+                str_price = Trim(DGTrade(i, 6).ToString)
                 '소계
-                Val1 = Format(CDbl(str_buf4) * CDbl(str_buf5), "#,##0")
+                dLineAmt = Format(CDbl(str_qty) * CDbl(str_price), "#,##0")
                 '총금액
-                Val2 = Val2 + Val1
+                dTotalAmt = dTotalAmt + dLineAmt
                 '총수량
-                Val3 = Val3 + Val(str_buf4)
+                dTotalQnt = dTotalQnt + Val(str_qty)
 
-                Str_Buf1 = RPad(DGTrade(i, 1).ToString + "/" + DGTrade(i, 2).ToString, 8)
+                str_product = RPad(DGTrade(i, 1).ToString + "/" + DGTrade(i, 2).ToString, 8)
 
-                ' COL_E상품코드 doubles as the pad width of the amount column.
-                myPrinter.PrintText(Str_Buf1 & " " & str_buf4.PadLeft(5) & Format(Val1, "#,##0").PadLeft(COL_E상품코드) & vbCrLf, fonts)
+                myPrinter.PrintText(str_product & " " & str_qty.PadLeft(5) & Format(dLineAmt, "#,##0").PadLeft(10) & vbCrLf, fonts)
 
             Next
 
             myPrinter.PrintText("================================" & vbCrLf, fonts)
 
             If PrtTotalCnt_Opt = "True" Then
-                myPrinter.PrintText("총수량합계: " & Format(Val3, "#,##0").PadLeft(20) & vbCrLf, fonts)
+                myPrinter.PrintText("총수량합계: " & Format(dTotalQnt, "#,##0").PadLeft(20) & vbCrLf, fonts)
             End If
 
             If PrtTotalVeiw_Opt = "True" Then
-                myPrinter.PrintText("합계: " & Format(Val2, "#,##0").PadLeft(COL_E상품코드) & vbCrLf, 8)
+                myPrinter.PrintText("합계: " & Format(dTotalAmt, "#,##0").PadLeft(10) & vbCrLf, 8)
                 myPrinter.PrintText("--------------------------------" & vbCrLf, fonts)
             End If
 
             If PrtPointVeiw_Opt = "True" Then
-                Dim str_point As Double
-                str_point = Val(GetRecordSVR("customer", "curnpoint", "code = '" & Replace(g_sCusTomCode, "'", "''") & "'"))
-                myPrinter.PrintText("누적포인트: " & Format(str_point, "#,##0").PadLeft(20) & vbCrLf, fonts)
+                Dim dPoint As Double
+                dPoint = Val(GetRecordSVR("customer", "curnpoint", "code = '" & Replace(g_sCusTomCode, "'", "''") & "'"))
+                myPrinter.PrintText("누적포인트: " & Format(dPoint, "#,##0").PadLeft(20) & vbCrLf, fonts)
             End If
 
             If PrtToipVeiw_Opt = "True" Then
@@ -230,8 +223,8 @@ Partial Public Class FrmInput
             End If
 
             If PrtNowMisuVeiw_Opt = "True" Then
-                ' The current balance is the stored balance plus this receipt's total (Val2).
-                myPrinter.PrintText("현  미수액: " & Format(dOldMisu + Val2, "#,##0").PadLeft(20) & vbCrLf, fonts)
+                ' The current balance is the stored balance plus this receipt's total (dTotalAmt).
+                myPrinter.PrintText("현  미수액: " & Format(dOldMisu + dTotalAmt, "#,##0").PadLeft(20) & vbCrLf, fonts)
             End If
 
             If PrintMemo_Opt <> "" Then
@@ -266,12 +259,11 @@ Partial Public Class FrmInput
     Private Sub SellBuy_Save()
         Try
             Dim sSpCode As String
-            Dim iRowNo As Integer = 0
-            Dim QNT, SPRICE, DCRATE As Double
+            Dim QNT, TOTQNT, DCAMT As Double
             Dim newrow As DataRow
             Dim QTTY As Double
             Dim iTempStore As Integer
-            Dim lRemainder As Long
+            Dim lStock As Long
             Dim bQnt As Double
             Dim sBcode As String
             Dim scode As Integer
@@ -309,18 +301,18 @@ Partial Public Class FrmInput
             ' CR left in the barcode would split one line into two.
             sBcode = Replace(GetRecordSVR("product_m", "bcode", "code = '" & Replace(sSpCode, "'", "''") & "' "), Chr(13), "")
 
-            ' SPRICE holds the total piece count, not a price: boxes times pack quantity plus
+            ' TOTQNT is the total piece count: boxes times pack quantity plus
             ' loose pieces, e.g. 2 boxes × 12 per pack + 5 = 29. This value goes into column 5,
             ' which the total and the receipt treat as the quantity.
-            SPRICE = QNT * bQnt + QTTY
+            TOTQNT = QNT * bQnt + QTTY
             '수량체크
             If SelectDCKind_Opt = 0 Then
-                DCRATE = Val(TxtDC.Text)
+                DCAMT = Val(TxtDC.Text)
             ElseIf SelectDCKind_Opt = 1 Then
                 ' With option 1 the entered discount is per piece and is multiplied by the piece
                 ' count, e.g. 29 × 100 = 2,900. With option 0 it is used as a fixed amount. Any
-                ' other option value leaves DCRATE at 0.
-                DCRATE = SPRICE * Val(TxtDC.Text)
+                ' other option value leaves DCAMT at 0.
+                DCAMT = TOTQNT * Val(TxtDC.Text)
             End If
 
             If i_cbWhere.SelectedIndex = 2 Then
@@ -331,9 +323,9 @@ Partial Public Class FrmInput
                     ' gives 0.
                     iTempStore = InStr(cbStorage.SelectedItem, " ")
                     scode = Val(Strings.Left(cbStorage.SelectedItem, iTempStore))
-                    lRemainder = Val(GetRecordSVR("invn_real", "qnt", "pcode = '" & Replace(sSpCode, "'", "''") & "' AND scode = " & scode & " AND ocode = " & g_nOcode))
+                    lStock = Val(GetRecordSVR("invn_real", "qnt", "pcode = '" & Replace(sSpCode, "'", "''") & "' AND scode = " & scode & " AND ocode = " & g_nOcode))
                     '재뢰 확인
-                    If lRemainder < SPRICE Then
+                    If lStock < TOTQNT Then
                         If MessageBox.Show("재고가 부족합니다. 그래도 처리하시겠습니까?", "재고부족", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.No Then
                             Exit Sub
                         End If
@@ -344,7 +336,7 @@ Partial Public Class FrmInput
 
             ' A zero piece count is rejected only after the stock prompt. Any nonzero count,
             ' including a negative one, passes.
-            If SPRICE = 0 Then
+            If TOTQNT = 0 Then
                 MessageBox.Show("수량을 정확히 입력하세요.")
                 Exit Sub
             End If
@@ -363,7 +355,7 @@ Partial Public Class FrmInput
             newrow(2) = txtPNorm.Text
             newrow(3) = QNT
             newrow(4) = QTTY
-            newrow(5) = SPRICE
+            newrow(5) = TOTQNT
             newrow(6) = TxtPrice.Text
             If i_cbWhere.SelectedIndex = 0 Then
                 newrow(7) = Format(m_picker1.Value, "yyyy-MM-dd")
@@ -388,7 +380,7 @@ Partial Public Class FrmInput
                 ' This column means different things by mode. In order mode it holds the "1"/"0"
                 ' kind flag from cbDate, and otherwise it holds the discount amount. IntTotal and
                 ' InputSendData rely on this split.
-                newrow(COL_E할일액_수발주구분) = DCRATE
+                newrow(COL_E할일액_수발주구분) = DCAMT
             End If
 
             newrow(COL_E바코드) = sBcode
@@ -406,10 +398,9 @@ Partial Public Class FrmInput
     End Sub
 
     Private Sub IntTotal(ByVal RowCount As Integer)
-        Dim IRowNo As Integer = 0
         Dim lQnt As Long = 0
         Dim dSprice As Double = 0
-        Dim dDcRate As Double = 0
+        Dim dDcAmt As Double = 0
         Dim dTotalPrice As Double = 0
         Dim i As Integer
 
@@ -426,10 +417,10 @@ Partial Public Class FrmInput
                 If i_cbWhere.SelectedIndex <> 0 Then
                     ' The discount is read only outside order mode, because in order mode this
                     ' column holds the "1"/"0" flag, not an amount.
-                    dDcRate = Val(DGTrade(i, COL_E할일액_수발주구분).ToString)
+                    dDcAmt = Val(DGTrade(i, COL_E할일액_수발주구분).ToString)
                 End If
                 ' Each line adds quantity × price − discount, e.g. 29 × 1,000 − 2,900 = 26,100.
-                dTotalPrice = dTotalPrice + ((lQnt * dSprice) - dDcRate)
+                dTotalPrice = dTotalPrice + ((lQnt * dSprice) - dDcAmt)
             Next
 
             TxtTotal.Text = MFormat(dTotalPrice)
@@ -462,7 +453,7 @@ Partial Public Class FrmInput
         If e.KeyCode = Keys.Right Then
         End If
 
-        If e.KeyCode = CType(COL_E특별단가적용, Keys) Then
+        If e.KeyCode = Keys.Enter Then
         End If
     End Sub
 
@@ -506,7 +497,7 @@ Partial Public Class FrmInput
             Case 0
                 '주문
 
-                PnlTrade.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+                PnlTrade.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
                 m_iPricenm = 4
                 m_eBSG = enmBuySellGubun.BSG_주문
                 m_sTblnm = "sale"
@@ -522,7 +513,7 @@ Partial Public Class FrmInput
                 txtCName.Focus()
             Case 1
                 '매입
-                PnlTrade.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(219, Byte), Integer), CType(CType(215, Byte), Integer))
+                PnlTrade.BackColor = System.Drawing.Color.FromArgb(247, 219, 215)
                 m_iPricenm = 3
                 m_eBSG = enmBuySellGubun.BSG_매입
                 m_sTblnm = "buy"
@@ -539,7 +530,7 @@ Partial Public Class FrmInput
 
             Case 2
                 '매출
-                PnlTrade.BackColor = System.Drawing.Color.FromArgb(CType(CType(199, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(199, Byte), Integer))
+                PnlTrade.BackColor = System.Drawing.Color.FromArgb(199, 230, 199)
                 m_iPricenm = 4
                 m_eBSG = enmBuySellGubun.BSG_매출
                 m_sTblnm = "sale"
@@ -626,7 +617,7 @@ Partial Public Class FrmInput
         Dim strsql As String = ""
         '키 입력
         strsql = strsql + g_sLogginID + Chr(9) + g_sUsercode + Chr(9) + strjulbun _
-                + Chr(9) + ((CType(m_eBSG, enmBuySellGubun)) - 1).ToString + Chr(13)
+                + Chr(9) + (m_eBSG - 1).ToString + Chr(13)
 
         Select Case i_cbWhere.SelectedIndex
             Case 0
