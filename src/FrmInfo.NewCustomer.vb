@@ -25,13 +25,13 @@ Partial Public Class FrmInfo
         ' Single quotes are doubled so a code containing an apostrophe stays inside the SQL string
         ' literal.
         If GetSQLCountSVR("customer", "code = '" & Replace(Trim(TxtCusCode.Text), "'", "''") & "' ") <> 0 Then
-            MsgBox(CStr(Trim(TxtCusCode.Text)) & " 는 이미 등록된 코드 입니다.")
+            MsgBox(Trim(TxtCusCode.Text) & " 는 이미 등록된 코드 입니다.")
             TxtCusCode.Focus()
             Exit Sub
         End If
 
         ssact = "020"
-        Dim srtcnt As String
+        Dim sResult As String
         Dim strsend As String = ""
 
         ' Header line: login ID, user code, action "020" and "17", tab-separated and ended by
@@ -40,8 +40,8 @@ Partial Public Class FrmInfo
 
         ' Combo indexes are sent, not item text, so the item order in these combos is part of the
         ' message. No selection sends -1.
-        strsend = strsend & Val(Me.CmbGubun.SelectedIndex) & vbTab
-        strsend = strsend & Val(Me.CmbTax.SelectedIndex) & vbTab
+        strsend = strsend & Me.CmbGubun.SelectedIndex & vbTab
+        strsend = strsend & Me.CmbTax.SelectedIndex & vbTab
         ' The server reads fields by position, so their order must not change, and typed text
         ' goes through FieldText so that a TAB or line break in it cannot shift them.
         strsend = strsend & FieldText(Me.TxtCusCode.Text) & vbTab
@@ -60,10 +60,10 @@ Partial Public Class FrmInfo
         strsend = strsend & FieldText(Me.TxtMemo.Text) & vbTab
         strsend = strsend & g_nOcode & vbCr
 
-        srtcnt = GetSQLResult(strsend)
+        sResult = GetSQLResult(strsend)
 
         ' A reply starting with "e" is a failure. Any other reply is treated as saved.
-        If srtcnt.Substring(0, 1) <> "e" Then
+        If sResult.Substring(0, 1) <> "e" Then
             MessageSave()
         Else
             MessageBox.Show("신규 거래처 등록 오류")

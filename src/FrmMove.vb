@@ -31,7 +31,7 @@ Public Class FrmMove
     ''' Quantity already recorded for the same route, product, day and user. Move_Gubun sets it and
     ''' Save_Move sends it. It is 0 when no such row exists.
     ''' </summary>
-    Private g_pQut As Double
+    Private m_dOldQnt As Double
 
     ''' <summary>
     ''' Row count from the last Load_Move. The print loop and the item total use it, so a query must
@@ -115,7 +115,7 @@ Public Class FrmMove
     End Sub
     Private Sub Load_Storage_Store()
         Dim intLoop As Integer
-        Dim sYYMMDD As String
+        Dim sResult As String
         Dim sline() As String
         Dim SqlQuery As String
         Try
@@ -129,17 +129,17 @@ Public Class FrmMove
             SqlQuery = SqlQuery & " WHERE code > 0 "
             SqlQuery = SqlQuery & " LIMIT 100 "
 
-            sYYMMDD = GetSQLResult(SqlQuery)
+            sResult = GetSQLResult(SqlQuery)
 
             ' The first character of the reply is a status, and "e" means failure. Otherwise it is
             ' stripped and the rest is rows ended by vbCr, with tab-separated fields.
-            If sYYMMDD.Substring(0, 1) <> "e" Then
+            If sResult.Substring(0, 1) <> "e" Then
 
-                sYYMMDD = sYYMMDD.Substring(1)
+                sResult = sResult.Substring(1)
 
                 Me.CmbCulStore.Items.Clear()
                 Me.CmbIpStore.Items.Clear()
-                sline = sYYMMDD.Split(vbCr)
+                sline = sResult.Split(vbCr)
 
                 ' Each row ends with vbCr, so the last split element is empty. That is why the
                 ' loop stops at Length - 2.
@@ -169,15 +169,15 @@ Public Class FrmMove
             SqlQuery = SqlQuery & " WHERE code > 0 "
             SqlQuery = SqlQuery & " LIMIT 100 "
 
-            sYYMMDD = GetSQLResult(SqlQuery)
+            sResult = GetSQLResult(SqlQuery)
 
-            If sYYMMDD.Substring(0, 1) <> "e" Then
+            If sResult.Substring(0, 1) <> "e" Then
 
-                sYYMMDD = sYYMMDD.Substring(1)
+                sResult = sResult.Substring(1)
 
                 Me.CmbCulOffice.Items.Clear()
                 Me.CmbIpOffice.Items.Clear()
-                sline = sYYMMDD.Split(vbCr)
+                sline = sResult.Split(vbCr)
 
                 ' The source and target lists are filled from the same rows in the same order.
                 ' Save_Move relies on this when it compares their indices.
@@ -240,7 +240,7 @@ Public Class FrmMove
     End Sub
     Public Function Load_Move(ByRef DG1 As System.Windows.Forms.DataGrid, ByVal sPcode As String) As Integer
         Dim dt As New DataTable("Invn_move")
-        Dim sYYMMDD As String
+        Dim sResult As String
         Dim SqlQuery As String
         Dim CulOffice As Integer
         Dim CulStore As Integer
@@ -250,7 +250,6 @@ Public Class FrmMove
         Dim spos As Integer
         Dim splitline() As String
 
-        Dim ds As DataSet
         Dim dr As DataRow
 
         Dim linestring() As String
@@ -302,9 +301,9 @@ Public Class FrmMove
             SqlQuery = SqlQuery + " ORDER BY s.dealdate, fo.compname, ho.name, fi.compname, hi.name, s.code "
             SqlQuery = SqlQuery + " LIMIT 100 "
 
-            sYYMMDD = GetSQLResult(SqlQuery)
+            sResult = GetSQLResult(SqlQuery)
 
-            If sYYMMDD.Substring(0, 1) = "e" Then
+            If sResult.Substring(0, 1) = "e" Then
                 MessageBox.Show("전송데이타에 문제가 발생했습니다.")
                 Load_Move = 0
                 Exit Function
@@ -312,7 +311,7 @@ Public Class FrmMove
 
             ' The grid is rebound only when rows come back. Otherwise it keeps its earlier
             ' contents and the function returns 0.
-            If sYYMMDD <> "s" Then
+            If sResult <> "s" Then
                 dt.Columns.Add(New DataColumn("처리일자", GetType(String)))
                 dt.Columns.Add(New DataColumn("상품명", GetType(String)))
                 dt.Columns.Add(New DataColumn("수량", GetType(String)))
@@ -322,17 +321,15 @@ Public Class FrmMove
                 dt.Columns.Add(New DataColumn("입창고", GetType(String)))
                 dt.Columns.Add(New DataColumn("처리자", GetType(String)))
 
-                sYYMMDD = sYYMMDD.Substring(1)
-
-                ds = New DataSet
+                sResult = sResult.Substring(1)
 
                 ' The trailing vbCr is removed so Split gives no empty last row. That is why this
                 ' loop runs to Length - 1, unlike the store loader.
-                If Microsoft.VisualBasic.Right(sYYMMDD, 1) = vbCr Then
-                    sYYMMDD = Microsoft.VisualBasic.Left(sYYMMDD, Len(sYYMMDD) - 1)
+                If Microsoft.VisualBasic.Right(sResult, 1) = vbCr Then
+                    sResult = Microsoft.VisualBasic.Left(sResult, Len(sResult) - 1)
                 End If
 
-                linestring = sYYMMDD.Split(vbCr)
+                linestring = sResult.Split(vbCr)
 
                 For intLoop = 0 To linestring.Length - 1
                     ' Each row needs at least eight tab fields. A shorter row throws and ends in
@@ -496,7 +493,7 @@ Public Class FrmMove
 
             pSktype = "009"
 
-            ' Must run before the record is built, because it also sets g_pQut. An exception in it
+            ' Must run before the record is built, because it also sets m_dOldQnt. An exception in it
             ' ends the save in the Catch below, so nothing is sent.
             If Move_Gubun(iCulOffice, iCulStore, iIpOffice, iIpStore, sPcode, sPdate, g_sUsercode) = 1 Then
                 MvGubun = "1"
@@ -515,7 +512,7 @@ Public Class FrmMove
             sQuery = sQuery & iIpStore & vbTab
             sQuery = sQuery & sPcode & vbTab
             sQuery = sQuery & pQnt & vbTab
-            sQuery = sQuery & g_pQut & vbTab
+            sQuery = sQuery & m_dOldQnt & vbTab
             sQuery = sQuery & g_sUsercode & vbTab
             sQuery = sQuery & pDanga
             sQuery = sQuery & vbCr
@@ -573,20 +570,20 @@ Public Class FrmMove
     End Sub
     ''' <summary>
     ''' Returns 1 when no transfer exists for this route, product, date and user, and 2 when one
-    ''' does. For 2, it loads that row's quantity into g_pQut.
+    ''' does. For 2, it loads that row's quantity into m_dOldQnt.
     ''' </summary>
-    Private Function Move_Gubun(ByVal iCulOffice As Integer, ByVal iCulStore As Integer, ByVal iIpOffice As Integer, ByVal iIpStore As Integer, ByVal pcode As String, ByVal pdate As String, ByVal g_sUsercode As String) As Integer
+    Private Function Move_Gubun(ByVal iCulOffice As Integer, ByVal iCulStore As Integer, ByVal iIpOffice As Integer, ByVal iIpStore As Integer, ByVal pcode As String, ByVal pdate As String, ByVal usercode As String) As Integer
         Try
             Dim sPcode As String = Replace(pcode, "'", "''")
             Dim sPdate As String = Replace(pdate, "'", "''")
-            Dim sUsercode As String = Replace(g_sUsercode, "'", "''")
+            Dim sUsercode As String = Replace(usercode, "'", "''")
             If GetSQLCountSVR("invn_move", "ocode_o = " & iCulOffice & " AND scode_o = " & iCulStore & " AND ocode_i = " & iIpOffice & " AND scode_i = " & iIpStore & " AND pcode = '" & sPcode & "'  AND dealdate = '" & sPdate & "'  AND regucode = '" & sUsercode & "' ") = 0 Then
                 Move_Gubun = 1
-                g_pQut = 0
+                m_dOldQnt = 0
             Else
                 If GetSQLCountSVR("invn_move", "ocode_o = " & iCulOffice & " AND scode_o = " & iCulStore & " AND ocode_i = " & iIpOffice & " AND scode_i = " & iIpStore & " AND pcode = '" & sPcode & "'  AND dealdate = '" & sPdate & "'  AND regucode = '" & sUsercode & "' ") > 0 Then
                     Move_Gubun = 2
-                    g_pQut = Val(GetRecordSVR("invn_move", "qnt", "ocode_o = " & iCulOffice & " AND scode_o = " & iCulStore & " AND ocode_i = " & iIpOffice & " AND scode_i = " & iIpStore & " AND pcode = '" & sPcode & "'  AND dealdate = '" & sPdate & "'  AND regucode = '" & sUsercode & "' "))
+                    m_dOldQnt = Val(GetRecordSVR("invn_move", "qnt", "ocode_o = " & iCulOffice & " AND scode_o = " & iCulStore & " AND ocode_i = " & iIpOffice & " AND scode_i = " & iIpStore & " AND pcode = '" & sPcode & "'  AND dealdate = '" & sPdate & "'  AND regucode = '" & sUsercode & "' "))
                 End If
             End If
         Catch Exception As Exception
@@ -720,19 +717,19 @@ Public Class FrmMove
     Private Sub PrintMove_Bip1300()
         Dim i As Integer
         Dim Printer As New Bluebird.BIP.Printer.Printer()
-        Dim lret As Long
+        Dim nFont As Long
         Dim px As Long
         Dim sProduct As String
         Dim sqnt As String
 
 
         Try
-            ' lret is passed as the font argument to PrintText, 1 or 0 by option. Section titles
+            ' nFont is passed as the font argument to PrintText, 1 or 0 by option. Section titles
             ' add 8 to it.
             If PrintFont_Opt = "True" Then
-                lret = 1
+                nFont = 1
             Else
-                lret = 0
+                nFont = 0
             End If
 
             ' Exit Sub here and the Return below both still run the Finally block, which waits for
@@ -747,24 +744,24 @@ Public Class FrmMove
             Printer.RegisterFontType(2) ' 볼드 테스트
 
             Printer.PrintText("재고이동내역" + vbCrLf, 58)
-            Printer.PrintText(" " + vbCrLf, lret)
-            Printer.PrintText("================================" + vbCrLf, lret)
-            Printer.PrintText("   정      보   " + vbCrLf, 8 + lret)
-            Printer.PrintText("================================" + vbCrLf, lret)
+            Printer.PrintText(" " + vbCrLf, nFont)
+            Printer.PrintText("================================" + vbCrLf, nFont)
+            Printer.PrintText("   정      보   " + vbCrLf, 8 + nFont)
+            Printer.PrintText("================================" + vbCrLf, nFont)
 
             ' px is still 0 here, so the header fields come from the first grid row.
-            Printer.PrintText("출사업장: " & DGStore.Item(px, 3).ToString + vbCrLf, lret)
-            Printer.PrintText("출고창고: " & DGStore.Item(px, 4).ToString + vbCrLf, lret)
-            Printer.PrintText("입사업장: " & DGStore.Item(px, 5).ToString + vbCrLf, lret)
-            Printer.PrintText("입고창고: " & DGStore.Item(px, 6).ToString + vbCrLf, lret)
-            Printer.PrintText("처리일자: " & DGStore.Item(px, 0).ToString + vbCrLf, lret)
-            Printer.PrintText("처 리 자: " & DGStore.Item(px, 7).ToString + vbCrLf, lret)
+            Printer.PrintText("출사업장: " & DGStore.Item(px, 3).ToString + vbCrLf, nFont)
+            Printer.PrintText("출고창고: " & DGStore.Item(px, 4).ToString + vbCrLf, nFont)
+            Printer.PrintText("입사업장: " & DGStore.Item(px, 5).ToString + vbCrLf, nFont)
+            Printer.PrintText("입고창고: " & DGStore.Item(px, 6).ToString + vbCrLf, nFont)
+            Printer.PrintText("처리일자: " & DGStore.Item(px, 0).ToString + vbCrLf, nFont)
+            Printer.PrintText("처 리 자: " & DGStore.Item(px, 7).ToString + vbCrLf, nFont)
 
-            Printer.PrintText("================================" + vbCrLf, lret)
-            Printer.PrintText("   내      역   " + vbCrLf, 8 + lret)
-            Printer.PrintText("================================" + vbCrLf, lret)
-            Printer.PrintText("     상품명               수량  " + vbCrLf, lret)
-            Printer.PrintText("--------------------------------" + vbCrLf, lret)
+            Printer.PrintText("================================" + vbCrLf, nFont)
+            Printer.PrintText("   내      역   " + vbCrLf, 8 + nFont)
+            Printer.PrintText("================================" + vbCrLf, nFont)
+            Printer.PrintText("     상품명               수량  " + vbCrLf, nFont)
+            Printer.PrintText("--------------------------------" + vbCrLf, nFont)
 
             For px = 0 To m_RowCount - 1
                 sProduct = Me.DGStore.Item(px, 1).ToString
@@ -772,13 +769,13 @@ Public Class FrmMove
 
                 ' The name is padded and the quantity is left-padded to 4 so they line up under
                 ' the column header.
-                Printer.PrintText(" " & RPad(sProduct, 12) & " " & MFormat(sqnt).PadLeft(4) + vbCrLf, lret)
+                Printer.PrintText(" " & RPad(sProduct, 12) & " " & MFormat(sqnt).PadLeft(4) + vbCrLf, nFont)
 
             Next px
 
-            Printer.PrintText("================================" + vbCrLf, lret)
+            Printer.PrintText("================================" + vbCrLf, nFont)
             ' This is the number of rows printed, not the sum of quantities.
-            Printer.PrintText("품목수량 : " + CStr(m_RowCount) + " 개" + vbCrLf, lret)
+            Printer.PrintText("품목수량 : " + CStr(m_RowCount) + " 개" + vbCrLf, nFont)
 
             ' The loop runs from 0 to the option value, so "2" feeds three blank lines.
             For i = 0 To Val(PrintBlank_Opt)

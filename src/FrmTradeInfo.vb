@@ -62,7 +62,7 @@ Partial Public Class FrmTradeInfo
 
     End Sub
     Private Sub Load_Trade_Detail(ByVal ccode As String)
-        Dim trades(11) As String
+        Dim trades() As String
         Dim strSQL As String
 
         Dim ex As Exception
@@ -106,7 +106,7 @@ Partial Public Class FrmTradeInfo
     End Sub
     Private Sub Load_Order_Detail(ByVal ocode As String)
 
-        Dim orders(11) As String
+        Dim orders() As String
         Dim strSQL As String
 
         Dim ex As Exception
@@ -241,13 +241,13 @@ Partial Public Class FrmTradeInfo
             ' Exactly one match, or any count below zero, reads row 0 directly. A blank code there
             ' asks for the name again.
             Case Else         ' 한건이면 바로 넘어감
-                If (DGCustomer.Item(0, 0)).ToString = "" Then
+                If DGCustomer.Item(0, 0).ToString = "" Then
                     MessageBox.Show("거래처를 입력해 주십시요")
                     txtCName.Text = ""
                     txtCName.Focus()
                 Else
-                    txtCCode.Text = (DGCustomer.Item(0, 0)).ToString
-                    txtCName.Text = (DGCustomer.Item(0, 1)).ToString
+                    txtCCode.Text = DGCustomer.Item(0, 0).ToString
+                    txtCName.Text = DGCustomer.Item(0, 1).ToString
                 End If
         End Select
 
@@ -269,7 +269,6 @@ Partial Public Class FrmTradeInfo
         Else
             Me.InputPanel1.Enabled = True
         End If
-        Exit Sub
     End Sub
 
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
@@ -300,18 +299,18 @@ Partial Public Class FrmTradeInfo
         If Traderdt.Rows.Count < 1 Then
             MsgBox("내역이 없습니다.")
         ElseIf DGTradeSearch.CurrentCell.RowNumber < Traderdt.Rows.Count Then     ' not the blank new-entry row
-            Dim rowPos As Long
+            Dim rowPos As Integer
             ' Column 0 of the selected row holds the code or order number used by the detail
             ' queries.
             rowPos = DGTradeSearch.CurrentCell.RowNumber
 
             Select Case cboWhere.SelectedIndex
                 Case 0, 1
-                    Load_Order_Detail((DGTradeSearch.Item(CInt(rowPos), 0)).ToString)
+                    Load_Order_Detail(DGTradeSearch.Item(rowPos, 0).ToString)
                     pnlOrder.Location = New Point(0, 0)
                     pnlOrder.Visible = True
                 Case Else
-                    Load_Trade_Detail((DGTradeSearch.Item(CInt(rowPos), 0)).ToString)
+                    Load_Trade_Detail(DGTradeSearch.Item(rowPos, 0).ToString)
                     pnlTrade.Location = New Point(0, 0)
                     pnlTrade.Visible = True
 
@@ -322,7 +321,7 @@ Partial Public Class FrmTradeInfo
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
-        Dim rowPos As Long
+        Dim rowPos As Integer
         Dim sCode As String
         ' A current row past the table's rows (none listed, or the blank new-entry row) holds no slip.
         If DGTradeSearch.CurrentCell.RowNumber >= Traderdt.Rows.Count Then
@@ -330,7 +329,7 @@ Partial Public Class FrmTradeInfo
         Else
 
             rowPos = DGTradeSearch.CurrentCell.RowNumber
-            sCode = (DGTradeSearch.Item(CInt(rowPos), 0)).ToString
+            sCode = DGTradeSearch.Item(rowPos, 0).ToString
             If sCode = "" Then
                 MsgBox("삭제 할 데이터가 없습니다")
             Else
@@ -359,10 +358,10 @@ Partial Public Class FrmTradeInfo
     End Sub
 
     Private Sub DGCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGCustomer.Click
-        Dim rowPos As Long
+        Dim rowPos As Integer
         rowPos = DGCustomer.CurrentCell.RowNumber
-        txtCCode.Text = (DGCustomer.Item(CInt(rowPos), 0)).ToString
-        txtCName.Text = (DGCustomer.Item(CInt(rowPos), 1)).ToString
+        txtCCode.Text = DGCustomer.Item(rowPos, 0).ToString
+        txtCName.Text = DGCustomer.Item(rowPos, 1).ToString
         pnlCustomer.Visible = False
     End Sub
 

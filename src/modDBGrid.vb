@@ -118,7 +118,7 @@ Public Module modDBGrid
     ''' </summary>
     Public Function Load_Product(ByRef DG1 As System.Windows.Forms.DataGrid, ByRef sproduct As String) As Integer
         Dim dt As New DataTable("Product")
-        Dim sYYMMDD As String
+        Dim sResult As String
         Dim SqlQuery As String
         ' Returns the number of product rows bound, or 0 on error or no match.
         Load_Product = 0
@@ -143,9 +143,9 @@ Public Module modDBGrid
 
             SqlQuery += " LIMIT 100 "
 
-            sYYMMDD = GetSQLResult(SqlQuery)
+            sResult = GetSQLResult(SqlQuery)
 
-            If sYYMMDD.Substring(0, 1) = "e" Then
+            If sResult.Substring(0, 1) = "e" Then
                 MessageBox.Show("전송데이타에 문제가 발생했습니다.")
                 Load_Product = 0
                 Exit Function
@@ -153,7 +153,7 @@ Public Module modDBGrid
 
             ' A bare "s" is a successful reply with no rows. The grid is left as it was and 0 is
             ' returned.
-            If sYYMMDD <> "s" Then
+            If sResult <> "s" Then
 
                 dt.Columns.Add(New DataColumn("코드", GetType(String)))
                 dt.Columns.Add(New DataColumn("상품명", GetType(String)))
@@ -161,8 +161,8 @@ Public Module modDBGrid
                 dt.Columns.Add(New DataColumn("매입단가", GetType(String)))
                 dt.Columns.Add(New DataColumn("매출단가", GetType(String)))
 
-                sYYMMDD = sYYMMDD.Substring(1)
-                MakeDbGrid(DG1, dt, sYYMMDD)
+                sResult = sResult.Substring(1)
+                MakeDbGrid(DG1, dt, sResult)
 
                 CreateStyleProduct(DG1)
                 Load_Product = dt.Rows.Count
