@@ -397,7 +397,7 @@ Partial Class FrmInput
         '
         Me.Label17.Font = New System.Drawing.Font("Tahoma", 10.0!, System.Drawing.FontStyle.Bold)
         Me.Label17.ForeColor = System.Drawing.Color.White
-        Me.Label17.Location = New System.Drawing.Point(COL_E할일액_수발주구분, 4)
+        Me.Label17.Location = New System.Drawing.Point(11, 4)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(118, 17)
         Me.Label17.Text = "영수증 미리보기"
@@ -615,7 +615,7 @@ Partial Class FrmInput
         Me.BtnMinus.BackColor = System.Drawing.Color.LightSalmon
         Me.BtnMinus.Location = New System.Drawing.Point(119, 107)
         Me.BtnMinus.Name = "BtnMinus"
-        Me.BtnMinus.Size = New System.Drawing.Size(COL_E바코드, COL_E할일액_수발주구분)
+        Me.BtnMinus.Size = New System.Drawing.Size(12, 11)
         Me.BtnMinus.TabIndex = 104
         Me.BtnMinus.Text = "-"
         '
@@ -624,7 +624,7 @@ Partial Class FrmInput
         Me.BtnPlus.BackColor = System.Drawing.Color.LightSalmon
         Me.BtnPlus.Location = New System.Drawing.Point(119, 96)
         Me.BtnPlus.Name = "BtnPlus"
-        Me.BtnPlus.Size = New System.Drawing.Size(COL_E바코드, COL_E할일액_수발주구분)
+        Me.BtnPlus.Size = New System.Drawing.Size(12, 11)
         Me.BtnPlus.TabIndex = 103
         Me.BtnPlus.Text = "+"
         '

@@ -427,12 +427,12 @@ NoMatch:
             For i = 0 To Traderdt.Rows.Count - 1
                 '---------------------------------------------------------------------------
                 '-- 입수량 
-                iOneUnitQnt = DGTrade.Item(i, 5).ToString '입수(박스선정에 따른수량)
+                iOneUnitQnt = DGTrade.Item(i, COL_E총수량).ToString '입수(박스선정에 따른수량)
                 ' Rows are counted on Traderdt but cells are read from DGTrade, so the grid must
                 ' show every table row in the same order.
-                MenuPrice = Trim(DGTrade.Item(i, 6).ToString)  '단가
+                MenuPrice = Trim(DGTrade.Item(i, COL_E단가).ToString)  '단가
 
-                MenuDuim = Trim(DGTrade.Item(i, COL_E할일액_수발주구분).ToString)  '할인액
+                MenuDuim = Trim(DGTrade.Item(i, COL_E할인액_수발주구분).ToString)  '할인액
                 ' Formatting rounds the line amount to a whole number before it is summed. For
                 ' example, column 5 of 12, a price of 1,500 and a discount of 1,000 give 17,000.
                 line_money = Format(iOneUnitQnt * MenuPrice - MenuDuim, "#,##0")
@@ -446,8 +446,8 @@ NoMatch:
                 End If
                 accu_money += line_money '총합계액
                 '************펙스 인쇄 *************
-                sMenuName = RPad(DGTrade.Item(i, 1).ToString & "/" & DGTrade.Item(i, 2).ToString, 10)  '제품명/코드표시(규격,원산지,비고)   
-                sMenuQty = (DGTrade.Item(i, 3).ToString & "/" & DGTrade.Item(i, 4).ToString & "/" & DGTrade.Item(i, 5).ToString).PadRight(19) '수량 (BoxQnt)
+                sMenuName = RPad(DGTrade.Item(i, COL_E상품명).ToString & "/" & DGTrade.Item(i, COL_E규격).ToString, 10)  '제품명/코드표시(규격,원산지,비고)   
+                sMenuQty = (DGTrade.Item(i, COL_E박스수량).ToString & "/" & DGTrade.Item(i, COL_E낱개수량).ToString & "/" & DGTrade.Item(i, COL_E총수량).ToString).PadRight(19) '수량 (BoxQnt)
                 AddLog(sMenuName & "                               " & Format(MenuPrice, "#,##0"))
                 AddLog(sMenuQty & "                                  " & Format(line_money, "#,##0"))
             Next

@@ -156,19 +156,19 @@ Partial Public Class FrmInput
             ' The row count of Traderdt drives reads from DGTrade, so both must hold the same
             ' rows.
             For i = 0 To Traderdt.Rows.Count - 1
-                If Val(DGTrade.Item(i, 5)) >= 0 Then
-                    gSalenum = Me.DGTrade.Item(i, 5).ToString
-                    gUprice = Trim(Me.DGTrade.Item(i, 6).ToString)
+                If Val(DGTrade.Item(i, COL_E총수량)) >= 0 Then
+                    gSalenum = Me.DGTrade.Item(i, COL_E총수량).ToString
+                    gUprice = Trim(Me.DGTrade.Item(i, COL_E단가).ToString)
 
-                    gDisc = Trim(Me.DGTrade.Item(i, COL_E할일액_수발주구분))
+                    gDisc = Trim(Me.DGTrade.Item(i, COL_E할인액_수발주구분))
 
 
                     ' The line amount goes through Format "#,##0" and back to Double, so totals
                     ' add whole numbers. For example, 3 × 1,250.4 − 100 = 3,651.2 becomes 3651.
                     tprice = Format(CDbl(gSalenum) * CDbl(gUprice) - CDbl(gDisc), "#,##0")
                     ttotalprice = ttotalprice + tprice
-                    tcname = RPad(Me.DGTrade.Item(i, 1).ToString, 10)
-                    tspec = Me.DGTrade.Item(i, 2).ToString.PadRight(19)
+                    tcname = RPad(Me.DGTrade.Item(i, COL_E상품명).ToString, 10)
+                    tspec = Me.DGTrade.Item(i, COL_E규격).ToString.PadRight(19)
                     tbarcode = Me.DGTrade.Item(i, COL_E바코드).ToString.PadRight(19)
 
 
@@ -196,16 +196,16 @@ Partial Public Class FrmInput
             For i = 0 To Traderdt.Rows.Count - 1
                 ' Return quantities are negative, so ttotalrecv is normally negative and lowers
                 ' the balance.
-                If Val(DGTrade.Item(i, 5)) < 0 Then
-                    gSalenum = IIf(Trim(Me.DGTrade.Item(i, 5).ToString) = "0", "1", Me.DGTrade.Item(i, 5).ToString)
-                    gUprice = Trim(Me.DGTrade.Item(i, 6).ToString)
-                    gDisc = Trim(Me.DGTrade.Item(i, COL_E할일액_수발주구분))
+                If Val(DGTrade.Item(i, COL_E총수량)) < 0 Then
+                    gSalenum = IIf(Trim(Me.DGTrade.Item(i, COL_E총수량).ToString) = "0", "1", Me.DGTrade.Item(i, COL_E총수량).ToString)
+                    gUprice = Trim(Me.DGTrade.Item(i, COL_E단가).ToString)
+                    gDisc = Trim(Me.DGTrade.Item(i, COL_E할인액_수발주구분))
 
 
                     tprice = Format(CDbl(gSalenum) * CDbl(gUprice) - CDbl(gDisc), "#,##0")
                     ttotalrecv = ttotalrecv + tprice
-                    tcname = RPad(Me.DGTrade.Item(i, 1).ToString, 10)
-                    tspec = Me.DGTrade.Item(i, 2).ToString.PadRight(19)
+                    tcname = RPad(Me.DGTrade.Item(i, COL_E상품명).ToString, 10)
+                    tspec = Me.DGTrade.Item(i, COL_E규격).ToString.PadRight(19)
                     tbarcode = Me.DGTrade.Item(i, COL_E바코드).ToString.PadRight(19)
 
 
@@ -383,12 +383,12 @@ Partial Public Class FrmInput
             For i = 0 To Traderdt.Rows.Count - 1
                 ' Here only a blank quantity defaults to 1, and a "0" quantity yields a zero
                 ' amount.
-                gSalenum = IIf(Trim(Me.DGTrade.Item(i, 5).ToString) = "", "1", Me.DGTrade.Item(i, 5).ToString)
-                gUprice = Trim(Me.DGTrade.Item(i, 6).ToString)
+                gSalenum = IIf(Trim(Me.DGTrade.Item(i, COL_E총수량).ToString) = "", "1", Me.DGTrade.Item(i, COL_E총수량).ToString)
+                gUprice = Trim(Me.DGTrade.Item(i, COL_E단가).ToString)
 
                 tprice = Format(CDbl(gSalenum) * CDbl(gUprice), "#,##0")
                 ttotalprice = ttotalprice + tprice
-                tProd = RPad(Me.DGTrade.Item(i, 1).ToString + "/" + Me.DGTrade.Item(i, 2).ToString, 8)
+                tProd = RPad(Me.DGTrade.Item(i, COL_E상품명).ToString + "/" + Me.DGTrade.Item(i, COL_E규격).ToString, 8)
 
                 AddLog(tProd + " " + Format(gSalenum, "").PadLeft(1) + "   " + Format(CDbl(tprice), "#,##0").PadLeft(7))
             Next

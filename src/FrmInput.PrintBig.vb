@@ -199,11 +199,11 @@ Partial Public Class FrmInput
             ' same order and length. This first pass prints rows with zero or positive quantity.
             ' The second pass prints negative ones.
             For RowCnt = 0 To Traderdt.Rows.Count - 1 '폼에 있는 행의 카운트수만큼
-                If Val(DGTrade.Item(RowCnt, 5)) >= 0 Then
+                If Val(DGTrade.Item(RowCnt, COL_E총수량)) >= 0 Then
 
-                    dQty = DGTrade.Item(RowCnt, 5).ToString
-                    dPrice = Trim(DGTrade.Item(RowCnt, 6).ToString)
-                    dDisc = Trim(DGTrade.Item(RowCnt, COL_E할일액_수발주구분))
+                    dQty = DGTrade.Item(RowCnt, COL_E총수량).ToString
+                    dPrice = Trim(DGTrade.Item(RowCnt, COL_E단가).ToString)
+                    dDisc = Trim(DGTrade.Item(RowCnt, COL_E할인액_수발주구분))
 
                     ' The Format round trip rounds each line to whole units, so the totals match
                     ' the printed line amounts. For example, 3 x 1,500 - 200 = 4,300.
@@ -212,8 +212,8 @@ Partial Public Class FrmInput
                     ' Quantities are summed with their sign, so returns lower the total count.
                     PCnt = PCnt + Val(dQty)
 
-                    PName_1 = RPad(DGTrade.Item(RowCnt, 1).ToString, 10)
-                    s_pNorm = RPad(DGTrade.Item(RowCnt, 2).ToString, 12)
+                    PName_1 = RPad(DGTrade.Item(RowCnt, COL_E상품명).ToString, 10)
+                    s_pNorm = RPad(DGTrade.Item(RowCnt, COL_E규격).ToString, 12)
                     s_pBarcode = RPad(DGTrade.Item(RowCnt, COL_E바코드).ToString, 12)
 
                     blueBird.PrintText(PName_1 & " " & Format(dQty, "").PadLeft(2) & "  " & Format(dPrice, "#,##0").PadLeft(7) & ControlChars.NewLine, Font)
@@ -231,18 +231,18 @@ Partial Public Class FrmInput
 
             i = 0
             For RowCnt = 0 To Traderdt.Rows.Count - 1 '폼에 있는 행의 카운트수만큼
-                If Val(DGTrade.Item(RowCnt, 5)) < 0 Then
+                If Val(DGTrade.Item(RowCnt, COL_E총수량)) < 0 Then
 
-                    dQty = IIf(Trim(DGTrade.Item(RowCnt, 5).ToString) = "0", "1", DGTrade.Item(RowCnt, 5).ToString)
-                    dPrice = Trim(DGTrade.Item(RowCnt, 6).ToString)
-                    dDisc = Trim(DGTrade.Item(RowCnt, COL_E할일액_수발주구분))
+                    dQty = IIf(Trim(DGTrade.Item(RowCnt, COL_E총수량).ToString) = "0", "1", DGTrade.Item(RowCnt, COL_E총수량).ToString)
+                    dPrice = Trim(DGTrade.Item(RowCnt, COL_E단가).ToString)
+                    dDisc = Trim(DGTrade.Item(RowCnt, COL_E할인액_수발주구분))
                     ' Return amounts come out negative. For example, -2 x 1,000 - 0 = -2,000.
                     dAmt = Format(dQty * dPrice - dDisc, "#,##0")
                     sRetAmt = sRetAmt + dAmt
                     PCnt = PCnt + Val(dQty)
 
-                    PName_1 = RPad(DGTrade.Item(RowCnt, 1).ToString, 10)
-                    s_pNorm = RPad(DGTrade.Item(RowCnt, 2).ToString, 12)
+                    PName_1 = RPad(DGTrade.Item(RowCnt, COL_E상품명).ToString, 10)
+                    s_pNorm = RPad(DGTrade.Item(RowCnt, COL_E규격).ToString, 12)
                     s_pBarcode = RPad(DGTrade.Item(RowCnt, COL_E바코드).ToString, 12)
 
                     blueBird.PrintText(PName_1 & " " & Format(dQty, "").PadLeft(2) & "  " & Format(dPrice, "#,##0").PadLeft(7) & ControlChars.NewLine, Font)

@@ -173,9 +173,9 @@ Partial Public Class FrmInput
             ' The loop runs over the rows of Traderdt but reads cells from DGTrade, so both must
             ' hold the same rows in the same order.
             For I = 0 To Traderdt.Rows.Count - 1
-                dQty = DGTrade.Item(I, 5).ToString  ' 수량
-                dPrice = Trim(DGTrade.Item(I, 6).ToString)     ' 단가
-                dDisc = Trim(DGTrade.Item(I, COL_E할일액_수발주구분))     ' 할인액
+                dQty = DGTrade.Item(I, COL_E총수량).ToString  ' 수량
+                dPrice = Trim(DGTrade.Item(I, COL_E단가).ToString)     ' 단가
+                dDisc = Trim(DGTrade.Item(I, COL_E할인액_수발주구분))     ' 할인액
                 ' Format rounds the amount to whole units before it is stored back. For example, 3
                 ' × 1,250.5 stores 3,752, so the totals add rounded amounts.
                 dLineAmt = Format(dQty * dPrice - dDisc, "#,##0")  ' 금액
@@ -188,10 +188,10 @@ Partial Public Class FrmInput
                 dTotal = dTotal + dLineAmt
                 dTotalQnt = dTotalQnt + Val(dQty)
 
-                ProductStr = RPad(DGTrade.Item(I, 1).ToString & "/" & DGTrade.Item(I, 2).ToString, 10)
+                ProductStr = RPad(DGTrade.Item(I, COL_E상품명).ToString & "/" & DGTrade.Item(I, COL_E규격).ToString, 10)
                 ' 19 characters plus a space plus the 12-wide amount fill the 32-character rule
                 ' width.
-                Qty = (DGTrade.Item(I, 3).ToString & "/" & DGTrade.Item(I, 4).ToString & "/" & DGTrade.Item(I, 5).ToString).PadRight(19)
+                Qty = (DGTrade.Item(I, COL_E박스수량).ToString & "/" & DGTrade.Item(I, COL_E낱개수량).ToString & "/" & DGTrade.Item(I, COL_E총수량).ToString).PadRight(19)
 
                 oPrinter.PrintText(ProductStr & "  " & Format(dPrice, "#,##0").PadLeft(10) & vbCrLf, Fon_Size)
                 '상품 금액

@@ -138,9 +138,9 @@ Partial Public Class FrmInput
             ' Column 0 is the date, column 2 the amount and column 3 the discount. 할인합계 sums
             ' the discounts, and 입금합계 sums amount plus discount.
             For i = 0 To m_RowCount - 1
-                sDate = Trim(Me.DGReceive.Item(i, 0).ToString()) ' 입금일자 
-                입금액 = Val(CurrenceNum(Trim(Me.DGReceive.Item(i, 2).ToString()))) ' 입금액
-                할인액 = Val(CurrenceNum(Trim(Me.DGReceive.Item(i, 3).ToString()))) '할인액
+                sDate = Trim(Me.DGReceive.Item(i, COL_입금일자).ToString()) ' 입금일자 
+                입금액 = Val(CurrenceNum(Trim(Me.DGReceive.Item(i, COL_입금액).ToString()))) ' 입금액
+                할인액 = Val(CurrenceNum(Trim(Me.DGReceive.Item(i, COL_할인액).ToString()))) '할인액
                 할인합계 = 할인합계 + 할인액
                 입금합계 = 입금합계 + 입금액 + 할인액
 
@@ -223,7 +223,7 @@ Partial Public Class FrmInput
 
             Select Case xCol
 
-                Case 3
+                Case COL_E박스수량
                     If g_bNumView = True Then
                         g_sNum = Me.DGTrade.Item(xRow, xCol).ToString()
 
@@ -238,7 +238,7 @@ Partial Public Class FrmInput
                         ' Pieces equal boxes times pack quantity plus loose pieces. For 2 boxes
                         ' with packqnt 12 and 3 pieces, the result is 27. The new box count is
                         ' used with the existing loose pieces.
-                        DGTrade.Item(xRow, 5) = (Val(g_sNum) * packqnt) + Val(DGTrade.Item(xRow, 4)) '낱개
+                        DGTrade.Item(xRow, COL_E총수량) = (Val(g_sNum) * packqnt) + Val(DGTrade.Item(xRow, COL_E낱개수량)) '낱개
                     End If
                     ' The cell is written after the comparison above, so that comparison sees the
                     ' old value.
@@ -246,7 +246,7 @@ Partial Public Class FrmInput
                     Me.DGCustomer.Focus()
                     g_bNumView = True
 
-                Case 4
+                Case COL_E낱개수량
                     If g_bNumView = True Then
                         g_sNum = Me.DGTrade.Item(xRow, xCol).ToString()
 
@@ -257,7 +257,7 @@ Partial Public Class FrmInput
                     Else
                         packqnt = Val(GetRecordSVR("product_m", "packqnt", "code = '" & Replace(pcode, "'", "''") & "' "))
                         ' The existing box count is used with the new loose pieces.
-                        Me.DGTrade.Item(xRow, 5) = (Val(Me.DGTrade.Item(xRow, 3)) * packqnt) + Val(g_sNum) '낱개 얻어오기
+                        Me.DGTrade.Item(xRow, COL_E총수량) = (Val(Me.DGTrade.Item(xRow, COL_E박스수량)) * packqnt) + Val(g_sNum) '낱개 얻어오기
                     End If
                     Me.DGTrade.Item(xRow, xCol) = Val(g_sNum)
                     Me.DGCustomer.Focus()

@@ -209,16 +209,16 @@ Partial Public Class FrmInput
                 TxtPrice.Text = ""
 
                 DGTrade.Focus()
-                If DGProduct.Item(0, 0).ToString = "" Then
+                If DGProduct.Item(0, COL_Pcode).ToString = "" Then
                     MessageBox.Show("상품를 입력해 주십시요")
                     txtPName.Text = ""
                     txtPName.Focus()
                 Else
 
-                    txtPCode.Text = DGProduct.Item(0, 0).ToString
-                    txtPName.Text = DGProduct.Item(0, 1).ToString
-                    txtPNorm.Text = DGProduct.Item(0, 2).ToString
-                    TxtPrice.Text = DGProduct.Item(0, 3)
+                    txtPCode.Text = DGProduct.Item(0, COL_Pcode).ToString
+                    txtPName.Text = DGProduct.Item(0, COL_Pname).ToString
+                    txtPNorm.Text = DGProduct.Item(0, COL_Pnorm).ToString
+                    TxtPrice.Text = DGProduct.Item(0, COL_Pprice)
                     LabDan.Text = "기본"
 
                     ' A special price is checked first. A multi-tier price is only tried when
@@ -236,7 +236,7 @@ Partial Public Class FrmInput
                     If i_cbWhere.SelectedIndex <> 2 Then
                         If SelectJuBuy_Opt = "True" Then
                             If txtCcode.Text = "" Then
-                                Call IntJuBuy(DGProduct.Item(0, 0).ToString)
+                                Call IntJuBuy(DGProduct.Item(0, COL_Pcode).ToString)
                             End If
                         End If
                     End If
@@ -524,11 +524,11 @@ Partial Public Class FrmInput
         ' The columns read here follow the order of Load_Pro: 0 code, 1 name, 2 norm, 3 price.
         Dim iRow As Int32 = DGProduct.CurrentCell.RowNumber
 
-        txtPCode.Text = DGProduct.Item(iRow, 0).ToString
-        txtPName.Text = DGProduct.Item(iRow, 1).ToString
-        txtPNorm.Text = DGProduct.Item(iRow, 2).ToString
+        txtPCode.Text = DGProduct.Item(iRow, COL_Pcode).ToString
+        txtPName.Text = DGProduct.Item(iRow, COL_Pname).ToString
+        txtPNorm.Text = DGProduct.Item(iRow, COL_Pnorm).ToString
         TxtPrice.Text = ""
-        TxtPrice.Text = DGProduct.Item(iRow, 3).ToString
+        TxtPrice.Text = DGProduct.Item(iRow, COL_Pprice).ToString
         LabDan.Text = "기본"
 
         If Load_SpecialPrice() Then
@@ -542,7 +542,7 @@ Partial Public Class FrmInput
         If i_cbWhere.SelectedIndex <> 2 Then
             If SelectJuBuy_Opt = "True" Then
                 If txtCcode.Text = "" Then
-                    Call IntJuBuy(DGProduct.Item(iRow, 0).ToString)
+                    Call IntJuBuy(DGProduct.Item(iRow, COL_Pcode).ToString)
                 End If
             End If
         End If

@@ -178,10 +178,10 @@ Partial Public Class FrmInput
                 Dim str_qty As String
                 ' An empty quantity is printed and counted as 1. Column 5 holds the piece count
                 ' set by SellBuy_Save.
-                str_qty = IIf(Trim(DGTrade(i, 5).ToString) = "", "1", DGTrade(i, 5).ToString)
+                str_qty = IIf(Trim(DGTrade(i, COL_E총수량).ToString) = "", "1", DGTrade(i, COL_E총수량).ToString)
                 '공급단가
                 Dim str_price As String
-                str_price = Trim(DGTrade(i, 6).ToString)
+                str_price = Trim(DGTrade(i, COL_E단가).ToString)
                 '소계
                 dLineAmt = Format(CDbl(str_qty) * CDbl(str_price), "#,##0")
                 '총금액
@@ -189,7 +189,7 @@ Partial Public Class FrmInput
                 '총수량
                 dTotalQnt = dTotalQnt + Val(str_qty)
 
-                str_product = RPad(DGTrade(i, 1).ToString + "/" + DGTrade(i, 2).ToString, 8)
+                str_product = RPad(DGTrade(i, COL_E상품명).ToString + "/" + DGTrade(i, COL_E규격).ToString, 8)
 
                 myPrinter.PrintText(str_product & " " & str_qty.PadLeft(5) & Format(dLineAmt, "#,##0").PadLeft(10) & vbCrLf, fonts)
 
@@ -350,37 +350,37 @@ Partial Public Class FrmInput
             End If
 
             newrow = Traderdt.NewRow
-            newrow(0) = txtCName.Text
-            newrow(1) = txtPName.Text
-            newrow(2) = txtPNorm.Text
-            newrow(3) = QNT
-            newrow(4) = QTTY
-            newrow(5) = TOTQNT
-            newrow(6) = TxtPrice.Text
+            newrow(COL_E거래처명) = txtCName.Text
+            newrow(COL_E상품명) = txtPName.Text
+            newrow(COL_E규격) = txtPNorm.Text
+            newrow(COL_E박스수량) = QNT
+            newrow(COL_E낱개수량) = QTTY
+            newrow(COL_E총수량) = TOTQNT
+            newrow(COL_E단가) = TxtPrice.Text
             If i_cbWhere.SelectedIndex = 0 Then
-                newrow(7) = Format(m_picker1.Value, "yyyy-MM-dd")
-                newrow(8) = Format(m_picker2.Value, "yyyy-MM-dd")
+                newrow(COL_E창고코드_주문일자) = Format(m_picker1.Value, "yyyy-MM-dd")
+                newrow(COL_E처리일자_납품예정일자) = Format(m_picker2.Value, "yyyy-MM-dd")
             Else
                 ' Outside order mode, column 7 stores the 1-based list position of the storage,
                 ' and column 8 stores today's date.
-                newrow(7) = cbStorage.SelectedIndex + 1
-                newrow(8) = Format(Today, "yyyy-MM-dd")
+                newrow(COL_E창고코드_주문일자) = cbStorage.SelectedIndex + 1
+                newrow(COL_E처리일자_납품예정일자) = Format(Today, "yyyy-MM-dd")
             End If
-            newrow(9) = txtCcode.Text
+            newrow(COL_E거래처코드) = txtCcode.Text
             newrow(COL_E상품코드) = txtPCode.Text
 
             If i_cbWhere.SelectedIndex = 0 Then
                 ' If cbDate has another index, the flag column is left unset on this row.
                 If cbDate.SelectedIndex = 0 Then
-                    newrow(COL_E할일액_수발주구분) = "1"
+                    newrow(COL_E할인액_수발주구분) = "1"
                 ElseIf cbDate.SelectedIndex = 1 Then
-                    newrow(COL_E할일액_수발주구분) = "0"
+                    newrow(COL_E할인액_수발주구분) = "0"
                 End If
             Else
                 ' This column means different things by mode. In order mode it holds the "1"/"0"
                 ' kind flag from cbDate, and otherwise it holds the discount amount. IntTotal and
                 ' InputSendData rely on this split.
-                newrow(COL_E할일액_수발주구분) = DCAMT
+                newrow(COL_E할인액_수발주구분) = DCAMT
             End If
 
             newrow(COL_E바코드) = sBcode
@@ -412,12 +412,12 @@ Partial Public Class FrmInput
 
         Try
             For i = 0 To (RowCount - 1)
-                lQnt = Val(DGTrade(i, 5).ToString)
-                dSprice = Val(DGTrade(i, 6).ToString)
+                lQnt = Val(DGTrade(i, COL_E총수량).ToString)
+                dSprice = Val(DGTrade(i, COL_E단가).ToString)
                 If i_cbWhere.SelectedIndex <> 0 Then
                     ' The discount is read only outside order mode, because in order mode this
                     ' column holds the "1"/"0" flag, not an amount.
-                    dDcAmt = Val(DGTrade(i, COL_E할일액_수발주구분).ToString)
+                    dDcAmt = Val(DGTrade(i, COL_E할인액_수발주구분).ToString)
                 End If
                 ' Each line adds quantity × price − discount, e.g. 29 × 1,000 − 2,900 = 26,100.
                 dTotalPrice = dTotalPrice + ((lQnt * dSprice) - dDcAmt)
@@ -621,13 +621,13 @@ Partial Public Class FrmInput
 
         Select Case i_cbWhere.SelectedIndex
             Case 0
-                ' Order lines send columns 0 through COL_E할일액_수발주구분. Purchase and sale lines send
+                ' Order lines send columns 0 through COL_E할인액_수발주구분. Purchase and sale lines send
                 ' columns up to COL_E특별단가적용. Fields are tab-separated, lines are CR-separated, and
                 ' nothing follows the last line.
                 For i = 0 To (Traderdt.Rows.Count - 1)
-                    For j = 0 To COL_E할일액_수발주구분
+                    For j = 0 To COL_E할인액_수발주구분
 
-                        If j <> COL_E할일액_수발주구분 Then
+                        If j <> COL_E할인액_수발주구분 Then
                             strsql = strsql + DGTrade(i, j).ToString + Chr(Keys.Tab)
                         Else
                             If i <> Traderdt.Rows.Count - 1 Then

@@ -16,7 +16,7 @@ Partial Public Class FrmInput
     ''' Column ordinals for one layout, 0 to 4. Each group of constants below starts again at 0, so
     ''' an ordinal is valid only against the layout it was written for.
     ''' </summary>
-    Private Const COL_입급일자 As Integer = 0
+    Private Const COL_입금일자 As Integer = 0
     Private Const COL_거래처코드 As Integer = 1
     Private Const COL_입금액 As Integer = 2
     Private Const COL_할인액 As Integer = 3
@@ -28,7 +28,7 @@ Partial Public Class FrmInput
     ''' </summary>
     Private Const COL_Pcode As Integer = 0 '제품코드
     Private Const COL_Pname As Integer = 1 '제품명
-    Private Const COL_Pnore As Integer = 2 '규격
+    Private Const COL_Pnorm As Integer = 2 '규격
     Private Const COL_Pprice As Integer = 3 '단가
     Private Const COL_PQnt As Integer = 4 '수량
 
@@ -47,7 +47,7 @@ Partial Public Class FrmInput
     Private Const COL_E처리일자_납품예정일자 As Integer = 8
     Private Const COL_E거래처코드 As Integer = 9
     Private Const COL_E상품코드 As Integer = 10
-    Private Const COL_E할일액_수발주구분 As Integer = 11
+    Private Const COL_E할인액_수발주구분 As Integer = 11
     Private Const COL_E바코드 As Integer = 12
     Private Const COL_E특별단가적용 As Integer = 13
 

@@ -207,13 +207,13 @@ Public Class FrmMove
             Case 0
                 MessageBox.Show("검색된 상품이 없습니다")
             Case Else
-                If Me.DGProductStore.Item(0, 0).ToString = "" Then
+                If Me.DGProductStore.Item(0, COL_코드).ToString = "" Then
                     MessageBox.Show("상품를 입력해 주십시요")
                     Me.txtStorePro.Text = ""
                     Me.txtStorePro.Focus()
                 Else
-                    Me.txtStoreProCode.Text = Me.DGProductStore.Item(0, 0).ToString
-                    Me.txtStorePro.Text = Me.DGProductStore.Item(0, 1).ToString
+                    Me.txtStoreProCode.Text = Me.DGProductStore.Item(0, COL_코드).ToString
+                    Me.txtStorePro.Text = Me.DGProductStore.Item(0, COL_상품명).ToString
 
                     If Me.ChkStoreAutSave.Checked = True Then
                         Cursor.Current = Cursors.WaitCursor
@@ -337,14 +337,14 @@ Public Class FrmMove
                     splitline = linestring(intLoop).Split(vbTab)
                     dr = dt.NewRow
 
-                    dr(0) = IIf(IsDBNull(splitline(0)), "", splitline(0))
-                    dr(1) = IIf(IsDBNull(splitline(1)), "", splitline(1))
-                    dr(2) = IIf(IsDBNull(splitline(2)), "", splitline(2))
-                    dr(3) = IIf(IsDBNull(splitline(3)), "", splitline(3))
-                    dr(4) = IIf(IsDBNull(splitline(4)), "", splitline(4))
-                    dr(5) = IIf(IsDBNull(splitline(5)), "", splitline(5))
-                    dr(6) = IIf(IsDBNull(splitline(6)), "", splitline(6))
-                    dr(7) = IIf(IsDBNull(splitline(7)), "", splitline(7))
+                    dr(COL_M처리일자) = IIf(IsDBNull(splitline(0)), "", splitline(0))
+                    dr(COL_M상품명) = IIf(IsDBNull(splitline(1)), "", splitline(1))
+                    dr(COL_M수량) = IIf(IsDBNull(splitline(2)), "", splitline(2))
+                    dr(COL_M출사업장) = IIf(IsDBNull(splitline(3)), "", splitline(3))
+                    dr(COL_M출창고) = IIf(IsDBNull(splitline(4)), "", splitline(4))
+                    dr(COL_M입사업장) = IIf(IsDBNull(splitline(5)), "", splitline(5))
+                    dr(COL_M입창고) = IIf(IsDBNull(splitline(6)), "", splitline(6))
+                    dr(COL_M처리자) = IIf(IsDBNull(splitline(7)), "", splitline(7))
 
                     dt.Rows.Add(dr)
                 Next intLoop
@@ -652,8 +652,8 @@ Public Class FrmMove
 
             iRow = DGProductStore.CurrentCell.RowNumber
 
-            Me.txtStoreProCode.Text = Me.DGProductStore.Item(iRow, 0).ToString
-            Me.txtStorePro.Text = Me.DGProductStore.Item(iRow, 1).ToString
+            Me.txtStoreProCode.Text = Me.DGProductStore.Item(iRow, COL_코드).ToString
+            Me.txtStorePro.Text = Me.DGProductStore.Item(iRow, COL_상품명).ToString
 
             If Me.ChkStoreAutSave.Checked = True Then
                 Save_Move()
@@ -749,13 +749,12 @@ Public Class FrmMove
             Printer.PrintText("   정      보   " + vbCrLf, 8 + nFont)
             Printer.PrintText("================================" + vbCrLf, nFont)
 
-            ' px is still 0 here, so the header fields come from the first grid row.
-            Printer.PrintText("출사업장: " & DGStore.Item(px, 3).ToString + vbCrLf, nFont)
-            Printer.PrintText("출고창고: " & DGStore.Item(px, 4).ToString + vbCrLf, nFont)
-            Printer.PrintText("입사업장: " & DGStore.Item(px, 5).ToString + vbCrLf, nFont)
-            Printer.PrintText("입고창고: " & DGStore.Item(px, 6).ToString + vbCrLf, nFont)
-            Printer.PrintText("처리일자: " & DGStore.Item(px, 0).ToString + vbCrLf, nFont)
-            Printer.PrintText("처 리 자: " & DGStore.Item(px, 7).ToString + vbCrLf, nFont)
+            Printer.PrintText("출사업장: " & DGStore.Item(0, COL_M출사업장).ToString + vbCrLf, nFont)
+            Printer.PrintText("출고창고: " & DGStore.Item(0, COL_M출창고).ToString + vbCrLf, nFont)
+            Printer.PrintText("입사업장: " & DGStore.Item(0, COL_M입사업장).ToString + vbCrLf, nFont)
+            Printer.PrintText("입고창고: " & DGStore.Item(0, COL_M입창고).ToString + vbCrLf, nFont)
+            Printer.PrintText("처리일자: " & DGStore.Item(0, COL_M처리일자).ToString + vbCrLf, nFont)
+            Printer.PrintText("처 리 자: " & DGStore.Item(0, COL_M처리자).ToString + vbCrLf, nFont)
 
             Printer.PrintText("================================" + vbCrLf, nFont)
             Printer.PrintText("   내      역   " + vbCrLf, 8 + nFont)
@@ -764,8 +763,8 @@ Public Class FrmMove
             Printer.PrintText("--------------------------------" + vbCrLf, nFont)
 
             For px = 0 To m_RowCount - 1
-                sProduct = Me.DGStore.Item(px, 1).ToString
-                sqnt = Me.DGStore.Item(px, 2).ToString
+                sProduct = Me.DGStore.Item(px, COL_M상품명).ToString
+                sqnt = Me.DGStore.Item(px, COL_M수량).ToString
 
                 ' The name is padded and the quantity is left-padded to 4 so they line up under
                 ' the column header.
