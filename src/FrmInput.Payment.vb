@@ -98,7 +98,7 @@ Partial Public Class FrmInput
 
             Dim sResult As String
 
-            Dim sFildSplit() As String
+            Dim sFieldSplit() As String
             Dim i As Integer
 
             sSql = ""
@@ -116,10 +116,10 @@ Partial Public Class FrmInput
 
                 CmbCard2.Items.Clear()
 
-                sFildSplit = sResult.Split(vbCr)
+                sFieldSplit = sResult.Split(vbCr)
 
-                For i = 0 To sFildSplit.Length - 2
-                    CmbCard2.Items.Add(Replace(sFildSplit(i), vbTab, " "))
+                For i = 0 To sFieldSplit.Length - 2
+                    CmbCard2.Items.Add(Replace(sFieldSplit(i), vbTab, " "))
                 Next
             Else
                 MessageBox.Show("신용카드 데이타가 로드되지 못했습니다." & vbCrLf & " 종료후 다시 시작해 주십시요.")
@@ -150,10 +150,10 @@ Partial Public Class FrmInput
         Dim sSql As String
         Dim dReceiveHap As Double = 0
 
-        Dim sFildSplit() As String
+        Dim sFieldSplit() As String
         Dim NewRow As Data.DataRow
         Dim i As Integer
-        Dim sFildSplitDB() As String
+        Dim sFieldSplitDB() As String
 
         Try
             sSql = ""
@@ -187,23 +187,23 @@ Partial Public Class FrmInput
                 End If
 
                 '//DataTale Row Add(vbCr 제거)
-                sFildSplit = sResult.Split(vbCr)
-                For i = 0 To sFildSplit.Length - 1
+                sFieldSplit = sResult.Split(vbCr)
+                For i = 0 To sFieldSplit.Length - 1
 
-                    sFildSplitDB = sFildSplit(i).Split(vbTab)
+                    sFieldSplitDB = sFieldSplit(i).Split(vbTab)
                     NewRow = dt.NewRow
 
-                    NewRow(0) = IIf(IsDBNull(sFildSplitDB(0)), "", sFildSplitDB(0))
-                    NewRow(1) = IIf(IsDBNull(sFildSplitDB(1)), "", sFildSplitDB(1))
-                    NewRow(2) = ModString.MFormat(IIf(IsDBNull(sFildSplitDB(2)), "", sFildSplitDB(2)))
-                    dInpriceSum = Val(IIf(IsDBNull(sFildSplitDB(2)), "", sFildSplitDB(2)))
-                    dDCSum = Val(IIf(IsDBNull(sFildSplitDB(3)), "", sFildSplitDB(3)))
-                    NewRow(3) = ModString.MFormat(IIf(IsDBNull(sFildSplitDB(3)), "", sFildSplitDB(3)))
+                    NewRow(COL_입금일자) = sFieldSplitDB(0)
+                    NewRow(COL_거래처코드) = sFieldSplitDB(1)
+                    NewRow(COL_입금액) = ModString.MFormat(sFieldSplitDB(2))
+                    dInpriceSum = Val(sFieldSplitDB(2))
+                    dDCSum = Val(sFieldSplitDB(3))
+                    NewRow(COL_할인액) = ModString.MFormat(sFieldSplitDB(3))
 
-                    If Val(IIf(IsDBNull(sFildSplitDB(4)), "", sFildSplitDB(4))) = 1 Then
-                        NewRow(4) = "현금"
-                    ElseIf Val(IIf(IsDBNull(sFildSplitDB(4)), "", sFildSplitDB(4))) = 5 Then
-                        NewRow(4) = "카드"
+                    If Val(sFieldSplitDB(4)) = 1 Then
+                        NewRow(COL_결제방법) = "현금"
+                    ElseIf Val(sFieldSplitDB(4)) = 5 Then
+                        NewRow(COL_결제방법) = "카드"
                     End If
                     dReceiveHap = dReceiveHap + dInpriceSum + dDCSum
 

@@ -165,19 +165,19 @@ Partial Public Class FrmInput
 
                     ' The line amount goes through Format "#,##0" and back to Double, so totals
                     ' add whole numbers. For example, 3 × 1,250.4 − 100 = 3,651.2 becomes 3651.
-                    tprice = Format(CDbl(gSalenum) * CDbl(gUprice) - CDbl(gDisc), "#,##0")
+                    tprice = Format(gSalenum * gUprice - gDisc, "#,##0")
                     ttotalprice = ttotalprice + tprice
                     tcname = RPad(Me.DGTrade.Item(i, COL_E상품명).ToString, 10)
                     tspec = Me.DGTrade.Item(i, COL_E규격).ToString.PadRight(19)
                     tbarcode = Me.DGTrade.Item(i, COL_E바코드).ToString.PadRight(19)
 
 
-                    AddLog(tcname + " " + Format(CDbl(gSalenum), "").PadLeft(2) + "  " + Format(CDbl(gUprice), "#,##0").PadLeft(7))
+                    AddLog(tcname + " " + Format(gSalenum, "").PadLeft(2) + "  " + Format(gUprice, "#,##0").PadLeft(7))
                     ' The discount is right-aligned in 13 characters. Substring keeps only the
                     ' leftmost 13 when the text is longer.
-                    AddLog(tbarcode + " " + Format(CDbl(gDisc), "#,##0").PadLeft(13).Substring(0, 13))
+                    AddLog(tbarcode + " " + Format(gDisc, "#,##0").PadLeft(13).Substring(0, 13))
                     ' The line amount uses a 12-character field cut the same way.
-                    AddLog(tspec + " " + Format(CDbl(tprice), "#,##0").PadLeft(12).Substring(0, 12))
+                    AddLog(tspec + " " + Format(tprice, "#,##0").PadLeft(12).Substring(0, 12))
                     chulcnt = chulcnt + 1
                 End If
             Next
@@ -185,7 +185,7 @@ Partial Public Class FrmInput
             If chulcnt > 0 Then
                 AddLog("-----------------------------------------")
                 AddLog("판매합계(" + chulcnt.ToString.PadLeft(2) + _
-                "건):" + Format(CDbl(ttotalprice), "#,##0").PadLeft(17))
+                "건):" + Format(ttotalprice, "#,##0").PadLeft(17))
 
                 AddLog("=======================")
             End If
@@ -202,16 +202,16 @@ Partial Public Class FrmInput
                     gDisc = Trim(Me.DGTrade.Item(i, COL_E할인액_수발주구분))
 
 
-                    tprice = Format(CDbl(gSalenum) * CDbl(gUprice) - CDbl(gDisc), "#,##0")
+                    tprice = Format(gSalenum * gUprice - gDisc, "#,##0")
                     ttotalrecv = ttotalrecv + tprice
                     tcname = RPad(Me.DGTrade.Item(i, COL_E상품명).ToString, 10)
                     tspec = Me.DGTrade.Item(i, COL_E규격).ToString.PadRight(19)
                     tbarcode = Me.DGTrade.Item(i, COL_E바코드).ToString.PadRight(19)
 
 
-                    AddLog(tcname + " " + Format(CDbl(gSalenum), "").PadLeft(2) + "  " + Format(CDbl(gUprice), "#,##0").PadLeft(7))
-                    AddLog(tbarcode + " " + Format(CDbl(gDisc), "#,##0").PadLeft(13).Substring(0, 13))
-                    AddLog(tspec + " " + Format(CDbl(tprice), "#,##0").PadLeft(12).Substring(0, 12))
+                    AddLog(tcname + " " + Format(gSalenum, "").PadLeft(2) + "  " + Format(gUprice, "#,##0").PadLeft(7))
+                    AddLog(tbarcode + " " + Format(gDisc, "#,##0").PadLeft(13).Substring(0, 13))
+                    AddLog(tspec + " " + Format(tprice, "#,##0").PadLeft(12).Substring(0, 12))
 
                     chulcnt = chulcnt + 1
                 End If
@@ -220,17 +220,17 @@ Partial Public Class FrmInput
             If chulcnt > 0 Then
                 AddLog("-----------------------------------------")
                 AddLog("반품합계(" + chulcnt.ToString.PadLeft(2) + _
-                "건):" + Format(CDbl(ttotalrecv), "#,##0").PadLeft(17))
+                "건):" + Format(ttotalrecv, "#,##0").PadLeft(17))
                 AddLog("=======================")
 
             End If
-            AddLog("전  미수액: " + Format(CDbl(dOldMisu), "#,##0"))
+            AddLog("전  미수액: " + Format(dOldMisu, "#,##0"))
 
             Dim dNowMisu As Double
             ' For example, 130,000 previous + 50,000 sales + (−8,000) returns = 172,000.
             dNowMisu = dOldMisu + ttotalprice + ttotalrecv
 
-            AddLog("현  미수액: " + Format(CDbl(dNowMisu), "#,##0"))
+            AddLog("현  미수액: " + Format(dNowMisu, "#,##0"))
 
             If PrintMemo_Opt <> "" Then
                 AddLog("=======================")
@@ -390,11 +390,11 @@ Partial Public Class FrmInput
                 ttotalprice = ttotalprice + tprice
                 tProd = RPad(Me.DGTrade.Item(i, COL_E상품명).ToString + "/" + Me.DGTrade.Item(i, COL_E규격).ToString, 8)
 
-                AddLog(tProd + " " + Format(gSalenum, "").PadLeft(1) + "   " + Format(CDbl(tprice), "#,##0").PadLeft(7))
+                AddLog(tProd + " " + Format(gSalenum, "").PadLeft(1) + "   " + Format(tprice, "#,##0").PadLeft(7))
             Next
 
             AddLog("=======================")
-            AddLog("합계: " + Format(CDbl(ttotalprice), "#,##0").PadLeft(10))
+            AddLog("합계: " + Format(ttotalprice, "#,##0").PadLeft(10))
 
 
             If PrintMemo_Opt <> "" Then

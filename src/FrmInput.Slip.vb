@@ -55,7 +55,7 @@ Partial Public Class FrmInput
             ' and the rest is split on tabs.
             If sTemp.Substring(0, 1) <> "e" Then
                 sTemp = sTemp.Substring(1)
-                TempArray = sTemp.Split(Chr(Keys.Tab))
+                TempArray = sTemp.Split(vbTab)
                 str_sales = TempArray(0)
                 str_sales_comp = TempArray(1)
                 str_sales_ceo = TempArray(2)
@@ -77,7 +77,7 @@ Partial Public Class FrmInput
             sTemp = GetSQLResult(str_sql)
             If sTemp.Substring(0, 1) <> "e" Then
                 sTemp = sTemp.Substring(1)
-                TempArray = sTemp.Split(Chr(Keys.Tab))
+                TempArray = sTemp.Split(vbTab)
                 str_order = TempArray(0)
                 str_order_ceo = TempArray(1)
                 str_order_address1 = TempArray(2)
@@ -102,7 +102,7 @@ Partial Public Class FrmInput
             sTemp = GetSQLResult(str_sql)
             If sTemp.Substring(0, 1) <> "e" Then
                 sTemp = sTemp.Substring(1)
-                TempArray = sTemp.Split(Chr(Keys.Tab))
+                TempArray = sTemp.Split(vbTab)
                 ' Today's received amount counts both the paid sum and the discount sum. Val turns
                 ' an empty field into 0.
                 dTodayIpgum = Val(TempArray(0)) + Val(TempArray(1))
@@ -628,7 +628,7 @@ Partial Public Class FrmInput
                     For j = 0 To COL_E할인액_수발주구분
 
                         If j <> COL_E할인액_수발주구분 Then
-                            strsql = strsql + DGTrade(i, j).ToString + Chr(Keys.Tab)
+                            strsql = strsql + DGTrade(i, j).ToString + vbTab
                         Else
                             If i <> Traderdt.Rows.Count - 1 Then
                                 strsql = strsql + DGTrade(i, j).ToString + Chr(13)
@@ -643,7 +643,7 @@ Partial Public Class FrmInput
                     For j = 0 To COL_E특별단가적용
 
                         If j <> COL_E특별단가적용 Then
-                            strsql = strsql + DGTrade(i, j).ToString + Chr(Keys.Tab)
+                            strsql = strsql + DGTrade(i, j).ToString + vbTab
                         Else
                             If i <> Traderdt.Rows.Count - 1 Then
                                 strsql = strsql + DGTrade(i, j).ToString + Chr(13)

@@ -337,14 +337,14 @@ Public Class FrmMove
                     splitline = linestring(intLoop).Split(vbTab)
                     dr = dt.NewRow
 
-                    dr(COL_M처리일자) = IIf(IsDBNull(splitline(0)), "", splitline(0))
-                    dr(COL_M상품명) = IIf(IsDBNull(splitline(1)), "", splitline(1))
-                    dr(COL_M수량) = IIf(IsDBNull(splitline(2)), "", splitline(2))
-                    dr(COL_M출사업장) = IIf(IsDBNull(splitline(3)), "", splitline(3))
-                    dr(COL_M출창고) = IIf(IsDBNull(splitline(4)), "", splitline(4))
-                    dr(COL_M입사업장) = IIf(IsDBNull(splitline(5)), "", splitline(5))
-                    dr(COL_M입창고) = IIf(IsDBNull(splitline(6)), "", splitline(6))
-                    dr(COL_M처리자) = IIf(IsDBNull(splitline(7)), "", splitline(7))
+                    dr(COL_M처리일자) = splitline(0)
+                    dr(COL_M상품명) = splitline(1)
+                    dr(COL_M수량) = splitline(2)
+                    dr(COL_M출사업장) = splitline(3)
+                    dr(COL_M출창고) = splitline(4)
+                    dr(COL_M입사업장) = splitline(5)
+                    dr(COL_M입창고) = splitline(6)
+                    dr(COL_M처리자) = splitline(7)
 
                     dt.Rows.Add(dr)
                 Next intLoop
