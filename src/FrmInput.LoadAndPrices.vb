@@ -327,9 +327,9 @@ NoMatch:
         Dim baln_money, line_money As Double
         Dim i As Integer
         Dim sSQL, sReturn() As String
-        Dim MenuDuim As Double '할인액
-        Dim iOneUnitQnt, MenuPrice As Double
-        Dim sMenuName, sMenuQty As String
+        Dim dDisc As Double '할인액
+        Dim dQty, dPrice As Double
+        Dim sProduct, sQty As String
 
 
         ' Any exception ends the slip at whatever was written so far, and the catch shows it.
@@ -426,16 +426,16 @@ NoMatch:
             '-------------------------------------------------------------------------
             For i = 0 To Traderdt.Rows.Count - 1
                 '---------------------------------------------------------------------------
-                '-- 입수량 
-                iOneUnitQnt = DGTrade.Item(i, COL_E총수량).ToString '입수(박스선정에 따른수량)
+                '-- 총수량
+                dQty = DGTrade.Item(i, COL_E총수량).ToString '총수량
                 ' Rows are counted on Traderdt but cells are read from DGTrade, so the grid must
                 ' show every table row in the same order.
-                MenuPrice = Trim(DGTrade.Item(i, COL_E단가).ToString)  '단가
+                dPrice = Trim(DGTrade.Item(i, COL_E단가).ToString)  '단가
 
-                MenuDuim = Trim(DGTrade.Item(i, COL_E할인액_수발주구분).ToString)  '할인액
+                dDisc = Trim(DGTrade.Item(i, COL_E할인액_수발주구분).ToString)  '할인액
                 ' Formatting rounds the line amount to a whole number before it is summed. For
                 ' example, column 5 of 12, a price of 1,500 and a discount of 1,000 give 17,000.
-                line_money = Format(iOneUnitQnt * MenuPrice - MenuDuim, "#,##0")
+                line_money = Format(dQty * dPrice - dDisc, "#,##0")
 
                 ' Lines above zero count as normal sales. Zero or negative lines go to the return
                 ' total.
@@ -446,10 +446,10 @@ NoMatch:
                 End If
                 accu_money += line_money '총합계액
                 '************펙스 인쇄 *************
-                sMenuName = RPad(DGTrade.Item(i, COL_E상품명).ToString & "/" & DGTrade.Item(i, COL_E규격).ToString, 10)  '제품명/코드표시(규격,원산지,비고)   
-                sMenuQty = (DGTrade.Item(i, COL_E박스수량).ToString & "/" & DGTrade.Item(i, COL_E낱개수량).ToString & "/" & DGTrade.Item(i, COL_E총수량).ToString).PadRight(19) '수량 (BoxQnt)
-                AddLog(sMenuName & "                               " & Format(MenuPrice, "#,##0"))
-                AddLog(sMenuQty & "                                  " & Format(line_money, "#,##0"))
+                sProduct = RPad(DGTrade.Item(i, COL_E상품명).ToString & "/" & DGTrade.Item(i, COL_E규격).ToString, 10)  '제품명/코드표시(규격,원산지,비고)   
+                sQty = (DGTrade.Item(i, COL_E박스수량).ToString & "/" & DGTrade.Item(i, COL_E낱개수량).ToString & "/" & DGTrade.Item(i, COL_E총수량).ToString).PadRight(19) '수량 (BoxQnt)
+                AddLog(sProduct & "                               " & Format(dPrice, "#,##0"))
+                AddLog(sQty & "                                  " & Format(line_money, "#,##0"))
             Next
             AddLog("-----------------------------------------")
             AddLog("소      계: " & Format(accu_money, "#,##0"))

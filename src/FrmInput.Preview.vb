@@ -29,11 +29,11 @@ Partial Public Class FrmInput
         Dim ttotalrecv As Double
         Dim chulcnt As Integer
 
-        Dim gSalenum As Double
-        Dim gUprice As Double
-        Dim gDisc As Double
+        Dim dQty As Double
+        Dim dPrice As Double
+        Dim dDisc As Double
 
-        Dim tcname As String
+        Dim tpname As String
 
         Dim tbarcode As String
 
@@ -157,25 +157,25 @@ Partial Public Class FrmInput
             ' rows.
             For i = 0 To Traderdt.Rows.Count - 1
                 If Val(DGTrade.Item(i, COL_E총수량)) >= 0 Then
-                    gSalenum = Me.DGTrade.Item(i, COL_E총수량).ToString
-                    gUprice = Trim(Me.DGTrade.Item(i, COL_E단가).ToString)
+                    dQty = Me.DGTrade.Item(i, COL_E총수량).ToString
+                    dPrice = Trim(Me.DGTrade.Item(i, COL_E단가).ToString)
 
-                    gDisc = Trim(Me.DGTrade.Item(i, COL_E할인액_수발주구분))
+                    dDisc = Trim(Me.DGTrade.Item(i, COL_E할인액_수발주구분))
 
 
                     ' The line amount goes through Format "#,##0" and back to Double, so totals
                     ' add whole numbers. For example, 3 × 1,250.4 − 100 = 3,651.2 becomes 3651.
-                    tprice = Format(gSalenum * gUprice - gDisc, "#,##0")
+                    tprice = Format(dQty * dPrice - dDisc, "#,##0")
                     ttotalprice = ttotalprice + tprice
-                    tcname = RPad(Me.DGTrade.Item(i, COL_E상품명).ToString, 10)
+                    tpname = RPad(Me.DGTrade.Item(i, COL_E상품명).ToString, 10)
                     tspec = Me.DGTrade.Item(i, COL_E규격).ToString.PadRight(19)
                     tbarcode = Me.DGTrade.Item(i, COL_E바코드).ToString.PadRight(19)
 
 
-                    AddLog(tcname + " " + Format(gSalenum, "").PadLeft(2) + "  " + Format(gUprice, "#,##0").PadLeft(7))
+                    AddLog(tpname + " " + Format(dQty, "").PadLeft(2) + "  " + Format(dPrice, "#,##0").PadLeft(7))
                     ' The discount is right-aligned in 13 characters. Substring keeps only the
                     ' leftmost 13 when the text is longer.
-                    AddLog(tbarcode + " " + Format(gDisc, "#,##0").PadLeft(13).Substring(0, 13))
+                    AddLog(tbarcode + " " + Format(dDisc, "#,##0").PadLeft(13).Substring(0, 13))
                     ' The line amount uses a 12-character field cut the same way.
                     AddLog(tspec + " " + Format(tprice, "#,##0").PadLeft(12).Substring(0, 12))
                     chulcnt = chulcnt + 1
@@ -197,20 +197,20 @@ Partial Public Class FrmInput
                 ' Return quantities are negative, so ttotalrecv is normally negative and lowers
                 ' the balance.
                 If Val(DGTrade.Item(i, COL_E총수량)) < 0 Then
-                    gSalenum = IIf(Trim(Me.DGTrade.Item(i, COL_E총수량).ToString) = "0", "1", Me.DGTrade.Item(i, COL_E총수량).ToString)
-                    gUprice = Trim(Me.DGTrade.Item(i, COL_E단가).ToString)
-                    gDisc = Trim(Me.DGTrade.Item(i, COL_E할인액_수발주구분))
+                    dQty = IIf(Trim(Me.DGTrade.Item(i, COL_E총수량).ToString) = "0", "1", Me.DGTrade.Item(i, COL_E총수량).ToString)
+                    dPrice = Trim(Me.DGTrade.Item(i, COL_E단가).ToString)
+                    dDisc = Trim(Me.DGTrade.Item(i, COL_E할인액_수발주구분))
 
 
-                    tprice = Format(gSalenum * gUprice - gDisc, "#,##0")
+                    tprice = Format(dQty * dPrice - dDisc, "#,##0")
                     ttotalrecv = ttotalrecv + tprice
-                    tcname = RPad(Me.DGTrade.Item(i, COL_E상품명).ToString, 10)
+                    tpname = RPad(Me.DGTrade.Item(i, COL_E상품명).ToString, 10)
                     tspec = Me.DGTrade.Item(i, COL_E규격).ToString.PadRight(19)
                     tbarcode = Me.DGTrade.Item(i, COL_E바코드).ToString.PadRight(19)
 
 
-                    AddLog(tcname + " " + Format(gSalenum, "").PadLeft(2) + "  " + Format(gUprice, "#,##0").PadLeft(7))
-                    AddLog(tbarcode + " " + Format(gDisc, "#,##0").PadLeft(13).Substring(0, 13))
+                    AddLog(tpname + " " + Format(dQty, "").PadLeft(2) + "  " + Format(dPrice, "#,##0").PadLeft(7))
+                    AddLog(tbarcode + " " + Format(dDisc, "#,##0").PadLeft(13).Substring(0, 13))
                     AddLog(tspec + " " + Format(tprice, "#,##0").PadLeft(12).Substring(0, 12))
 
                     chulcnt = chulcnt + 1
@@ -277,8 +277,8 @@ Partial Public Class FrmInput
         Dim tprice As Double
         Dim ttotalprice As Double
 
-        Dim gSalenum As String
-        Dim gUprice As String
+        Dim sQty As String
+        Dim sPrice As String
 
         Dim tProd As String
         Dim sWork As String = ""
@@ -383,14 +383,14 @@ Partial Public Class FrmInput
             For i = 0 To Traderdt.Rows.Count - 1
                 ' Here only a blank quantity defaults to 1, and a "0" quantity yields a zero
                 ' amount.
-                gSalenum = IIf(Trim(Me.DGTrade.Item(i, COL_E총수량).ToString) = "", "1", Me.DGTrade.Item(i, COL_E총수량).ToString)
-                gUprice = Trim(Me.DGTrade.Item(i, COL_E단가).ToString)
+                sQty = IIf(Trim(Me.DGTrade.Item(i, COL_E총수량).ToString) = "", "1", Me.DGTrade.Item(i, COL_E총수량).ToString)
+                sPrice = Trim(Me.DGTrade.Item(i, COL_E단가).ToString)
 
-                tprice = Format(CDbl(gSalenum) * CDbl(gUprice), "#,##0")
+                tprice = Format(CDbl(sQty) * CDbl(sPrice), "#,##0")
                 ttotalprice = ttotalprice + tprice
                 tProd = RPad(Me.DGTrade.Item(i, COL_E상품명).ToString + "/" + Me.DGTrade.Item(i, COL_E규격).ToString, 8)
 
-                AddLog(tProd + " " + Format(gSalenum, "").PadLeft(1) + "   " + Format(tprice, "#,##0").PadLeft(7))
+                AddLog(tProd + " " + Format(sQty, "").PadLeft(1) + "   " + Format(tprice, "#,##0").PadLeft(7))
             Next
 
             AddLog("=======================")
