@@ -417,7 +417,7 @@ NoMatch:
             AddLog("   상품명/규격           수량     단가   ")
             AddLog("-----------------------------------------")
 
-            line_money = 0 '전체 합계액 
+            line_money = 0 '행 금액
             accu_money = 0 '판매액 음양수 합 (총합계액)
             sale_money = 0 '양수 금액 합 
             cur_remain_money = 0 '음수 금액 합
